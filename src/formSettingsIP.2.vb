@@ -1,0 +1,4 @@
+Partial Public Class formSettingsIP
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,52 @@
+Partial Class formSettingsIP
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtpt53 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt52 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt51 As System.Windows.Forms.TextBox
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Label112 As System.Windows.Forms.Label
+    Friend WithEvents txtpt60 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt59 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt58 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt57 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt75 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt74 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt73 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt72 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt71 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt70 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt69 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt68 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt67 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt66 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt65 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt64 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt63 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt62 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt61 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt90 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt89 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt88 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt87 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt86 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt85 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt84 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt83 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt82 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt81 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt80 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt79 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt78 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt77 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt76 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt100 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt99 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpt98 As System.Windows.Forms.TextBox
+End Class
