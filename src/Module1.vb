@@ -28,7 +28,7 @@ Module Module1
     ''' The ANSI FindWindowA is used. A null class name matches any window class that has the given
     ''' title.
     ''' </summary>
-    Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As Integer
+    Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (<Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpClassName As String, <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpWindowName As String) As Integer
     Private Declare Function PostMessage Lib "user32" Alias "PostMessageA" (ByVal hwnd As Integer, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
     Private Declare Function ShowWindow Lib "user32" (ByVal hwnd As Integer, ByVal nCmdShow As Integer) As Integer
     Private Const SW_SHOWNORMAL As Integer = 1
@@ -211,7 +211,7 @@ Module Module1
 
         Try
             Dim lpWindowname As String
-            lpWindowname = "ZenraVex Server - www.zenravex.com"
+            lpWindowname = "ZenraVex Server - www.cafeadmin.example"
             Dim hwnd As Long
             ' A window with exactly this title means another copy is already running, so End stops
             ' this process at once. The splash has already been shown by then and goes with it.

@@ -1,0 +1,81 @@
+' Placeholders while the open issues are worked; each issue deletes the ones it fills.
+Public Class FormSplash
+    Inherits Form
+End Class
+Public Class FormLogin
+    Inherits Form
+End Class
+Public Class Formb
+    Inherits Form
+    Public PictureBox1 As New PictureBox
+    Public Label1 As New Label
+End Class
+Public Class FormSettingsRate
+    Inherits Form
+End Class
+Public Class FormRepairRestore
+    Inherits Form
+End Class
+Public Class Formbrownout
+    Inherits Form
+End Class
+Partial Public Class MainForm
+    Public Structure DEVMODE
+        Public dmSize As Short
+    End Structure
+    Public Sub ChangeRes(ByVal width As Integer, ByVal height As Integer, ByVal bitsPerPel As Integer)
+    End Sub
+    Public Sub SetDeviceTime(ByVal d As Date)
+    End Sub
+    Public Sub TimeChanged(ByVal sender As Object, ByVal e As EventArgs)
+    End Sub
+End Class
+Partial Public Class Form1
+    Public IsSendsystime As Integer
+    Public Sub getz()
+    End Sub
+    Public Function secondstotime(ByVal seconds As Double) As String
+        Return ""
+    End Function
+    Public Function timetoseconds(ByVal t As Date) As Double
+        Return 0
+    End Function
+    Public Sub reinitialize()
+    End Sub
+End Class
+Public Class FormMiscSale
+    Inherits Form
+    Public lbltransactions1 As New Label
+End Class
+Public Class FormLogin2
+    Inherits Form
+End Class
+Public Class FormPass
+    Inherits Form
+End Class
+Public Class FormSummary
+    Inherits Form
+    Public Sub timesummary(ByVal index As Integer, ByVal timeIn As String, ByVal notify As String, ByVal totalTime As String, ByVal amount As String)
+    End Sub
+End Class
+Public Class FormCustInfo
+    Inherits Form
+End Class
+Public Class FormTransferComputer
+    Inherits Form
+End Class
+Public Class FormShutDown
+    Inherits Form
+End Class
+Public Class FormSales
+    Inherits Form
+End Class
+Public Class FormRepItem
+    Inherits Form
+End Class
+Public Class FormEmpLog
+    Inherits Form
+End Class
+Public Class FormTrans
+    Inherits Form
+End Class
