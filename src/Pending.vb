@@ -79,3 +79,9 @@ End Class
 Public Class FormTrans
     Inherits Form
 End Class
+Public Module PendingModule
+    ' Module1.compactandreplace (start issue): compactdb3, then the compacted copies in place when
+    ' compacterrorflag is 0; FormRepairRestore's Repair and mnuCompactDatabase both call it.
+    Public Sub compactandreplace()
+    End Sub
+End Module
