@@ -47,38 +47,6 @@ Public Class FormMiscSale
     Inherits Form
     Public lbltransactions1 As New Label
 End Class
-Public Class FormLogin2
-    Inherits Form
-End Class
-Public Class FormPass
-    Inherits Form
-End Class
-Public Class FormSummary
-    Inherits Form
-    Public Sub timesummary(ByVal index As Integer, ByVal timeIn As String, ByVal notify As String, ByVal totalTime As String, ByVal amount As String)
-    End Sub
-End Class
-Public Class FormCustInfo
-    Inherits Form
-End Class
-Public Class FormTransferComputer
-    Inherits Form
-End Class
-Public Class FormShutDown
-    Inherits Form
-End Class
-Public Class FormSales
-    Inherits Form
-End Class
-Public Class FormRepItem
-    Inherits Form
-End Class
-Public Class FormEmpLog
-    Inherits Form
-End Class
-Public Class FormTrans
-    Inherits Form
-End Class
 Public Module PendingModule
     ' Module1.compactandreplace (start issue): compactdb3, then the compacted copies in place when
     ' compacterrorflag is 0; FormRepairRestore's Repair and mnuCompactDatabase both call it.

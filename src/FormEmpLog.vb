@@ -1,0 +1,2 @@
+Public Class FormEmpLog
+End Class

@@ -1,0 +1,2 @@
+Public Class FormRepItem
+End Class

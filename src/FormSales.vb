@@ -1,0 +1,2 @@
+Public Class FormSales
+End Class

@@ -1,0 +1,2 @@
+Public Class FormShutDown
+End Class

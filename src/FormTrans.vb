@@ -1,0 +1,2 @@
+Public Class FormTrans
+End Class
