@@ -13,8 +13,8 @@ Public Class FormCustInfo
         da.SelectCommand = New OleDbCommand("Select CustomerName from Passname order by CustomerName asc", New OleDbConnection(myconnectionstringcust))
         da.Fill(ds, "Passname")
         da.Dispose()
-        cbxname.DataSource = ds.Tables("Passname")
         cbxname.DisplayMember = "CustomerName"
+        cbxname.DataSource = ds.Tables("Passname")
     End Sub
 
     Private Sub cbxname_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxname.SelectedIndexChanged
