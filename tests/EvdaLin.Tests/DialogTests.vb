@@ -27,7 +27,8 @@ Public Class DialogTests
         Return main.MdiChildren.OfType(Of Form1).First(Function(f) f.Text = "Computer " & n)
     End Function
 
-    ''' <summary>Fills FormLogin2 or FormPass and presses OK once for each password in turn.</summary>
+    ''' <summary>Fills FormLogin2 or FormPass and presses OK once for each password in turn, then
+    ''' cancels the dialog if it is still open.</summary>
     Private Function Typed(ByVal name As String, ByVal ParamArray passwords() As String) As Action(Of Form)
         Return Sub(f As Form)
                    If name IsNot Nothing Then f.Controls("txtname").Text = name
@@ -36,6 +37,7 @@ Public Class DialogTests
                                          f.Controls("txtpassword").Text = pw
                                          CType(f.Controls("btnok"), Button).PerformClick()
                                      Next
+                                     If f.Visible Then f.DialogResult = DialogResult.Cancel
                                  End Sub)
                End Sub
     End Function
@@ -90,18 +92,21 @@ Public Class DialogTests
     End Sub
 
     <Fact>
-    Public Sub ItemsAndNetworkOpenTheirFormsAfterThePassword()
+    Public Sub ItemsNetworkAndFreeSessionFollowThePassword()
         FreshDatabases()
         employname = "Owner"
         networkcontrol = "off"
-        Using d As New Dialogs(Typed(Nothing, "owner"), Nothing, Typed(Nothing, "owner"))
-            For Each tag As String In {"items", "network"}
+        setpassflag = 0
+        Using d As New Dialogs(Typed(Nothing, "owner"), Nothing, Typed(Nothing, "owner"), Typed(Nothing, "owner"))
+            For Each tag As String In {"items", "freesession", "network"}
                 Dim pass As New FormPass
                 pass.Tag = tag
                 pass.ShowDialog()
             Next
-            Assert.Equal({"form:FormPass", "form:FormAddItem", "form:FormPass", "form:formSettingsIP"}, d.Seen)
+            Assert.Equal({"form:FormPass", "form:FormAddItem", "form:FormPass", "form:FormPass", "form:formSettingsIP"}, d.Seen)
         End Using
+        Assert.Equal(1, setpassflag)
+        setpassflag = 0
         ' The row that formSettingsIP's Save closes.
         Assert.Equal(1, Rows("interopt", "select * from Emplogin where EmpName = 'Owner - network' and DateIn = ? and TimeIn = ?", CStr(timeloginpass), strtimeloginpass).Rows.Count)
     End Sub
