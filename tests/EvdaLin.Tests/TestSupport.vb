@@ -66,7 +66,7 @@ End Module
 
 ''' <summary>
 ''' Answers the message boxes and modal dialogs that the code opens on this thread while it lives,
-''' in order: a DialogResult (or MsgBoxResult) answers a message box, an Action(Of Form) fills and
+''' in order: a DialogResult (or MsgBoxResult) answers a message box, a Sub(f As Form) fills and
 ''' closes a dialog. With no answer left, a message box gets OK and a dialog is cancelled. The text
 ''' of each message box, and "form:Name" of each dialog, goes to Seen.
 ''' </summary>
@@ -98,8 +98,8 @@ Public Class Dialogs
                 f.DialogResult = If(answer Is Nothing, DialogResult.OK, CType(answer, DialogResult))
             Else
                 Seen.Add("form:" & f.GetType.Name)
-                If TypeOf answer Is Action(Of Form) Then
-                    CType(answer, Action(Of Form))(f)
+                If TypeOf answer Is [Delegate] Then
+                    CType(answer, [Delegate]).DynamicInvoke(f)
                 Else
                     f.DialogResult = DialogResult.Cancel
                 End If
