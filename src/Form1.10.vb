@@ -127,4 +127,21 @@ Partial Public Class Form1
         Catch ex As System.Exception
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Asks the client not to start its program at the next startup; like the close request it
+    ''' needs networking on and a connected station.
+    ''' </summary>
+    Private Sub mnudonotrunclient_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnudonotrunclient.Click
+        getz()
+        If connectionflag(z) = 0 Or networkcontrol = "off" Then
+            MsgBox("Computer " & z & " is not connected.", 64, Me.Text)
+            Exit Sub
+        End If
+        Try
+            Dim writer18 As New BinaryWriter(Stream)
+            writer18.Write("serverdonotrun")
+        Catch ex As System.Exception
+        End Try
+    End Sub
 End Class

@@ -310,9 +310,10 @@ Partial Public Class Form1
                     Exit Sub
                 End If
                 ' A networked resume does not continue here. It asks the client to confirm the
-                ' connection, starts Timeroktoresume20 and exits. The lines below run only when
-                ' networking is off or the write throws.
-                If networkcontrol = "on" Then
+                ' connection, starts Timeroktoresume20 and exits. The lines below run when
+                ' networking is off, the write throws, or Timeroktoresume20 calls this again
+                ' after the client's reply (or after none came).
+                If networkcontrol = "on" And oktoresumeflag = 0 And notconnectedresumeflag = 0 Then
                     Try
                         Dim Writer As New BinaryWriter(Stream)
                         Writer.Write("checkresumeconnection")
@@ -590,8 +591,9 @@ Partial Public Class Form1
                 End If
 
                 ' A networked resume waits for the client through Timeroktoresume25 and exits. The
-                ' code below runs only without networking or after a failed write.
-                If networkcontrol = "on" Then
+                ' code below runs without networking, after a failed write, or when
+                ' Timeroktoresume25 calls this again after the client's reply (or after none came).
+                If networkcontrol = "on" And oktoresumeflag = 0 And notconnectedresumeflag = 0 Then
                     Try
                         Dim Writer As New BinaryWriter(Stream)
                         Writer.Write("checkresumeconnection")
@@ -653,6 +655,203 @@ Partial Public Class Form1
             Me.Close()
             End
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Sets z to this computer's number, read from the end of lblcompname as Btnin_Click reads it.
+    ''' </summary>
+    Private Sub getz()
+        If IsNumeric(lblcompname.Text.Substring(lblcompname.Text.Length - 3, 3)) Then
+            z = Int(lblcompname.Text.Substring(lblcompname.Text.Length - 3, 3))
+        ElseIf IsNumeric(lblcompname.Text.Substring(lblcompname.Text.Length - 2, 2)) Then
+            z = Int(lblcompname.Text.Substring(lblcompname.Text.Length - 2, 2))
+        Else
+            z = Int(lblcompname.Text.Substring(lblcompname.Text.Length - 1, 1))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Seconds as "HH:MM:SS"; hours go past 24 and a negative value gets a leading "-". The whole
+    ''' seconds are taken with Int, so callers pass n + 0.5 to round: 3725.5 gives "01:02:05".
+    ''' </summary>
+    Private Function secondstotime(ByVal seconds As Double) As String
+        Dim t As Double = Int(seconds)
+        Dim sign As String = ""
+        If t < 0 Then
+            sign = "-"
+            t = -t
+        End If
+        Return sign & Format(Int(t / 3600), "00") & ":" & Format(Int(t / 60) Mod 60, "00") & ":" & Format(t Mod 60, "00")
+    End Function
+
+    ''' <summary>
+    ''' Seconds since midnight of that time.
+    ''' </summary>
+    Private Function timetoseconds(ByVal t As Date) As Double
+        Return t.TimeOfDay.TotalSeconds
+    End Function
+
+    ''' <summary>
+    ''' One second of a running session: Timer1 counts the low rate and Timer2 the high rate. While
+    ''' the grace period counts down nothing is charged; after it the amount is at least the
+    ''' minimum rental. A customer with an account (btnSubmit "tagged") gets the amount after
+    ''' promo from Timerpromo; anyone else pays the whole amount.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick, Timer2.Tick
+        If sender Is Timer1 Then
+            tcounts20 = tcounts20 + 1
+        Else
+            tcounts25 = tcounts25 + 1
+        End If
+        tcountsall = tcounts20 + tcounts25
+        If intGracePeriodCountDown > 0 Then
+            intGracePeriodCountDown = intGracePeriodCountDown - 1
+        End If
+        mnuchangerate.Enabled = True
+
+        dblAmount20 = (tcounts20 * ratelow) / 3600
+        dblAmount25 = (tcounts25 * ratehigh) / 3600
+        dblAmountall = dblAmount20 + dblAmount25
+        If dblAmountall < minrentalrate Then
+            dblAmountall = minrentalrate
+        End If
+        If intGracePeriodCountDown > 0 Or freesessionflag = 1 Then
+            dblAmountall = 0
+        End If
+        If btnSubmit.Tag <> "tagged" Then
+            dblAmountallafterpromo = dblAmountall
+        End If
+
+        Label5.Text = secondstotime(tcounts20)
+        Label6.Text = secondstotime(tcounts25)
+        lbltimeall.Text = secondstotime(tcountsall)
+        lblamount20.Text = "P " & dblAmount20.ToString("n")
+        lblamount25.Text = "P " & dblAmount25.ToString("n")
+        lblamountall.Text = "P " & dblAmountallafterpromo.ToString("n")
+        If intGracePeriodCountDown > 0 Then
+            lblamountbig.Text = "Grace Period"
+        ElseIf freesessionflag = 1 Then
+            lblamountbig.Text = "Free Session"
+        Else
+            lblamountbig.Text = "P " & dblAmountallafterpromo.ToString("n")
+        End If
+        ' mnuPauseAll and the transfer read "Grace Period" from the Tag.
+        lblamountbig.Tag = lblamountbig.Text
+        lblamountview.Text = lblamountbig.Text
+    End Sub
+
+    ''' <summary>
+    ''' Pause time: the wall-clock seconds since the start less the seconds counted.
+    ''' </summary>
+    Private Sub Timerpausedcountall_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timerpausedcountall.Tick
+        pauseds = Now.Subtract(dateloginsales).TotalSeconds - tcountsall
+        Label24.Text = secondstotime(pauseds + 0.5)
+    End Sub
+
+    ''' <summary>
+    ''' After a networked resume, waits for the client's "oktoresume" and then runs the resume of
+    ''' Btnin_Click. With no reply after 30 ticks (3 seconds at the designer's 100 ms) the resume
+    ''' goes ahead as not connected, which Btnin_Click logs.
+    ''' </summary>
+    Private Sub Timeroktoresume20_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timeroktoresume20.Tick, Timeroktoresume25.Tick
+        Static waits As Integer
+        waits = waits + 1
+        If oktoresumeflag = 0 And waits < 30 Then Exit Sub
+        CType(sender, Timer).Stop()
+        waits = 0
+        If oktoresumeflag = 0 Then notconnectedresumeflag = 1
+        Btnin_Click(sender, e)
+        oktoresumeflag = 0
+        notconnectedresumeflag = 0
+    End Sub
+
+    ''' <summary>
+    ''' Ends the session. A session still in its grace period is stopped here, since Pause is
+    ''' ignored then. The bill is written by Timeroktooutpromo for a customer with an account and
+    ''' by Timeroktooutnopromo otherwise.
+    ''' </summary>
+    Private Sub btnOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOut.Click
+        Me.Tag = "out"
+        If intGracePeriodCountDown > 0 Then
+            Timer1.Stop()
+            Timer2.Stop()
+        End If
+        If btnSubmit.Tag = "tagged" Then
+            Timeroktooutpromo.Start()
+        Else
+            Timeroktooutnopromo.Start()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Bills and closes the session as the client-driven logout does: one Sales row, the EmpLogin
+    ''' row, the Timer row deleted, the client told, and the station idle and hidden again.
+    ''' </summary>
+    Private Sub Timeroktooutnopromo_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timeroktooutnopromo.Tick
+        Timeroktooutnopromo.Stop()
+        getz()
+        tout = Now
+        touts = timetoseconds(tout)
+        datesales = Now.ToShortDateString()
+        If touts < (intsalesaccounting * 3600) And intsalesaccounting <> 24 Then
+            datesales = DateAdd(DateInterval.Day, -1, datesales)
+        End If
+        Dim strtimerentalsales As String = lbltimeall.Text
+        If intGracePeriodCountDown > 0 Then
+            transactiontype = "GracePeriod"
+            strtimerentalsales = "00:00:00"
+        End If
+        intEntryNumber = intEntryNumber + 1
+
+        Dim LMyConnectionSale As New OleDbConnection(myconnectionstringsale)
+        LMyConnectionSale.Open()
+        Dim LInsCMDSales As New OleDbCommand("INSERT INTO Sales (TransactionType,ItemsTotal,DateIn,TimeIn,DateOut,TimeOut,EmpName,NetPCrental,CustomerName,Tnum,TextTNUM,ComputerName,GrossPCrental,salesdate,HoursPaused,TimePaused,HoursRental,PromoDiscount,EntryNumber) VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)", LMyConnectionSale)
+        AddSqlTextParameters(LInsCMDSales, transactiontype, dblitemsamount, dateloginsales, dateloginsales.ToShortTimeString(), CStr(tout), tout.ToShortTimeString(), employname, Round(dblAmountallafterpromo, 2), ComboBox1.Text, Val(lbltransaction.Text), Val(lbltransaction.Text), lblcompname.Text, Round(dblAmountall, 2), CStr(datesales), Round(pauseds / 3600, 2), Label24.Text, strtimerentalsales, Round(dblAmountall - dblAmountallafterpromo, 2), intEntryNumber)
+        LInsCMDSales.ExecuteNonQuery()
+        LInsCMDSales.Dispose()
+        LMyConnectionSale.Close()
+
+        Dim LMyConnectionDelTimer As New OleDbConnection(myconnectionstringtime)
+        LMyConnectionDelTimer.Open()
+        intEmpLogEntryNumber = intEmpLogEntryNumber + 1
+        Dim LCmdInsert As New OleDbCommand("INSERT INTO EmpLogin (EmpName,DateIn,TimeIn,Dateout,Timeout,EntryNumber) VALUES (?,?,?,?,?,?)", LMyConnectionDelTimer)
+        AddSqlTextParameters(LCmdInsert, employname & " - timer " & z & " log out : TNUM = " & lbltransaction.Text, CStr(Now()), Now.ToShortTimeString(), CStr(Now()), Now.ToShortTimeString(), intEmpLogEntryNumber)
+        LCmdInsert.ExecuteNonQuery()
+        LCmdInsert.Dispose()
+        Dim LInsCMDDelTimer As New OleDbCommand("DELETE FROM Timer where (TextTNUM = ?)", LMyConnectionDelTimer)
+        AddSqlTextParameters(LInsCMDDelTimer, Val(lbltransaction.Text))
+        LInsCMDDelTimer.ExecuteNonQuery()
+        LInsCMDDelTimer.Dispose()
+        LMyConnectionDelTimer.Close()
+
+        outflag(z) = "out"
+        inflag(z) = ""
+        If networkcontrol = "on" AndAlso connectionflag(z) = 1 Then
+            Try
+                Dim Writer As New BinaryWriter(Stream)
+                Writer.Write("tnumserver0")
+                Writer.Write("out2")
+            Catch ex As Exception
+            End Try
+        End If
+        reinitialize()
+        Me.Hide()
+    End Sub
+
+    ''' <summary>
+    ''' The same bill for a customer with an account, after adding the session to the customer's
+    ''' Customer rows, which btnsubmit_Click sums for the promo.
+    ''' </summary>
+    Private Sub Timeroktooutpromo_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timeroktooutpromo.Tick
+        Timeroktooutpromo.Stop()
+        Dim LMyConnectionCust As New OleDbConnection(myconnectionstringcust)
+        LMyConnectionCust.Open()
+        Dim LInsCMDCust As New OleDbCommand("INSERT INTO Customer (CustomerName,DateOut,HoursAccumLowSingleRate,HoursAccumHighRate,HoursAccumAllRate,NetPCrental,GrossPCrental) VALUES (?,?,?,?,?,?,?)", LMyConnectionCust)
+        AddSqlTextParameters(LInsCMDCust, ComboBox1.Text, CStr(Now()), tcounts20 / 3600, tcounts25 / 3600, tcountsall / 3600, Round(dblAmountallafterpromo, 2), Round(dblAmountall, 2))
+        LInsCMDCust.ExecuteNonQuery()
+        LInsCMDCust.Dispose()
+        LMyConnectionCust.Close()
+        Timeroktooutnopromo_Tick(sender, e)
     End Sub
 
 #End Region

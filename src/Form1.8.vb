@@ -101,6 +101,22 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The checked rate's notify box is enabled and its notify timer restarted; the other box is
+    ''' disabled and its timer stops at its next tick.
+    ''' </summary>
+    Private Sub Rbn20_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Rbn20.CheckedChanged, Rbn25.CheckedChanged
+        txtnotifyminutes20.Enabled = Rbn20.Checked
+        txtnotifyminutes25.Enabled = Rbn25.Checked
+        If Rbn20.Checked Then
+            Timernotify20.Stop()
+            Timernotify20.Start()
+        ElseIf Rbn25.Checked Then
+            Timernotify25.Stop()
+            Timernotify25.Start()
+        End If
+    End Sub
+
 
     Private Sub btnnew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
         Dim frmnew As New FormCustNew

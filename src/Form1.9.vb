@@ -202,6 +202,140 @@ Partial Public Class Form1
     Private Sub lblPromoDiscountAmounttoclient_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblPromoDiscountAmounttoclient.TextChanged
 
     End Sub
+    ''' <summary>
+    ''' MainForm names the form "Computer n" before showing it. A session rebuilt from a saved
+    ''' Timer row (MainForm binds lbltransaction to its Tnum) is reloaded as transferreload does; if
+    ''' it was running, the time since DatePaused less the power-cut credit in brownouttime is added
+    ''' to its rate and the count goes on.
+    ''' </summary>
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        lblcompname.Text = Me.Text
+        lbl25.Text = ratehigh
+        Label2.Text = "P " & ratehigh & " / Hr"
+        lbl20.Text = ratelow
+        Label1.Text = "P " & ratelow & " / Hr"
+        If Me.Text <> "Computer 101" Then
+            thdTcp = New Thread(AddressOf GetTcpData)
+            thdTcp.IsBackground = True
+            thdTcp.Start()
+        End If
+        If lbltransaction.Text = String.Empty Then Exit Sub
+        transferreload()
+        If btnIn.Text = "Pause" Then
+            Dim running As Double = Now.Subtract(CDate(lblpauserestores.Text)).TotalSeconds - brownouttime
+            Timerpausedcountall.Stop()
+            If lblrbn.Tag = "rbn20" Then
+                tcounts20 = tcounts20 + running
+                Rbn25.Enabled = False
+                lbl25.Enabled = False
+                Timer1.Start()
+            Else
+                tcounts25 = tcounts25 + running
+                Rbn20.Enabled = False
+                lbl20.Enabled = False
+                Timer2.Start()
+            End If
+            tcountsall = tcounts20 + tcounts25
+            btnOut.Enabled = False
+            btnIn.BackColor = Color.CornflowerBlue
+            Lblwarning.BackColor = btnIn.BackColor
+            Lblwarning.Text = "Open Time"
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Puts the station back to its idle state after a session ends, as the designer leaves it.
+    ''' From the listener thread it runs on the form's thread through Invoke.
+    ''' </summary>
+    Public Sub reinitialize()
+        If Me.InvokeRequired Then
+            Me.Invoke(New MethodInvoker(AddressOf reinitialize))
+            Exit Sub
+        End If
+        Timer1.Stop()
+        Timer2.Stop()
+        Timerpausedcountall.Stop()
+        Timernotify20.Stop()
+        Timernotify25.Stop()
+        Timerpromo.Stop()
+        Timeroktoresume20.Stop()
+        Timeroktoresume25.Stop()
+        tcounts20 = 0
+        tcounts25 = 0
+        tcountsall = 0
+        pauseds = 0
+        intGracePeriodCountDown = 0
+        dblAmount20 = 0
+        dblAmount25 = 0
+        dblAmountall = 0
+        dblAmountallafterpromo = 0
+        dblitemsamount = 0
+        freesessionflag = 0
+        oktoresumeflag = 0
+        IsSendsystime = 0
+        transactiontype = String.Empty
+        tnumserver = 0
+        tnumserverfromclient = 0
+        onconnecttotaltime = 0
+
+        lbltransaction.Text = ""
+        lbltransaction.Tag = "none"
+        lbltransactiontype.Text = ""
+        lblin1.Text = ""
+        btnIn.Text = "In"
+        btnIn.Tag = ""
+        btnIn.BackColor = SystemColors.Control
+        btnIn.Enabled = True
+        Lblwarning.Text = ""
+        Lblwarning.BackColor = SystemColors.Control
+        Rbn20.Checked = False
+        Rbn25.Checked = False
+        Rbn20.Enabled = True
+        Rbn25.Enabled = True
+        lbl20.Enabled = True
+        lbl25.Enabled = True
+        btnCancel.Enabled = True
+        btnOut.Enabled = False
+        btnMiscSales.Enabled = False
+        mnuchangerate.Enabled = False
+        txtnotifyminutes20.Text = ""
+        txtnotifyminutes25.Text = ""
+        txtnotifyminutes20.Enabled = False
+        txtnotifyminutes25.Enabled = False
+        lblnotify20.Text = ""
+        lblnotify25.Text = ""
+        lblnotifyall.Text = ""
+        Label5.Text = ""
+        Label6.Text = ""
+        lbltimeall.Text = ""
+        Label24.Text = ""
+        lblamount20.Text = ""
+        lblamount25.Text = ""
+        lblamountall.Text = ""
+        lblamountbig.Text = ""
+        lblamountbig.Tag = ""
+        lblamountview.Text = ""
+        lblMiscSalesAmount.Text = ""
+
+        ' The customer block: ComboBox1_SelectedIndexChanged clears the promo view.
+        ComboBox1.Text = ""
+        txtpassword.Text = ""
+        ComboBox1_SelectedIndexChanged(Me, EventArgs.Empty)
+        DataGrid1.DataSource = Nothing
+        Label7.DataBindings.Clear()
+        Label8.DataBindings.Clear()
+        Label43.DataBindings.Clear()
+        Label44.DataBindings.Clear()
+        Label7.Text = ""
+        Label8.Text = ""
+        Label43.Text = ""
+        Label44.Text = ""
+        Label12.Enabled = False
+        Label13.Enabled = False
+        Label14.Enabled = False
+        Label45.Enabled = False
+        reinitializingflag = 0
+    End Sub
     Public Sub transferout()
         btnIn.BackColor = System.Drawing.SystemColors.Control
         lblnotifyall.BackColor = System.Drawing.SystemColors.Control

@@ -201,6 +201,7 @@ Partial Public Class Form1
     Private notconnectedoutflag As Integer '=0 if not yet notconnectedout y=1 if already notconnectedout
     Private notconnectedinflag As Integer '=0 if not yet notconnectedin y=1 if already notconnectedin from notconnectedout
     Private notconnectedresumeflag As Integer '=0 if not yet notconnectedresume y=1 if already notconnectedresume
+    Public IsSendsystime As Integer '=0 if system time not yet sent to this client y=1 if sent
     Private gpc As Double
     Private clientgrosspcrental As Double 'clientgrosspcrental = pcrental factored with promodiscount to client minus prevousamountallocated
     Private emplogin As String

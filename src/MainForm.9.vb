@@ -245,4 +245,36 @@ Partial Public Class MainForm
         frmLogin.ShowDialog()
     End Sub
 
+    ''' <summary>
+    ''' A station button shows that station's window at the top left, in front. The station is the
+    ''' button's own number; Button101 shows only a session kept there.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+            Handles Button1.Click, Button2.Click, Button3.Click, Button4.Click, Button5.Click, Button6.Click, _
+            Button7.Click, Button8.Click, Button9.Click, Button10.Click, Button11.Click, Button12.Click, _
+            Button13.Click, Button14.Click, Button15.Click, Button16.Click, Button17.Click, _
+            Button18.Click, Button19.Click, Button20.Click, Button21.Click, Button22.Click, _
+            Button23.Click, Button24.Click, Button25.Click, Button26.Click, Button27.Click, _
+            Button28.Click, Button29.Click, Button30.Click, Button31.Click, Button32.Click, _
+            Button33.Click, Button34.Click, Button35.Click, Button36.Click, Button37.Click, _
+            Button38.Click, Button39.Click, Button40.Click, Button41.Click, Button42.Click, _
+            Button43.Click, Button44.Click, Button45.Click, Button46.Click, Button47.Click, _
+            Button48.Click, Button49.Click, Button50.Click, Button51.Click, Button52.Click, _
+            Button53.Click, Button54.Click, Button55.Click, Button56.Click, Button57.Click, _
+            Button58.Click, Button59.Click, Button60.Click, Button61.Click, Button62.Click, _
+            Button63.Click, Button64.Click, Button65.Click, Button66.Click, Button67.Click, _
+            Button68.Click, Button69.Click, Button70.Click, Button71.Click, Button72.Click, _
+            Button73.Click, Button74.Click, Button75.Click, Button76.Click, Button77.Click, _
+            Button78.Click, Button79.Click, Button80.Click, Button81.Click, Button82.Click, _
+            Button83.Click, Button84.Click, Button85.Click, Button86.Click, Button87.Click, _
+            Button88.Click, Button89.Click, Button90.Click, Button91.Click, Button92.Click, _
+            Button93.Click, Button94.Click, Button95.Click, Button96.Click, Button97.Click, _
+            Button98.Click, Button99.Click, Button100.Click, Button101.Click
+        Dim station As Integer = Val(CType(sender, Button).Name.Substring(6))
+        If station = 101 And inflag(101) <> "in" Then Exit Sub
+        frm(station).Location = New Point(0, 0)
+        frm(station).Show()
+        frm(station).BringToFront()
+    End Sub
+
 End Class

@@ -30,23 +30,6 @@ Partial Public Class MainForm
     Public Sub TimeChanged(ByVal sender As Object, ByVal e As EventArgs)
     End Sub
 End Class
-Partial Public Class Form1
-    Public IsSendsystime As Integer
-    Public Sub getz()
-    End Sub
-    Public Function secondstotime(ByVal seconds As Double) As String
-        Return ""
-    End Function
-    Public Function timetoseconds(ByVal t As Date) As Double
-        Return 0
-    End Function
-    Public Sub reinitialize()
-    End Sub
-End Class
-Public Class FormMiscSale
-    Inherits Form
-    Public lbltransactions1 As New Label
-End Class
 Public Class FormLogin2
     Inherits Form
 End Class
