@@ -692,10 +692,8 @@ Partial Public Class Form1
     End Function
 
     ''' <summary>
-    ''' One second of a running session: Timer1 counts the low rate and Timer2 the high rate. While
-    ''' the grace period counts down nothing is charged; after it the amount is at least the
-    ''' minimum rental. A customer with an account (btnSubmit "tagged") gets the amount after
-    ''' promo from Timerpromo; anyone else pays the whole amount.
+    ''' One second of a running session: Timer1 counts the low rate and Timer2 the high rate, and
+    ''' the grace period counts down.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick, Timer2.Tick
         If sender Is Timer1 Then
@@ -708,7 +706,16 @@ Partial Public Class Form1
             intGracePeriodCountDown = intGracePeriodCountDown - 1
         End If
         mnuchangerate.Enabled = True
+        showamounts()
+    End Sub
 
+    ''' <summary>
+    ''' The amounts and time labels of the seconds counted. While the grace period counts down
+    ''' nothing is charged; after it the amount is at least the minimum rental. A customer with an
+    ''' account (btnSubmit "tagged") gets the amount after promo from Timerpromo; anyone else pays
+    ''' the whole amount.
+    ''' </summary>
+    Private Sub showamounts()
         dblAmount20 = (tcounts20 * ratelow) / 3600
         dblAmount25 = (tcounts25 * ratehigh) / 3600
         dblAmountall = dblAmount20 + dblAmount25

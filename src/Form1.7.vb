@@ -210,7 +210,6 @@ Partial Public Class Form1
             DataGrid1.DataSource = Datasetcust2
             DataGrid1.DataMember = "Customer"
 
-            DataGrid1.Expand(-1)
 
 
             DataGrid1.Tag = "tagged"

@@ -206,7 +206,8 @@ Partial Public Class Form1
     ''' MainForm names the form "Computer n" before showing it. A session rebuilt from a saved
     ''' Timer row (MainForm binds lbltransaction to its Tnum) is reloaded as transferreload does; if
     ''' it was running, the time since DatePaused less the power-cut credit in brownouttime is added
-    ''' to its rate and the count goes on.
+    ''' to its rate and the count goes on. Its amount is shown at once, so an Out before the next
+    ''' tick bills it.
     ''' </summary>
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lblcompname.Text = Me.Text
@@ -241,6 +242,7 @@ Partial Public Class Form1
             Lblwarning.BackColor = btnIn.BackColor
             Lblwarning.Text = "Open Time"
         End If
+        showamounts()
     End Sub
 
     ''' <summary>
