@@ -21,8 +21,11 @@ Public Module TestSupport
     End Function
 
     ''' <summary>Deletes every database file and backup beside the program and makes the three
-    ''' databases anew from Data/*.sql.</summary>
+    ''' databases anew from Data/*.sql; no station is left marked in, out or connected.</summary>
     Public Sub FreshDatabases()
+        Array.Clear(inflag, 0, inflag.Length)
+        Array.Clear(outflag, 0, outflag.Length)
+        Array.Clear(connectionflag, 0, connectionflag.Length)
         For Each f As String In IO.Directory.GetFiles(Dir, "intero*.dll")
             IO.File.Delete(f)
         Next
