@@ -290,6 +290,21 @@ Partial Public Class Form1
             MsgBox(ex.ToString)
         End Try
     End Sub
+    Public Sub sendsystime()
+        Try
+            Dim writer As New BinaryWriter(Stream)
+            writer.Write("serversendsystime" & Now)
+            IsSendsystime = 1
+        Catch ex As Exception
+        End Try
+    End Sub
+    Public Sub sendtoclient(ByVal message As String)
+        Try
+            Dim writer As New BinaryWriter(Stream)
+            writer.Write(message)
+        Catch ex As Exception
+        End Try
+    End Sub
     Public Sub sendempnametoclients()
         Try
             Dim writer As New BinaryWriter(Stream)

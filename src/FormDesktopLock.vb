@@ -330,7 +330,7 @@ Public Class FormDesktopLock
         ' drive's. This re-locks it and keeps its bit cleared in both masks.
         Dim ds As String
         ds = Environment.SystemDirectory
-        ds = ds.Substring(0, 1).ToLower
+        ds = Strings.Left(ds, 1).ToLower
         ' Only C, D and E are handled. On any other system drive letter, no box is locked or
         ' forced on.
         Select Case ds
@@ -359,7 +359,7 @@ Public Class FormDesktopLock
     Private Sub FormDesktopLock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim ds As String
         ds = Environment.SystemDirectory
-        ds = ds.Substring(0, 1).ToLower
+        ds = Strings.Left(ds, 1).ToLower
         Select Case ds
             Case "c"
                 Me.cbxc.Enabled = False

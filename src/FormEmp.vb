@@ -341,6 +341,9 @@ Public Class FormEmp
             dstime.Dispose()
             datime.Dispose()
             Conntime.Close()
+            ' Send Employee Name to Clients tells the clients of this deletion.
+            empnametodelete = ComboBox2.Text
+            senddeletenameflag = 1
         Else
             MsgBox("Employee name not deleted.", MsgBoxStyle.Information, "ZenraVex")
         End If

@@ -107,25 +107,25 @@ Public Class Formcloseprog
         prog9 = TextBox9.Text
         prog10 = TextBox10.Text
 
-        prog1l = prog1
+        prog1l = prog1.ToLower
 
-        prog2l = prog2
+        prog2l = prog2.ToLower
 
-        prog3l = prog3
+        prog3l = prog3.ToLower
 
-        prog4l = prog4
+        prog4l = prog4.ToLower
 
-        prog5l = prog5
+        prog5l = prog5.ToLower
 
-        prog6l = prog6
+        prog6l = prog6.ToLower
 
-        prog7l = prog7
+        prog7l = prog7.ToLower
 
-        prog8l = prog8
+        prog8l = prog8.ToLower
 
-        prog9l = prog9
+        prog9l = prog9.ToLower
 
-        prog10l = prog10
+        prog10l = prog10.ToLower
 
         Try
 

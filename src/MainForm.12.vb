@@ -636,4 +636,166 @@ Partial Public Class MainForm
   
 
 
+    ''' <summary>
+    ''' The gate of mnuRate and mnuEmployees for the privilege flag given: Owner always passes, Admin
+    ''' only when the flag is nonzero.
+    ''' </summary>
+    Private Function adminallowed(ByVal privilege As Integer) As Boolean
+        If employname <> "Owner" Then
+            If privilege = 0 Then
+                MsgBox("Please log in using 'Owner' account.", MsgBoxStyle.Information, Me.Text)
+                Return False
+            End If
+
+            If employname <> "Admin" Then
+                MsgBox("Please log in using 'Owner' or 'Admin' account.", MsgBoxStyle.Information, Me.Text)
+                Return False
+            End If
+        End If
+        Return True
+    End Function
+
+    Private Sub mnuItems_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuItems.Click, mnuNetwork.Click
+        ' FormPass opens FormAddItem for "items" and formSettingsIP for "network".
+        If Not adminallowed(If(sender Is mnuItems, adminitems, adminnetwork)) Then Exit Sub
+
+        frmAdminpassword = New FormPass
+        frmAdminpassword.Tag = If(sender Is mnuItems, "items", "network")
+        frmAdminpassword.ShowDialog()
+    End Sub
+
+    Private Sub mnucloseclientprograms_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnucloseclientprograms.Click
+        Dim frmCloseprog As New Formcloseprog
+        frmCloseprog.ShowDialog()
+    End Sub
+
+    Private Sub mnuhidedrive_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuhidedrive.Click
+        If Not adminallowed(admindesktop) Then Exit Sub
+
+        Dim frmDesktopLock As New FormDesktopLock
+        frmDesktopLock.ShowDialog()
+    End Sub
+
+    Private Sub mnuCreateCust_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCreateCust.Click
+        frmN = New FormCustNew
+        frmN.ShowDialog()
+    End Sub
+
+    Private Sub mnubackupdb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnubackupdb.Click
+        ' The same copies FormEmp makes when it closes.
+        IO.File.Copy(AppDomain.CurrentDomain.BaseDirectory & "interocu.dll", AppDomain.CurrentDomain.BaseDirectory & "interobc.dll", True)
+        IO.File.Copy(AppDomain.CurrentDomain.BaseDirectory & "interops.dll", AppDomain.CurrentDomain.BaseDirectory & "interobs.dll", True)
+        IO.File.Copy(AppDomain.CurrentDomain.BaseDirectory & "interopt.dll", AppDomain.CurrentDomain.BaseDirectory & "interobt.dll", True)
+        MsgBox("Database backup finished.", MsgBoxStyle.Information, Me.Text)
+    End Sub
+
+    Private Sub mnuCompactDatabase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCompactDatabase.Click
+        ' The compacted copies replace the database files, so no session may be open, as for
+        ' rate changes.
+        Dim myDataset3 As New DataSet
+        Dim myDataAdapter3 As New OleDbDataAdapter
+        myDataAdapter3.SelectCommand = New OleDbCommand("Select * from Timer", New OleDbConnection(myconnectionstringtime))
+        myDataAdapter3.Fill(myDataset3, "Timer")
+        myDataAdapter3.Dispose()
+        If myDataset3.Tables("Timer").Rows.Count > 0 Then
+            MsgBox("Please log out all timers before compacting the database.", MsgBoxStyle.Information, Me.Text)
+            Exit Sub
+        End If
+
+        compactandreplace()
+        If compacterrorflag = 0 Then MsgBox("Finished compacting database.", MsgBoxStyle.Information, Me.Text)
+    End Sub
+
+    Private Sub mnusendsettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnusendsettings.Click
+        For idx As Integer = 1 To nc
+            If connectionflag(idx) = 1 Then frm(idx).sendsettings()
+        Next
+    End Sub
+
+    Private Sub mnusendsystemtime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnusendsystemtime.Click
+        For idx As Integer = 1 To nc
+            If connectionflag(idx) = 1 Then frm(idx).sendsystime()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Every account goes to every connected client, then the one account FormEmp last deleted.
+    ''' </summary>
+    Private Sub mnusendempnametoclients_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnusendempnametoclients.Click
+        Dim myDataset As New DataSet
+        Dim myDataAdapter As New OleDbDataAdapter
+        myDataAdapter.SelectCommand = New OleDbCommand("Select * from Emppassname", New OleDbConnection(myconnectionstringtime))
+        myDataAdapter.Fill(myDataset, "Emppassname")
+        myDataAdapter.Dispose()
+
+        For idx As Integer = 1 To nc
+            If connectionflag(idx) = 1 Then
+                For Each row As DataRow In myDataset.Tables("Emppassname").Rows
+                    empnametosend = row("EmpName")
+                    emppasstosend = row("EmployeePassword")
+                    frm(idx).sendempnametoclients()
+                Next
+                If senddeletenameflag = 1 Then frm(idx).deleteempnamefromclients()
+            End If
+        Next
+        senddeletenameflag = 0
+    End Sub
+
+    Private Sub mnudonotrun_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnudonotrun.Click
+        For idx As Integer = 1 To nc
+            If connectionflag(idx) = 1 Then frm(idx).sendtoclient("serverdonotrun")
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' nointernetaccess is 0 after Allow and 1 after Deny; the item of the current state is disabled,
+    ''' as the load leaves them.
+    ''' </summary>
+    Private Sub mnuallowinternet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuallowinternet.Click, mnudenyinternet.Click
+        nointernetaccess = If(sender Is mnudenyinternet, 1, 0)
+        Dim myConnection As New OleDbConnection(myconnectionstringtime)
+        myConnection.Open()
+        Dim myCommand As New OleDbCommand("Update SettingsRate Set NoInternetAccess = ? where ComputerName = ?", myConnection)
+        myCommand.Parameters.AddWithValue("?", nointernetaccess)
+        myCommand.Parameters.AddWithValue("?", "Computer Timer")
+        myCommand.ExecuteNonQuery()
+        myCommand.Dispose()
+        myConnection.Close()
+
+        mnuallowinternet.Enabled = (nointernetaccess = 1)
+        mnudenyinternet.Enabled = (nointernetaccess = 0)
+        For idx As Integer = 1 To nc
+            If connectionflag(idx) = 1 Then frm(idx).sendtoclient(If(nointernetaccess = 1, "dontallowinternetfromserver", "allowinternetfromserver"))
+        Next
+    End Sub
+
+    Private Sub mnuabout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuabout.Click
+        MsgBox(Me.Text & vbCrLf & "Version " & Me.ProductVersion, MsgBoxStyle.Information, Me.Text)
+    End Sub
+
+    ''' <summary>
+    ''' The note is kept as an activity row with identical in and out times. Cancel or an empty
+    ''' note writes nothing.
+    ''' </summary>
+    Private Sub mnunote_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnunote.Click
+        Dim note As String = InputBox("Please enter your note.", Me.Text)
+        If note = String.Empty Then Exit Sub
+
+        intEmpLogEntryNumber += 1
+        Dim myConnection As New OleDbConnection(myconnectionstringtime)
+        myConnection.Open()
+        Dim myCommand As New OleDbCommand("INSERT INTO EmpLogin (EmpName,DateIn,TimeIn,Dateout,Timeout,EntryNumber) VALUES (?,?,?,?,?,?)", myConnection)
+        For Each value As String In New String() {employname & " - note | " & note, CStr(Now), Now.ToShortTimeString, CStr(Now), Now.ToShortTimeString, CStr(intEmpLogEntryNumber)}
+            myCommand.Parameters.AddWithValue("?", value)
+        Next
+        myCommand.ExecuteNonQuery()
+        myCommand.Dispose()
+        myConnection.Close()
+    End Sub
+
+    Private Sub Timerpauseallenable_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timerpauseallenable.Tick
+        ' mnuResumeAll disabled mnuPauseAll and started this timer.
+        mnuPauseAll.Enabled = True
+        Timerpauseallenable.Stop()
+    End Sub
 End Class
