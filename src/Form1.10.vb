@@ -138,10 +138,6 @@ Partial Public Class Form1
             MsgBox("Computer " & z & " is not connected.", 64, Me.Text)
             Exit Sub
         End If
-        Try
-            Dim writer18 As New BinaryWriter(Stream)
-            writer18.Write("serverdonotrun")
-        Catch ex As System.Exception
-        End Try
+        sendtoclient("serverdonotrun")
     End Sub
 End Class

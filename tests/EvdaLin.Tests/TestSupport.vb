@@ -102,7 +102,9 @@ Public Class Dialogs
             Else
                 Seen.Add("form:" & f.GetType.Name)
                 If TypeOf answer Is [Delegate] Then
-                    CType(answer, [Delegate]).DynamicInvoke(f)
+                    ' After this tick ends: a tick does not come again while it runs, and the
+                    ' answer may open the next message box.
+                    f.BeginInvoke(CType(answer, [Delegate]), f)
                 Else
                     f.DialogResult = DialogResult.Cancel
                 End If
