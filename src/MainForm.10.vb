@@ -1280,6 +1280,7 @@ Partial Public Class MainForm
                 clientaccesspassword = lbltemp.Text
                 lbltemp.DataBindings.Clear()
                 clientaccesscode.Dispose()
+                If networkcontrol = "on" Then StartUDPReceiver()
 
             ElseIf networkcontrol = "off" Then
 

@@ -322,4 +322,47 @@ Partial Public Class MainForm
         End If
 
     End Sub
+
+    Private udpReceiver As UdpClient
+
+    ''' <summary>
+    ''' Receives the clients' datagrams on serverIp:broadcastPort on a background thread and hands
+    ''' the text of each to UDPArrival on the UI thread, one at a time (UDPArrival keeps the text in
+    ''' a field while its message box is open). A port that cannot be bound is left alone.
+    ''' </summary>
+    Sub StartUDPReceiver()
+        Try
+            udpReceiver = New UdpClient(New Net.IPEndPoint(Net.IPAddress.Parse(serverIp), broadcastPort))
+        Catch ex As Exception
+            Exit Sub
+        End Try
+        Dim thdUdp As New Thread(AddressOf ReceiveUDP)
+        thdUdp.IsBackground = True
+        thdUdp.Start()
+    End Sub
+
+    Private Sub ReceiveUDP()
+        Dim remote As New Net.IPEndPoint(Net.IPAddress.Any, 0)
+        Do
+            Try
+                Invoke(New Action(Of String)(AddressOf UDPArrival), Encoding.ASCII.GetString(udpReceiver.Receive(remote)))
+            Catch ex As Exception
+                Exit Do
+            End Try
+        Loop
+    End Sub
+
+    Private Sub Timercheckconnection_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timercheckconnection.Tick
+        Dim i As Integer
+        Dim ctr As Control
+        ' The mark of a station shows while its client is not connected.
+        For i = 1 To nc
+            For Each ctr In Me.Controls
+                If ctr.Name = "lblNet" & i Then
+                    ctr.Visible = (connectionflag(i) = 0)
+                    Exit For
+                End If
+            Next
+        Next
+    End Sub
 End Class
