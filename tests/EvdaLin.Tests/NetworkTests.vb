@@ -95,6 +95,8 @@ Public Class NetworkTests
         For Each c As Client In clients
             c.Close()
         Next
+        ' The listeners mark their stations not connected now, not in the next test's globals.
+        WaitFor(Function() Connection(1) = 0 And Connection(2) = 0, 2000)
         For Each f As Form1 In stations
             f.Dispose()
         Next
