@@ -159,7 +159,7 @@ Public Class DialogTests
         Assert.Equal("3|1.5|2|3.5|80|77", shown)
     End Sub
 
-    <Fact(Skip:="needs issue 4: Form1's Load (lblcompname, getz) and the session timers")>
+    <Fact>
     Public Sub FreeSessionStartsOnlyAfterThePassword()
         Dim m As MainForm = StartMain()
         Dim st As Form1 = Station(1)
@@ -175,7 +175,7 @@ Public Class DialogTests
         Assert.Equal(0, setpassflag)
     End Sub
 
-    <Fact(Skip:="needs issue 4: Form1's Load and the session timers start and pause a session")>
+    <Fact>
     Public Sub TransferMovesAPausedSessionToAnotherStation()
         Dim m As MainForm = StartMain()
         Dim one As Form1 = Station(1)

@@ -202,7 +202,7 @@ Public Class NetworkTests
         Assert.False(Ctl(main, "lblNet2").Visible)
     End Sub
 
-    <Fact(Skip:="needs issue 4: Form1.Load starts the listener, getz")>
+    <Fact>
     Public Sub SendSettingsConfiguresTheClientAndTheStationAcceptsIt()
         Dim f As Form1 = Station(1, 14011)
         Dim c As Client = Connect(14011)
@@ -216,7 +216,7 @@ Public Class NetworkTests
         Assert.True(WaitFor(Function() c.Has("requesttotaltime")))
     End Sub
 
-    <Fact(Skip:="needs issue 4: Form1.Load starts the listener, getz")>
+    <Fact>
     Public Sub InStartsTheSessionOnTheClient()
         Dim c As Client = Connected(1, 14021)
         Using d As New Dialogs()
@@ -226,7 +226,7 @@ Public Class NetworkTests
         Assert.Equal("1", CStr(Rows("interopt", "select TextTNUM from Timer where ComputerName = 'Computer 1'").Rows(0)(0)))
     End Sub
 
-    <Fact(Skip:="needs issue 4: Form1.Load starts the listener, getz, Timeroktoresume20.Tick resumes")>
+    <Fact>
     Public Sub PauseAndResumeWaitForTheClientsOk()
         Dim c As Client = Connected(1, 14031)
         Dim f As Form1 = stations(0)
@@ -241,7 +241,7 @@ Public Class NetworkTests
         Assert.Equal("Pause", CStr(Rows("interopt", "select BtnInState from Timer where TextTNUM = '1'").Rows(0)(0)))
     End Sub
 
-    <Fact(Skip:="needs issue 4: Form1.Load starts the listener, getz, btnOut.Click and Timeroktooutnopromo.Tick bill")>
+    <Fact>
     Public Sub OutBillsTheSessionAndEndsItOnTheClient()
         Dim c As Client = Connected(1, 14041)
         Dim f As Form1 = stations(0)
@@ -256,7 +256,7 @@ Public Class NetworkTests
         Assert.Equal("In", Ctl(f, "btnIn").Text)
     End Sub
 
-    <Fact(Skip:="needs issue 4: Form1.Load starts the listener, getz")>
+    <Fact>
     Public Sub MiscAmountTypedInTheClientShowsOnTheStation()
         Dim c As Client = Connected(1, 14051)
         Dim f As Form1 = stations(0)
@@ -266,7 +266,7 @@ Public Class NetworkTests
         Assert.True(WaitFor(Function() Val("" & Rows("interopt", "select OtherItemsTemp from Timer where TextTNUM = '1'").Rows(0)(0)) = 12.5))
     End Sub
 
-    <Fact(Skip:="needs issue 4: Form1.Load starts the listener, getz, Timeroktoresume20.Tick resumes")>
+    <Fact>
     Public Sub TransferMovesAPausedSessionAndTheClientsFollow()
         Dim c1 As Client = Connected(1, 14061)
         Dim c2 As Client = Connected(2, 14062)
@@ -294,7 +294,7 @@ Public Class NetworkTests
         Assert.True(WaitFor(Function() Ctl(f2, "btnIn").Text = "Pause"))
     End Sub
 
-    <Fact(Skip:="needs issue 4: Form1.Load starts the listener, getz")>
+    <Fact>
     Public Sub ClientThatQuitsIsMarkedNotConnected()
         main.Show()
         Dim c As Client = Connected(1, 14071)
