@@ -2073,5 +2073,148 @@ Partial Public Class MainForm
 
     End Sub
 
+    ''' <summary>
+    ''' Asks for the screen mode through the Declares in MainForm.vb. The current mode is read
+    ''' first, so the fields not named in dmFields keep their values. A refused or failed change
+    ''' is ignored and the program goes on in the current mode.
+    ''' </summary>
+    Public Sub ChangeRes(ByVal width As Integer, ByVal height As Integer, ByVal bitsPerPel As Integer)
+        Try
+            Dim dm As New DEVMODE
+            dm.dmDeviceName = New String(Chr(0), CCDEVICENAME)
+            dm.dmFormName = New String(Chr(0), CCFORMNAME)
+            dm.dmSize = Runtime.InteropServices.Marshal.SizeOf(GetType(DEVMODE))
+            If EnumDisplaySettings(0, -1, dm) Then
+                dm.dmPelsWidth = width
+                dm.dmPelsHeight = height
+                dm.dmBitsPerPel = bitsPerPel
+                dm.dmFields = DM_BITSPERPEL Or DM_PELSWIDTH Or DM_PELSHEIGHT
+                ChangeDisplaySettings(dm, 0)
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Sets the local clock to d. Returns False, after telling the user, when the clock was not
+    ''' changed.
+    ''' </summary>
+    Public Function SetDeviceTime(ByVal d As Date) As Boolean
+        Dim st As New SYSTEMTIME
+        st.wYear = d.Year
+        st.wMonth = d.Month
+        st.wDayOfWeek = d.DayOfWeek
+        st.wDay = d.Day
+        st.wHour = d.Hour
+        st.wMinute = d.Minute
+        st.wSecond = d.Second
+        st.wMilliseconds = d.Millisecond
+        If SetLocalTime(st) = 0 Then
+            MsgBox("The system time could not be set to " & d & ".", MsgBoxStyle.Exclamation, Me.Text)
+            Return False
+        End If
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Raised by Windows when the clock is changed; runs the same check as Timerchecktimechange.
+    ''' </summary>
+    Public Sub TimeChanged(ByVal sender As Object, ByVal e As EventArgs)
+        checktimechange()
+    End Sub
+
+    ''' <summary>
+    ''' dtprevious follows the clock one second a Timeraddseconds tick. When Now is more than a
+    ''' minute away from it, the change is logged in EmpLogin as the start-up check logs one.
+    ''' While a station has a running session the clock is set back to dtprevious; otherwise, or
+    ''' when that is refused, the new time is accepted. dtprevious takes the new time before any
+    ''' message shows, so the ticks during the message do not log the change again.
+    ''' </summary>
+    Private Sub checktimechange()
+        If Math.Abs(Now.Subtract(dtprevious).TotalSeconds) <= 60 Then Exit Sub
+        Dim dtold As Date = dtprevious
+        dtprevious = Now
+        intEmpLogEntryNumber = intEmpLogEntryNumber + 1
+        Dim myconlog As New OleDb.OleDbConnection(myconnectionstringtime)
+        myconlog.Open()
+        Dim myemploginaddcommand As New OleDb.OleDbCommand("INSERT INTO EmpLogin " _
+                 & "(EmpName,DateIn,TimeIn,Dateout,Timeout,EntryNumber) VALUES (?,?,?,?,?,?)", myconlog)
+        myemploginaddcommand.Parameters.AddWithValue("@EmpName", employname & " - time changed | oldtime = " _
+                 & dtold.ToShortDateString & " " & dtold.ToShortTimeString)
+        myemploginaddcommand.Parameters.AddWithValue("@DateIn", CStr(dtprevious))
+        myemploginaddcommand.Parameters.AddWithValue("@TimeIn", dtprevious.ToShortTimeString)
+        myemploginaddcommand.Parameters.AddWithValue("@Dateout", CStr(dtprevious))
+        myemploginaddcommand.Parameters.AddWithValue("@Timeout", dtprevious.ToShortTimeString)
+        myemploginaddcommand.Parameters.AddWithValue("@EntryNumber", intEmpLogEntryNumber)
+        myemploginaddcommand.ExecuteNonQuery()
+        myemploginaddcommand.Dispose()
+        myconlog.Close()
+        If Array.IndexOf(inflag, "in") >= 0 Then
+            If SetDeviceTime(dtold) Then dtprevious = dtold
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Started when loading ends: the main window is usable and the splash closes itself.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Me.Enabled = True
+        splashcloseflag = 1
+        Timer1.Stop()
+    End Sub
+
+    Private Sub Timeraddseconds_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timeraddseconds.Tick
+        dtprevious = dtprevious.AddSeconds(1)
+    End Sub
+
+    Private Sub Timerchecktimechange_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timerchecktimechange.Tick
+        checktimechange()
+    End Sub
+
+    ''' <summary>
+    ''' Keeps SysTimeRecord 'systime' at the last moment the program ran, which the next start
+    ''' compares with the clock.
+    ''' </summary>
+    Private Sub TimerChangeTime_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerChangeTime.Tick
+        Dim myconsysrecord As New OleDb.OleDbConnection(myconnectionstringtime)
+        myconsysrecord.Open()
+        Dim timersysrecordcommand As New OleDb.OleDbCommand("Update SysTimeRecord Set SystemTime = ? where Name = 'systime'", myconsysrecord)
+        timersysrecordcommand.Parameters.AddWithValue("@SystemTime", CStr(Now))
+        timersysrecordcommand.ExecuteNonQuery()
+        timersysrecordcommand.Dispose()
+        myconsysrecord.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the registry values that the next start compares with the Sales and Timer maxima.
+    ''' </summary>
+    Private Sub Timermaxtnum_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timermaxtnum.Tick
+        Dim reg1 As Microsoft.Win32.RegistryKey = Reg.CreateSubKey("Software\Microsoft\Windows")
+        reg1.SetValue("Count", inttnummax)
+        reg1.SetValue("Maximum", intEntryNumber)
+        reg1.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Closes the current login row as mnuLogOut does, records the time for the next start and
+    ''' ends the process, since the station listener threads do not end by themselves.
+    ''' </summary>
+    Private Sub MainForm_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        If logoutflag = 0 Then
+            Dim myConnection As New OleDb.OleDbConnection(myconnectionstringtime)
+            myConnection.Open()
+            Dim myCommand As New OleDb.OleDbCommand("Update Emplogin Set DateOut = ?,TimeOut = ? where (DateIn = ? and TimeIn = ?)", myConnection)
+            myCommand.Parameters.AddWithValue("@DateOut", CStr(Now))
+            myCommand.Parameters.AddWithValue("@TimeOut", Now.ToShortTimeString)
+            myCommand.Parameters.AddWithValue("@DateIn", CStr(timelogin))
+            myCommand.Parameters.AddWithValue("@TimeIn", strtimelogin)
+            myCommand.ExecuteNonQuery()
+            myCommand.Dispose()
+            myConnection.Close()
+        End If
+        TimerChangeTime_Tick(sender, e)
+        RemoveHandler Microsoft.Win32.SystemEvents.TimeChanged, AddressOf TimeChanged
+        End
+    End Sub
 
 End Class

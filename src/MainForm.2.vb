@@ -43,6 +43,10 @@ Partial Public Class MainForm
     Public Sub New()
         MyBase.New()
         InitializeComponent()
+        ' The layout is for the 1024 x 768 client area that mainform_Load sets. Scaling it to a
+        ' wider default font first would push the top-anchored station buttons off the left edge
+        ' when Load shrinks the window back.
+        Me.AutoScale = False
     End Sub
 
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)

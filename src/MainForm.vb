@@ -313,6 +313,58 @@ Partial Public Class MainForm
     Private Const DM_PELSWIDTH As Int32 = &H80000
     Private Const DM_PELSHEIGHT As Int32 = &H100000
 
+    ''' <summary>
+    ''' DEVMODEA up to dmDisplayFrequency. The printer/display union is kept as its eight shorts.
+    ''' </summary>
+    <Runtime.InteropServices.StructLayout(Runtime.InteropServices.LayoutKind.Sequential, CharSet:=Runtime.InteropServices.CharSet.Ansi)> _
+    Public Structure DEVMODE
+        <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.ByValTStr, SizeConst:=CCDEVICENAME)> _
+        Public dmDeviceName As String
+        Public dmSpecVersion As Int16
+        Public dmDriverVersion As Int16
+        Public dmSize As Int16
+        Public dmDriverExtra As Int16
+        Public dmFields As Int32
+        Public dmOrientation As Int16
+        Public dmPaperSize As Int16
+        Public dmPaperLength As Int16
+        Public dmPaperWidth As Int16
+        Public dmScale As Int16
+        Public dmCopies As Int16
+        Public dmDefaultSource As Int16
+        Public dmPrintQuality As Int16
+        Public dmColor As Int16
+        Public dmDuplex As Int16
+        Public dmYResolution As Int16
+        Public dmTTOption As Int16
+        Public dmCollate As Int16
+        <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.ByValTStr, SizeConst:=CCFORMNAME)> _
+        Public dmFormName As String
+        Public dmLogPixels As Int16
+        Public dmBitsPerPel As Int32
+        Public dmPelsWidth As Int32
+        Public dmPelsHeight As Int32
+        Public dmDisplayFlags As Int32
+        Public dmDisplayFrequency As Int32
+    End Structure
+
+    ''' <summary>
+    ''' Sets the clock from local time. A return of 0 means the change was refused, for example
+    ''' without the right to change the system time.
+    ''' </summary>
+    Private Declare Function SetLocalTime Lib "kernel32" (ByRef lpSystemTime As SYSTEMTIME) As Int32
+
+    Public Structure SYSTEMTIME
+        Public wYear As Int16
+        Public wMonth As Int16
+        Public wDayOfWeek As Int16
+        Public wDay As Int16
+        Public wHour As Int16
+        Public wMinute As Int16
+        Public wSecond As Int16
+        Public wMilliseconds As Int16
+    End Structure
+
 
     Dim frmShutdown As FormShutDown
     ''' <summary>

@@ -204,6 +204,21 @@ Module Module1
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Compacts the three databases with compactdb3 and, only when that succeeded, puts the
+    ''' compacted copies in place of the originals.
+    ''' </summary>
+    Public Sub compactandreplace()
+        compactdb3()
+        If compacterrorflag = 0 Then
+            For Each dbname As String In New String() {"interocu", "interopt", "interops"}
+                Dim myfile As New FileInfo(AppDomain.CurrentDomain.BaseDirectory & dbname & "2.dll")
+                myfile.CopyTo(AppDomain.CurrentDomain.BaseDirectory & dbname & ".dll", True)
+                myfile.Delete()
+            Next
+        End If
+    End Sub
+
     <STAThread()> _
     Public Sub main()
         Dim frmSplash As New FormSplash

@@ -9,7 +9,7 @@ Partial Public Class formSettingsIP
     ''' different things, for example the client password sits in IPAddress and the on/off mode is
     ''' stored as text.
     ''' </summary>
-    Private Sub SettingsIP_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SettingsIP_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         ' This is widened while the raw stored value is loaded, then narrowed again below.
         txtnc.MaxLength = 255
@@ -443,7 +443,7 @@ Partial Public Class formSettingsIP
     ''' End stops the whole program at once when network control is "0" or empty, not just this
     ''' form.
     ''' </summary>
-    Private Sub formSettingsIP_Closing(ByVal sender As Object, ByVal e As CancelEventArgs)
+    Private Sub formSettingsIP_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles MyBase.Closing
         If networkcontrol = "0" Or networkcontrol = String.Empty Then
             End
         End If

@@ -185,23 +185,12 @@ Partial Public Class formSettingsIP
     ''' </summary>
     Dim ctrl As Control
     ''' <summary>
-    ''' Both arrays are declared without bounds, so each starts as Nothing. Reading or writing any
-    ''' element before a ReDim or an assignment throws NullReferenceException, and so does asking
-    ''' for Length.
+    ''' These arrays, like cname2, ipm and portm below, are indexed by client number. An upper bound
+    ''' of 100 gives index 0 to 100, so client numbers 1 to 100 fit and slot 0 stays empty.
     ''' </summary>
-    Dim mycontrol() As Control, mycontrol2() As Control
-    ''' <summary>
-    ''' cname2 follows the same rule as the arrays above: it is Nothing until sized. ReDim without
-    ''' Preserve discards anything already stored in it.
-    ''' </summary>
-    Dim cname2() As String
-    ''' <summary>
-    ''' ipm and portm are declared without bounds, so they hold Nothing and have no elements until
-    ''' sized with ReDim or assigned. To store a value at index n, the upper bound must be at least
-    ''' n. For example, ReDim ipm(100) gives 101 slots, index 0 to 100, so client numbers 1 to 100
-    ''' fit and slot 0 stays empty.
-    ''' </summary>
-    Dim ipm() As String, portm() As String
+    Dim mycontrol(100) As Control, mycontrol2(100) As Control
+    Dim cname2(100) As String
+    Dim ipm(100) As String, portm(100) As String
     ''' <summary>
     ''' Because i is a form field and not a local, it keeps its value between calls and is shared by
     ''' every method of this form that uses it. A loop on i has to set it before starting, and two
@@ -209,11 +198,7 @@ Partial Public Class formSettingsIP
     ''' </summary>
     Dim i As Integer
 
-    ''' <summary>
-    ''' The connection string starts as Nothing and has to be given a value before any connection
-    ''' that relies on it is opened.
-    ''' </summary>
-    Dim myconnectionstringtime As String
+    Dim myconnectionstringtime As String = "Provider=Microsoft.Jet.oLEDB.4.0;Data Source=" & AppDomain.CurrentDomain.BaseDirectory & "interopt.dll;Jet OLEDB:Database Password=" & dbp
 #End Region
 
 End Class
