@@ -2128,12 +2128,14 @@ Partial Public Class MainForm
     ''' minute away from it, the change is logged in EmpLogin as the start-up check logs one.
     ''' While a station has a running session the clock is set back to dtprevious; otherwise, or
     ''' when that is refused, the new time is accepted. dtprevious takes the new time before any
-    ''' message shows, so the ticks during the message do not log the change again.
+    ''' message shows, so the ticks during the message do not log the change again. Within the
+    ''' minute dtprevious takes Now as well: the ticks come late (about a second a minute here),
+    ''' and that lag must not add up to a change that never happened.
     ''' </summary>
     Private Sub checktimechange()
-        If Math.Abs(Now.Subtract(dtprevious).TotalSeconds) <= 60 Then Exit Sub
         Dim dtold As Date = dtprevious
         dtprevious = Now
+        If Math.Abs(dtprevious.Subtract(dtold).TotalSeconds) <= 60 Then Exit Sub
         intEmpLogEntryNumber = intEmpLogEntryNumber + 1
         Dim myconlog As New OleDb.OleDbConnection(myconnectionstringtime)
         myconlog.Open()

@@ -175,11 +175,12 @@ Public Class StartTests
         Dim old As Date = Now.AddMinutes(-5)
         Try
             Using d As New Dialogs()
-                ' Within a minute nothing is logged.
+                ' Within a minute nothing is logged, and the ticks' lag does not add up.
                 dtprevious.SetValue(m, Now.AddSeconds(-50))
                 Raise(m, "Timeraddseconds_Tick", m, EventArgs.Empty)
                 Raise(m, "Timerchecktimechange_Tick", m, EventArgs.Empty)
                 Assert.Equal(0, Rows("interopt", "select * from EmpLogin").Rows.Count)
+                Assert.True(Math.Abs(Now.Subtract(CDate(dtprevious.GetValue(m))).TotalSeconds) < 5)
 
                 ' No running session: the new time is accepted.
                 Array.Clear(inflag, 0, inflag.Length)
@@ -221,7 +222,7 @@ Public Class StartTests
             Assert.Throws(Of TargetInvocationException)(Sub() Raise(m, "MainForm_Closing", m, New ComponentModel.CancelEventArgs))
             Dim row As DataRow = Rows("interopt", "select DateOut, TimeOut from EmpLogin").Rows(0)
             Assert.True(Math.Abs(Now.Subtract(CDate(row(0))).TotalSeconds) < 5)
-            Assert.Equal(Now.ToShortTimeString, row(1))
+            Assert.Equal(CDate(row(0)).ToShortTimeString, row(1))
         Finally
             m.Dispose()
         End Try
