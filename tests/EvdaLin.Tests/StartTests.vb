@@ -57,6 +57,10 @@ Public Class StartTests
             Assert.False(m.Button4.Enabled)
             Assert.Equal({"Owner"}, Rows("interopt", "select EmpName from EmpLogin").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
         Finally
+            ' The registry is the machine's: leave it as fresh databases expect it.
+            inttnummax = 0
+            intEntryNumber = 0
+            Raise(m, "Timermaxtnum_Tick", m, EventArgs.Empty)
             m.Dispose()
         End Try
     End Sub
@@ -164,6 +168,25 @@ Public Class StartTests
         Assert.True(f2.IsDisposed)
         Assert.Equal(0, Rows("interopt", "select * from Items").Rows.Count)
         Assert.Equal(1, Rows("interopt", "select * from SysTimeRecord where Name='restoreddb'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub PowerCutIsConfirmedOnlyWithTheAdminOrOwnerPassword()
+        FreshDatabases()
+        brownoutfromformbrownoutflag = 1
+        Dim f As New Formbrownout()
+        f.Show()
+        Using d As New Dialogs()
+            f.cboname.Text = "Admin"
+            f.txtpassword.Text = "owner"
+            f.btnok.PerformClick()
+            Assert.Equal(0, brownoutfromformbrownoutflag)
+            f.txtpassword.Text = "admin"
+            f.btnok.PerformClick()
+            Assert.Equal({"Invalid password."}, d.Seen)
+        End Using
+        Assert.Equal(1, brownoutfromformbrownoutflag)
+        Assert.True(f.IsDisposed)
     End Sub
 
     <Fact>
