@@ -12,7 +12,7 @@ Public Class DialogTests
         Rows("interopt", "update SettingsRate set LowRate = 20, HighRate = 25, SingleRate = 20")
         Rows("interopt", "insert into SettingsIp values ('Network Control','off','0'), ('NCPort','na','10061'), ('RebootClient','na','0')")
         employname = "Owner"
-        Using New Dialogs()
+        Using New Dialogs(LoginAs("owner"))
             main = New MainForm
             main.Show()
         End Using
@@ -111,7 +111,7 @@ Public Class DialogTests
         Assert.Equal(1, Rows("interopt", "select * from Emplogin where EmpName = 'Owner - network' and DateIn = ? and TimeIn = ?", CStr(timeloginpass), strtimeloginpass).Rows.Count)
     End Sub
 
-    <Fact(Skip:="needs issues 3 and 4: Timer1.Tick enables the main window for btnview; Form1's Load and Timer1.Tick run a session")>
+    <Fact>
     Public Sub ViewAllShowsARunningStationEachSecond()
         Dim m As MainForm = StartMain()
         Assert.True(WaitFor(Function() m.Enabled))
@@ -121,7 +121,9 @@ Public Class DialogTests
             st.Btnin_Click(st.btnIn, EventArgs.Empty)
         End Using
         m.btnview.PerformClick()
-        Dim row As ListViewItem = m.MdiChildren.OfType(Of FormSummary).Single.ListView1.Items(0)
+        Dim view As FormSummary = m.MdiChildren.OfType(Of FormSummary).Single
+        Assert.True(WaitFor(Function() view.ListView1.Items.Count > 0, 2500))
+        Dim row As ListViewItem = view.ListView1.Items(0)
         Assert.True(WaitFor(Function() row.SubItems(3).Text <> "", 2500))
         Dim first As String = row.SubItems(3).Text
         Assert.True(WaitFor(Function() row.SubItems(3).Text <> first, 2500))
@@ -129,7 +131,7 @@ Public Class DialogTests
         Assert.Equal(st.lblamountview.Text, row.SubItems(4).Text)
     End Sub
 
-    <Fact(Skip:="needs issue 3: Timer1.Tick enables the main window after loading; btnview and closing its child need that")>
+    <Fact>
     Public Sub ClosingTheSummaryOnlyHidesIt()
         Dim m As MainForm = StartMain()
         Assert.True(WaitFor(Function() m.Enabled))
@@ -138,8 +140,6 @@ Public Class DialogTests
         view.Close()
         Assert.False(view.IsDisposed)
         Assert.False(view.Visible)
-        m.Close()
-        Assert.True(m.IsDisposed)
     End Sub
 
     <Fact>

@@ -12,15 +12,6 @@ Public Class StartTests
         target.GetType.GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, args)
     End Sub
 
-    Private Shared Function LoginAs(ByVal password As String) As Action(Of Form)
-        Return Sub(f)
-                   Dim login As FormLogin = CType(f, FormLogin)
-                   login.cboname.Text = "Owner"
-                   login.txtpassword.Text = password
-                   login.btnok.PerformClick()
-               End Sub
-    End Function
-
     <Fact>
     Public Sub LaterStartRefusesAWrongPasswordThenOpensTheMainWindow()
         FreshDatabases()

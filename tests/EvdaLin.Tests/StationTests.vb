@@ -32,7 +32,7 @@ Public Class StationTests
         End If
         SetGlobal("employname", "Owner")
         CType(Globals.GetField("connectionflag").GetValue(Nothing), Integer())(1) = 0
-        Using New Dialogs()
+        Using New Dialogs(LoginAs("owner"))
             main = New MainForm
             main.Show()
         End Using
@@ -68,7 +68,7 @@ Public Class StationTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If main IsNot Nothing Then main.Close()
+        If main IsNot Nothing Then main.Dispose()
     End Sub
 
     <Fact>
@@ -239,7 +239,7 @@ Public Class StationTests
              CStr(Now.AddSeconds(-200)), CStr(Now.AddSeconds(-60)), CStr(Now.AddSeconds(-200)), CStr(Now.AddSeconds(-60)))
         Rows("interopt", "update SettingsRate set LowRate = 3600, HighRate = 7200, PromoName = '10', SalesAccounting = 24")
         Rows("interopt", "insert into SettingsIp values ('Network Control','off','0'), ('NCPort','na','10038')")
-        Using New Dialogs()
+        Using New Dialogs(LoginAs("owner"))
             main = New MainForm
             main.Show()
         End Using

@@ -21,8 +21,11 @@ Public Module TestSupport
     End Function
 
     ''' <summary>Deletes every database file and backup beside the program and makes the three
-    ''' databases anew from Data/*.sql; no station is left marked in, out or connected.</summary>
+    ''' databases anew from Data/*.sql; no station is left marked in, out or connected, and no
+    ''' first-start setup is pending.</summary>
     Public Sub FreshDatabases()
+        setuprateflag = 0
+        setupnetworkflag = 0
         Array.Clear(inflag, 0, inflag.Length)
         Array.Clear(outflag, 0, outflag.Length)
         Array.Clear(connectionflag, 0, connectionflag.Length)
@@ -53,6 +56,16 @@ Public Module TestSupport
                 Return table
             End Using
         End Using
+    End Function
+
+    ''' <summary>The answer to the start's login dialog: Owner with this password.</summary>
+    Public Function LoginAs(ByVal password As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim login As FormLogin = CType(f, FormLogin)
+                   login.cboname.Text = "Owner"
+                   login.txtpassword.Text = password
+                   login.btnok.PerformClick()
+               End Sub
     End Function
 
     ''' <summary>Keeps the message loop running until the condition holds; False after ms.</summary>
