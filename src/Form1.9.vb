@@ -396,6 +396,7 @@ Partial Public Class Form1
         lblamount25.Text = "P " & dblAmount25.ToString("n")
         dblAmountall = dblAmount20 + dblAmount25
         lblamountall.Text = "P " & dblAmountallafterpromo.ToString("n")
+        showamounts()
         Timerpausedcountall.Start()
     End Sub
     Public Sub sendsettings()

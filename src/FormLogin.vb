@@ -21,24 +21,15 @@ Public Class FormLogin
     End Sub
 
     Private Sub btnok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnok.Click
-        Dim da As New OleDbDataAdapter
-        Dim ds As New DataSet
-        Dim cmd As New OleDbCommand("Select * from Emppassname where (EmpName = ?) AND (EmployeePassword = ?)", New OleDbConnection(myconnectionstringtime))
-        cmd.Parameters.AddWithValue("@EmpName", cboname.Text)
-        cmd.Parameters.AddWithValue("@EmployeePassword", txtpassword.Text)
-        da.SelectCommand = cmd
-        da.Fill(ds, "Emppassname")
-        cmd.Dispose()
-        da.Dispose()
-        If ds.Tables("Emppassname").Rows.Count = 0 Then
+        Dim storedname As String = checkpassword(cboname.Text, txtpassword.Text)
+        If storedname = "" Then
             MsgBox("Invalid name or password.", MsgBoxStyle.Information, Me.Text)
             txtpassword.Text = ""
             txtpassword.Focus()
             Exit Sub
         End If
 
-        ' The name as stored, since the menus compare it with "Owner" and "Admin" exactly.
-        employee(ds.Tables("Emppassname").Rows(0)("EmpName"))
+        employee(storedname)
         loginok = True
         Me.Close()
     End Sub

@@ -1,4 +1,3 @@
-Imports System.Data.OleDb
 ''' <summary>
 ''' Asks the logged-in account's password again before a guarded job. On success the access is
 ''' logged in EmpLogin under timeloginpass (formSettingsIP closes that row when it saves), then the
@@ -6,24 +5,12 @@ Imports System.Data.OleDb
 ''' "freesession" sets setpassflag for Form1. A wrong password opens nothing.
 ''' </summary>
 Public Class FormPass
-    Dim myconnectionstringtime As String = "Provider=Microsoft.Jet.oLEDB.4.0;Data Source=" & AppDomain.CurrentDomain.BaseDirectory & "interopt.dll;Jet OLEDB:Database Password=" & dbp
-
     Private Sub FormPass_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lblname.Text = employname
     End Sub
 
     Private Sub btnok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnok.Click
-        Dim myconn As New OleDbConnection(myconnectionstringtime)
-        Dim da As New OleDbDataAdapter
-        Dim ds As New DataSet
-        Dim cmd As New OleDbCommand("Select * from Emppassname where (EmpName = ?) AND (EmployeePassword = ?)", myconn)
-        cmd.Parameters.AddWithValue("?", employname)
-        cmd.Parameters.AddWithValue("?", txtpassword.Text)
-        da.SelectCommand = cmd
-        da.Fill(ds, "Emppassname")
-        cmd.Dispose()
-        da.Dispose()
-        If ds.Tables("Emppassname").Rows.Count = 0 Then
+        If checkpassword(employname, txtpassword.Text) = "" Then
             MsgBox("Invalid password.", MsgBoxStyle.Information, Me.Text)
             txtpassword.Text = ""
             txtpassword.Focus()
@@ -32,16 +19,7 @@ Public Class FormPass
 
         timeloginpass = Now
         strtimeloginpass = timeloginpass.ToShortTimeString
-        intEmpLogEntryNumber = intEmpLogEntryNumber + 1
-        myconn.Open()
-        Dim cmdlog As New OleDbCommand("INSERT INTO Emplogin (EmpName,DateIn,TimeIn,EntryNumber) VALUES (?,?,?,?)", myconn)
-        cmdlog.Parameters.AddWithValue("?", employname & " - " & Me.Tag)
-        cmdlog.Parameters.AddWithValue("?", CStr(timeloginpass))
-        cmdlog.Parameters.AddWithValue("?", strtimeloginpass)
-        cmdlog.Parameters.AddWithValue("?", intEmpLogEntryNumber)
-        cmdlog.ExecuteNonQuery()
-        cmdlog.Dispose()
-        myconn.Close()
+        addemplogin(employname & " - " & Me.Tag, timeloginpass)
 
         ' Hiding ends this dialog; the form asked for opens in its place.
         Me.Hide()

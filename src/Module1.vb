@@ -205,6 +205,41 @@ Module Module1
     End Sub
 
     ''' <summary>
+    ''' The name as stored in Emppassname for this name and password (the menus compare it with
+    ''' "Owner" and "Admin" exactly), or "" when no row matches.
+    ''' </summary>
+    Public Function checkpassword(ByVal empname As String, ByVal password As String) As String
+        Dim da As New OleDb.OleDbDataAdapter
+        Dim ds As New DataSet
+        da.SelectCommand = New OleDb.OleDbCommand("Select * from Emppassname where (EmpName = ?) AND (EmployeePassword = ?)", New OleDb.OleDbConnection("Provider=Microsoft.Jet.oLEDB.4.0;Data Source=" & AppDomain.CurrentDomain.BaseDirectory & "interopt.dll;Jet OLEDB:Database Password=" & dbp))
+        da.SelectCommand.Parameters.AddWithValue("?", empname)
+        da.SelectCommand.Parameters.AddWithValue("?", password)
+        da.Fill(ds, "Emppassname")
+        da.SelectCommand.Dispose()
+        da.Dispose()
+        If ds.Tables("Emppassname").Rows.Count = 0 Then Return ""
+        Return ds.Tables("Emppassname").Rows(0)("EmpName")
+    End Function
+
+    ''' <summary>
+    ''' Writes an EmpLogin row opened at logintime, with the next entry number; it is closed later
+    ''' by matching DateIn and TimeIn.
+    ''' </summary>
+    Public Sub addemplogin(ByVal entry As String, ByVal logintime As Date)
+        intEmpLogEntryNumber = intEmpLogEntryNumber + 1
+        Dim myconn As New OleDb.OleDbConnection("Provider=Microsoft.Jet.oLEDB.4.0;Data Source=" & AppDomain.CurrentDomain.BaseDirectory & "interopt.dll;Jet OLEDB:Database Password=" & dbp)
+        myconn.Open()
+        Dim cmdlog As New OleDb.OleDbCommand("INSERT INTO Emplogin (EmpName,DateIn,TimeIn,EntryNumber) VALUES (?,?,?,?)", myconn)
+        cmdlog.Parameters.AddWithValue("?", entry)
+        cmdlog.Parameters.AddWithValue("?", CStr(logintime))
+        cmdlog.Parameters.AddWithValue("?", logintime.ToShortTimeString)
+        cmdlog.Parameters.AddWithValue("?", intEmpLogEntryNumber)
+        cmdlog.ExecuteNonQuery()
+        cmdlog.Dispose()
+        myconn.Close()
+    End Sub
+
+    ''' <summary>
     ''' Compacts the three databases with compactdb3 and, only when that succeeded, puts the
     ''' compacted copies in place of the originals.
     ''' </summary>

@@ -187,6 +187,7 @@ Public Class DialogTests
             Assert.True(WaitFor(Function() one.btnOut.Enabled))
         End Using
         Dim tnum As String = one.lbltransaction.Text
+        Dim shown As Double = Val(Mid(one.lblamountbig.Text, 3))
         Using d As New Dialogs(New Action(Of Form)(Sub(f As Form)
                                    Dim t As FormTransferComputer = f
                                    t.cbxsource.SelectedItem = 1
@@ -201,6 +202,10 @@ Public Class DialogTests
         Assert.Equal(tnum, Station(2).lbltransaction.Text)
         Assert.Equal("in", inflag(2))
         Assert.Equal("", inflag(1))
+        ' Billed on the new station at what the old one showed.
+        Station(2).btnOut.PerformClick()
+        Assert.True(WaitFor(Function() Rows("interops", "select * from Sales").Rows.Count = 1))
+        Assert.Equal(shown, Rows("interops", "select NetPCrental from Sales").Rows(0)(0))
     End Sub
 
     <Fact>
