@@ -9,22 +9,8 @@ Imports System.IO
 Public Class FormRepairRestore
     Dim myconnectionstringtime As String = "Provider=Microsoft.Jet.oLEDB.4.0;Data Source=" & AppDomain.CurrentDomain.BaseDirectory & "interopt.dll;Jet OLEDB:Database Password=" & dbp
 
-    Private Function allowed() As Boolean
-        If employname <> "Owner" Then
-            If adminrestore = 0 Then
-                MsgBox("Please log in using 'Owner' account.", MsgBoxStyle.Information, Me.Text)
-                Return False
-            End If
-            If employname <> "Admin" Then
-                MsgBox("Please log in using 'Owner' or 'Admin' account.", MsgBoxStyle.Information, Me.Text)
-                Return False
-            End If
-        End If
-        Return True
-    End Function
-
     Private Sub btnrepair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnrepair.Click
-        If Not allowed() Then Exit Sub
+        If Not adminallowed(adminrestore, Me.Text) Then Exit Sub
         compactandreplace()
         If compacterrorflag = 0 Then
             MsgBox("Databases repaired.", MsgBoxStyle.Information, Me.Text)
@@ -36,7 +22,7 @@ Public Class FormRepairRestore
     ''' The backups interobt, interobs and interobc.dll go over interopt, interops and interocu.dll.
     ''' </summary>
     Private Sub btnrestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnrestore.Click
-        If Not allowed() Then Exit Sub
+        If Not adminallowed(adminrestore, Me.Text) Then Exit Sub
         Dim backups() As String = {"interobt.dll", "interobs.dll", "interobc.dll"}
         Dim databases() As String = {"interopt.dll", "interops.dll", "interocu.dll"}
         For i As Integer = 0 To 2

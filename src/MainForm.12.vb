@@ -636,28 +636,9 @@ Partial Public Class MainForm
   
 
 
-    ''' <summary>
-    ''' The gate of mnuRate and mnuEmployees for the privilege flag given: Owner always passes, Admin
-    ''' only when the flag is nonzero.
-    ''' </summary>
-    Private Function adminallowed(ByVal privilege As Integer) As Boolean
-        If employname <> "Owner" Then
-            If privilege = 0 Then
-                MsgBox("Please log in using 'Owner' account.", MsgBoxStyle.Information, Me.Text)
-                Return False
-            End If
-
-            If employname <> "Admin" Then
-                MsgBox("Please log in using 'Owner' or 'Admin' account.", MsgBoxStyle.Information, Me.Text)
-                Return False
-            End If
-        End If
-        Return True
-    End Function
-
     Private Sub mnuItems_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuItems.Click, mnuNetwork.Click
         ' FormPass opens FormAddItem for "items" and formSettingsIP for "network".
-        If Not adminallowed(If(sender Is mnuItems, adminitems, adminnetwork)) Then Exit Sub
+        If Not adminallowed(If(sender Is mnuItems, adminitems, adminnetwork), Me.Text) Then Exit Sub
 
         frmAdminpassword = New FormPass
         frmAdminpassword.Tag = If(sender Is mnuItems, "items", "network")
@@ -670,7 +651,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub mnuhidedrive_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuhidedrive.Click
-        If Not adminallowed(admindesktop) Then Exit Sub
+        If Not adminallowed(admindesktop, Me.Text) Then Exit Sub
 
         Dim frmDesktopLock As New FormDesktopLock
         frmDesktopLock.ShowDialog()

@@ -205,6 +205,24 @@ Module Module1
     End Sub
 
     ''' <summary>
+    ''' The gate of mnuRate and mnuEmployees for the privilege flag given: Owner always passes, Admin
+    ''' only when the flag is nonzero. A refusal is told under the caller's title.
+    ''' </summary>
+    Public Function adminallowed(ByVal privilege As Integer, ByVal title As String) As Boolean
+        If employname <> "Owner" Then
+            If privilege = 0 Then
+                MsgBox("Please log in using 'Owner' account.", MsgBoxStyle.Information, title)
+                Return False
+            End If
+            If employname <> "Admin" Then
+                MsgBox("Please log in using 'Owner' or 'Admin' account.", MsgBoxStyle.Information, title)
+                Return False
+            End If
+        End If
+        Return True
+    End Function
+
+    ''' <summary>
     ''' The name as stored in Emppassname for this name and password (the menus compare it with
     ''' "Owner" and "Admin" exactly), or "" when no row matches.
     ''' </summary>
