@@ -12,16 +12,15 @@ Public Class MenuTests
     Implements IDisposable
 
     Private Const Any As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
-    Private Shared ReadOnly Globals As Type = GetType(MainForm).Assembly.GetType("EvdaLin.Module1")
     Private ReadOnly main As MainForm
     Private ReadOnly clients As New List(Of TcpClient)
 
     Public Sub New()
         FreshDatabases()
         main = New MainForm
-        SetGlobal("employname", "Owner")
-        SetGlobal("nc", 2)
-        SetGlobal("connectionflag", New Integer(100) {})
+        employname = "Owner"
+        nc = 2
+        connectionflag = New Integer(100) {}
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -30,15 +29,6 @@ Public Class MenuTests
         Next
         main.Dispose()
     End Sub
-
-    ''' <summary>Module1 is Friend, so its globals are reached by reflection.</summary>
-    Private Shared Sub SetGlobal(ByVal name As String, ByVal value As Object)
-        Globals.GetField(name, Any).SetValue(Nothing, value)
-    End Sub
-
-    Private Shared Function GetGlobal(ByVal name As String) As Object
-        Return Globals.GetField(name, Any).GetValue(Nothing)
-    End Function
 
     ''' <summary>A field or a WithEvents control (a property) of a form.</summary>
     Private Shared Function Member(ByVal o As Object, ByVal name As String) As Object
@@ -72,7 +62,7 @@ Public Class MenuTests
         f.sendeeIp = "127.0.0.1" & n
         GetType(Form1).GetField("Stream", Any).SetValue(f, accepted.GetStream())
         CType(Member(main, "frm"), Form1())(n) = f
-        CType(GetGlobal("connectionflag"), Integer())(n) = If(connected, 1, 0)
+        connectionflag(n) = If(connected, 1, 0)
         client.ReceiveTimeout = 3000
         Return New BinaryReader(client.GetStream())
     End Function
@@ -84,15 +74,15 @@ Public Class MenuTests
                                               tags.Add(CStr(f.Tag))
                                               f.DialogResult = DialogResult.Cancel
                                           End Sub)
-        SetGlobal("adminitems", 1)
-        SetGlobal("adminnetwork", 0)
+        adminitems = 1
+        adminnetwork = 0
         Using d As New Dialogs(record, DialogResult.OK, DialogResult.OK, record)
-            SetGlobal("employname", "Admin")
+            employname = "Admin"
             Click("mnuItems")
             Click("mnuNetwork")
-            SetGlobal("employname", "Ana")
+            employname = "Ana"
             Click("mnuItems")
-            SetGlobal("employname", "Owner")
+            employname = "Owner"
             Click("mnuNetwork")
             Assert.Equal({"form:FormPass", "Please log in using 'Owner' account.", "Please log in using 'Owner' or 'Admin' account.", "form:FormPass"}, d.Seen)
         End Using
@@ -108,7 +98,7 @@ Public Class MenuTests
             Click("mnucloseclientprograms")
             Assert.Equal({"form:Formcloseprog"}, d.Seen)
         End Using
-        Assert.Equal("notepad", GetGlobal("prog1l"))
+        Assert.Equal("notepad", prog1l)
         Assert.Equal("NotePad", Rows("interopt", "select Prog1 from SettingsRate").Rows(0)(0))
     End Sub
 
@@ -123,8 +113,8 @@ Public Class MenuTests
                                                        Later(f, "btnSave")
                                                    End Sub))
             Click("mnuhidedrive")
-            SetGlobal("employname", "Admin")
-            SetGlobal("admindesktop", 0)
+            employname = "Admin"
+            admindesktop = 0
             Click("mnuhidedrive")
             Assert.Equal({"form:FormDesktopLock", "The new settings will be in effect after a reboot.", "Please log in using 'Owner' account."}, d.Seen)
         End Using
@@ -163,7 +153,7 @@ Public Class MenuTests
 
     <Fact>
     Public Sub CompactWaitsForOpenSessionsAndKeepsTheData()
-        SetGlobal("compacterrorflag", 0)
+        compacterrorflag = 0
         Rows("interopt", "insert into Timer (ComputerName, Tnum, TextTNUM) values ('Computer 1', '1', '1')")
         Rows("interopt", "insert into Items (ItemName, ItemPrice) values ('Soda', 25)")
         Using d As New Dialogs()
@@ -177,7 +167,7 @@ Public Class MenuTests
 
     <Fact>
     Public Sub SendSettingsGoesOnlyToConnectedStations()
-        SetGlobal("ratelow", 20.0)
+        ratelow = 20.0
         Dim one As BinaryReader = Station(1, 13601, True)
         Dim two As BinaryReader = Station(2, 13602, False)
         Click("mnusendsettings")
@@ -218,7 +208,7 @@ Public Class MenuTests
             got.Add(one.ReadString())
         Next
         Assert.Equal({"serverempnameOwner", "serveremppassowner", "serverempnameAdmin", "serveremppassadmin", "serverdeleteempnameAna"}, got)
-        Assert.Equal(0, GetGlobal("senddeletenameflag"))
+        Assert.Equal(0, senddeletenameflag)
     End Sub
 
     <Fact>
@@ -255,8 +245,8 @@ Public Class MenuTests
 
     <Fact>
     Public Sub NoteIsStoredAsAnActivityRowAndCancelStoresNothing()
-        SetGlobal("employname", "Admin")
-        SetGlobal("intEmpLogEntryNumber", 7)
+        employname = "Admin"
+        intEmpLogEntryNumber = 7
         Using d As New Dialogs(New Action(Of Form)(Sub(f)
                                                        f.Controls.OfType(Of TextBox).First.Text = "till short by 5"
                                                        f.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()

@@ -13,7 +13,6 @@ Public Class NetworkTests
     Implements IDisposable
 
     Private Const Any As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
-    Private Shared ReadOnly Globals As Type = GetType(MainForm).Assembly.GetType("EvdaLin.Module1")
     Private ReadOnly main As New MainWithoutLoad
     Private ReadOnly stations As New List(Of Form1)
     Private ReadOnly clients As New List(Of Client)
@@ -68,27 +67,27 @@ Public Class NetworkTests
 
     Public Sub New()
         FreshDatabases()
-        SetGlobal("networkcontrol", "on")
-        SetGlobal("serverIp", "127.0.0.1")
-        SetGlobal("broadcastPort", 14100)
-        SetGlobal("clientaccesspassword", "pw")
-        SetGlobal("ratelow", 20.0)
-        SetGlobal("ratehigh", 25.0)
-        SetGlobal("ratesingle", 0.0)
-        SetGlobal("minrentalrate", 0.0)
-        SetGlobal("mGracePeriod", 0.0)
-        SetGlobal("pausestrict", 0)
-        SetGlobal("intsalesaccounting", 24)
-        SetGlobal("inttnummax", 0L)
-        SetGlobal("employname", "Owner")
-        SetGlobal("nc", 3)
-        SetGlobal("connectionflag", New Integer(100) {})
-        SetGlobal("inflag", New String(101) {})
-        SetGlobal("outflag", New String(101) {})
-        SetGlobal("oktotransfersourceflag", 0)
+        networkcontrol = "on"
+        serverIp = "127.0.0.1"
+        broadcastPort = 14100
+        clientaccesspassword = "pw"
+        ratelow = 20.0
+        ratehigh = 25.0
+        ratesingle = 0.0
+        minrentalrate = 0.0
+        mGracePeriod = 0.0
+        pausestrict = 0
+        intsalesaccounting = 24
+        inttnummax = 0L
+        employname = "Owner"
+        nc = 3
+        connectionflag = New Integer(100) {}
+        inflag = New String(101) {}
+        outflag = New String(101) {}
+        oktotransfersourceflag = 0
         Dim ips(100) As String
         ips(1) = "127.0.0.11" : ips(2) = "127.0.0.12" : ips(3) = "127.0.0.13"
-        SetGlobal("clientip", ips)
+        clientip = ips
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -96,21 +95,12 @@ Public Class NetworkTests
             c.Close()
         Next
         ' The listeners mark their stations not connected now, not in the next test's globals.
-        WaitFor(Function() Connection(1) = 0 And Connection(2) = 0, 2000)
+        WaitFor(Function() connectionflag(1) = 0 And connectionflag(2) = 0, 2000)
         For Each f As Form1 In stations
             f.Dispose()
         Next
         main.Dispose()
     End Sub
-
-    ''' <summary>Module1 is Friend, so its globals are reached by reflection.</summary>
-    Private Shared Sub SetGlobal(ByVal name As String, ByVal value As Object)
-        Globals.GetField(name, Any).SetValue(Nothing, value)
-    End Sub
-
-    Private Shared Function Connection(ByVal n As Integer) As Integer
-        Return CType(Globals.GetField("connectionflag", Any).GetValue(Nothing), Integer())(n)
-    End Function
 
     ''' <summary>A field or a WithEvents control (a property) of a form.</summary>
     Private Shared Function Member(ByVal o As Object, ByVal name As String) As Object
@@ -170,7 +160,7 @@ Public Class NetworkTests
         c.Send("onconnecttotaltime0")
         Assert.True(WaitFor(Function() c.Has("requesttnumserver")))
         c.Send("tnumserverfromclient0")
-        Assert.True(WaitFor(Function() Connection(n) = 1))
+        Assert.True(WaitFor(Function() connectionflag(n) = 1))
         Return c
     End Function
 
@@ -207,7 +197,7 @@ Public Class NetworkTests
         Dim f As Form1 = Station(1, 14011)
         Dim c As Client = Connect(14011)
         c.Send("clientstatus", "clientlow0", "clienthigh0", "clientsingle0", "clientminrent0", "clientgrace0", "checkrate")
-        Assert.True(WaitFor(Function() Connection(1) = 1))
+        Assert.True(WaitFor(Function() connectionflag(1) = 1))
         Assert.False(c.Has("requesttotaltime"))
         f.sendsettings()
         Assert.True(WaitFor(Function() c.Has("serverclientaccesspw")))
@@ -276,9 +266,9 @@ Public Class NetworkTests
         Assert.True(WaitFor(Function() c1.Has("pauselenient1")))
         Ctl(f1, "btnOut").Enabled = True
         Dim pick As New Action(Of Form)(Sub(form)
-                                            SetGlobal("sourcecomp", 1)
-                                            SetGlobal("destinationcomp", 2)
-                                            SetGlobal("transferokflag", 1)
+                                            sourcecomp = 1
+                                            destinationcomp = 2
+                                            transferokflag = 1
                                             form.DialogResult = DialogResult.OK
                                         End Sub)
         Using d As New Dialogs(pick)
@@ -305,6 +295,6 @@ Public Class NetworkTests
         Assert.True(WaitFor(Function() Not Ctl(main, "lblNet1").Visible))
         c.Close()
         Assert.True(WaitFor(Function() Ctl(main, "lblNet1").Visible))
-        Assert.Equal(0, Connection(1))
+        Assert.Equal(0, connectionflag(1))
     End Sub
 End Class

@@ -9,13 +9,7 @@ Imports System.Net.Sockets
 Public Class StationTests
     Implements IDisposable
 
-    Private Shared ReadOnly Globals As Type = GetType(Form1).Assembly.GetType("EvdaLin.Module1")
     Private main As MainForm
-
-    ''' <summary>Module1 is a Friend module; its globals are set as the login and load would.</summary>
-    Private Shared Sub SetGlobal(ByVal name As String, ByVal value As Object)
-        Globals.GetField(name).SetValue(Nothing, value)
-    End Sub
 
     ''' <summary>
     ''' Seeds the rates and network settings, starts MainForm (its login dialog, still a stand-in,
@@ -30,8 +24,8 @@ Public Class StationTests
         Else
             Rows("interopt", "insert into SettingsIp values ('Network Control','on','0'), ('NCPort','na','10015'), ('Computer 1','127.0.0.1',?), ('Server Computer','127.0.0.1',NULL), ('Gateway','127.0.0.1',NULL), ('Broadcast Computer',NULL,'11400'), ('ClientAccessPassword','pw',NULL), ('RebootClient','na','0')", port)
         End If
-        SetGlobal("employname", "Owner")
-        CType(Globals.GetField("connectionflag").GetValue(Nothing), Integer())(1) = 0
+        employname = "Owner"
+        connectionflag(1) = 0
         Using New Dialogs(LoginAs("owner"))
             main = New MainForm
             main.Show()
@@ -311,7 +305,7 @@ Public Class StationTests
     End Class
 
     Private Shared Function Connected() As Boolean
-        Return CType(Globals.GetField("connectionflag").GetValue(Nothing), Integer())(1) = 1
+        Return connectionflag(1) = 1
     End Function
 
     <Fact>
