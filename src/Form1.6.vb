@@ -692,7 +692,9 @@ flag100:
                                         btnIn.BackColor = SystemColors.Control 'announce vs logged out timer
                                         lblnotifyall.BackColor = SystemColors.Control
 
-                                        Me.Hide()
+                                        ' Hidden on the form's thread: from this one it waits on the
+                                        ' window system for good under Mono.
+                                        Me.Invoke(New MethodInvoker(AddressOf Hide))
 
                                         tnumserver = 0
 

@@ -2063,6 +2063,11 @@ Partial Public Class MainForm
             If result2 = MsgBoxResult.Yes Then
                 Dim frmrepairrestorebytes2 As New FormRepairRestore() 'New class
                 frmrepairrestorebytes2.ShowDialog()
+                ' Loading stopped part way, the window may be disabled: the databases are read
+                ' anew on the next start.
+                MsgBox("Please restart this program.", MsgBoxStyle.Information, Me.Text)
+                Me.Close()
+                End
             Else
                 MsgBox("Please reinstall program if error persists.", _
                        MsgBoxStyle.Exclamation, "ZenraVex")

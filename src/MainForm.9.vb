@@ -274,7 +274,10 @@ Partial Public Class MainForm
         If station = 101 And inflag(101) <> "in" Then Exit Sub
         frm(station).Location = New Point(0, 0)
         frm(station).Show()
-        frm(station).BringToFront()
+        ' Sent back first: under Mono a window already first among the MDI children is not raised
+        ' again, and one just shown again may still lie behind the others.
+        frm(station).SendToBack()
+        frm(station).Activate()
     End Sub
 
 End Class

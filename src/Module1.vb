@@ -329,9 +329,10 @@ Module Module1
 
         Try
             Dim frmMain As New MainForm
-            frmMain.Show()
             Sleep(100)
-            ' Application.Run returns when MainForm closes, which ends the program.
+            ' Application.Run shows MainForm and returns when it closes, which ends the program.
+            ' MainForm is not shown before it: under Mono a form that Load disables before Run
+            ' gives it its context takes no mouse click again once enabled.
             Application.Run(frmMain)
         Catch ex As Exception
             MsgBox(ex.ToString)

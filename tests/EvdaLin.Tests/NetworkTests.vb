@@ -154,13 +154,19 @@ Public Class NetworkTests
     ''' Form1.6.vb from checkrate to tnumserverfromclient, which marks the station connected.</summary>
     Private Function Connected(ByVal n As Integer, ByVal port As Integer) As Client
         Station(n, port)
+        Dim c As Client = Greeted(port)
+        Assert.True(WaitFor(Function() connectionflag(n) = 1))
+        Return c
+    End Function
+
+    ''' <summary>A client with no session of its own connected to the station at port.</summary>
+    Private Function Greeted(ByVal port As Integer) As Client
         Dim c As Client = Connect(port)
         c.Send("clientstatusrunningdual", "clientlow20", "clienthigh25", "clientsingle0", "clientminrent0", "clientgrace0", "checkrate")
         Assert.True(WaitFor(Function() c.Has("requesttotaltime")))
         c.Send("onconnecttotaltime0")
         Assert.True(WaitFor(Function() c.Has("requesttnumserver")))
         c.Send("tnumserverfromclient0")
-        Assert.True(WaitFor(Function() connectionflag(n) = 1))
         Return c
     End Function
 
@@ -244,6 +250,29 @@ Public Class NetworkTests
         Assert.Equal("PCRental", CStr(Rows("interops", "select TransactionType from Sales where TextTNUM = '1'").Rows(0)(0)))
         Assert.Equal(0, Rows("interopt", "select * from Timer").Rows.Count)
         Assert.Equal("In", Ctl(f, "btnIn").Text)
+    End Sub
+
+    <Fact>
+    Public Sub ClientBackWithinFiveMinutesEndsTheSessionAsAGracePeriodAndTheProgramGoesOn()
+        main.Show()
+        Dim c As Client = Connected(2, 14081)
+        Dim f As Form1 = stations(0)
+        f.Show()
+        StartSession(f, c)
+        c.Close()
+        Assert.True(WaitFor(Function() connectionflag(2) = 0))
+        ' It comes back with no session of its own, within 5 minutes of the start.
+        Dim back As Client = Greeted(14081)
+        Assert.True(WaitFor(Function() back.Has("tnumserver0")))
+        Assert.True(WaitFor(Function() Not f.Visible And Ctl(f, "btnIn").Text = "In"))
+        Assert.Equal("GracePeriod", CStr(Rows("interops", "select TransactionType from Sales where TextTNUM = '1'").Rows(0)(0)))
+        Assert.Equal(0, Rows("interopt", "select * from Timer").Rows.Count)
+        ' The window thread still answers: a new session starts on the station.
+        Dim again As Client = Greeted(14081)
+        Assert.True(WaitFor(Function() connectionflag(2) = 1))
+        CType(Ctl(f, "Rbn20"), RadioButton).Checked = True
+        Press(f, "btnIn")
+        Assert.True(WaitFor(Function() again.Has("inratelow2")))
     End Sub
 
     <Fact>
