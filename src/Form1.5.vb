@@ -278,6 +278,7 @@ Partial Public Class Form1
                 ' re-enabled, so the rate can be switched only while paused.
                 Timerpausedcountall.Start()
                 Timer1.Stop()
+                mnuchangerate.Enabled = False
                 Rbn25.Enabled = True
                 lbl25.Enabled = True
                 btnIn.Text = "Resume"
@@ -558,6 +559,7 @@ Partial Public Class Form1
                 End If
                 Timerpausedcountall.Start()
                 Timer2.Stop()
+                mnuchangerate.Enabled = False
                 Rbn20.Enabled = True
                 lbl20.Enabled = True
                 btnIn.Text = "Resume"

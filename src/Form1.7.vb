@@ -185,84 +185,7 @@ Partial Public Class Form1
         Datasetcust.Clear()
         Adaptercust.Fill(Datasetcust, "Passname")
         If BindingContext(Datasetcust, "Passname").Count <> 0 Then
-            btnsubmit.Tag = "tagged"
-            Label13.Enabled = True
-            Label14.Enabled = True
-            Label12.Enabled = True
-            Label45.Enabled = True
-
-            comboboxtemp2 = ComboBox1.Text
-            passwordtemp2 = txtpassword.Text
-
-            Dim connectioncust2 As New System.Data.OleDb.OleDbConnection(myconnectionstringcust)
-            Dim Adaptercust2 As New OleDb.OleDbDataAdapter
-            Dim commandcust2 As OleDbCommand
-            Dim Datasetcust2 As New DataSet
-            connectioncust2.Open()
-            commandcust2 = New OleDbCommand("Select * from Customer where (CustomerName = ?) order by DateOut desc", connectioncust2)
-            commandcust2.Parameters.AddWithValue("?", ComboBox1.Text)
-            Adaptercust2.SelectCommand = commandcust2
-            Datasetcust2.Clear()
-
-            Adaptercust2.Fill(Datasetcust2, "Customer")
-
-            DataGrid1.Show()
-            DataGrid1.DataSource = Datasetcust2
-            DataGrid1.DataMember = "Customer"
-
-
-
-            DataGrid1.Tag = "tagged"
-
-            Dim commandcust2_1 As New OleDbCommand("Select SUM(HoursAccumLowSingleRate) as TotalHoursLow ,SUM(HoursAccumHighRate)as TotalHoursHigh,SUM(HoursAccumAllRate) as TotalHoursAll from Customer where (CustomerName = ? and DeleteMark Is Null) ", connectioncust2)
-            commandcust2_1.Parameters.AddWithValue("?", ComboBox1.Text)
-            Adaptercust2.SelectCommand = commandcust2_1
-            Dim Datasetcust2_1 As New DataSet
-            Datasetcust2_1.Clear()
-
-            Adaptercust2.Fill(Datasetcust2_1, "Customer")
-            Label7.DataBindings.Clear()
-            Label8.DataBindings.Clear()
-            Label7.DataBindings.Add(New Binding("Text", Datasetcust2_1, "Customer.TotalHoursLow"))
-
-            Label8.DataBindings.Add(New Binding("Text", Datasetcust2_1, "Customer.TotalHoursHigh"))
-
-
-            Dim commandcust2amnt As New OleDbCommand("Select SUM(NetPCrental) as TotalAmountAfterPromo,SUM(GrossPCrental) as TotalAmountBeforePromo from Customer where (CustomerName=? and DeleteMark Is Null) ", connectioncust2)
-            commandcust2amnt.Parameters.AddWithValue("?", ComboBox1.Text)
-            Adaptercust2.SelectCommand = commandcust2amnt
-            Dim Datasetcust2amnt As New DataSet
-            Datasetcust2amnt.Clear()
-            Adaptercust2.Fill(Datasetcust2amnt, "Customer")
-            Label43.DataBindings.Clear()
-            Label44.DataBindings.Clear()
-            Label43.DataBindings.Add(New Binding("Text", Datasetcust2amnt, "Customer.TotalAmountAfterPromo"))
-            Label44.DataBindings.Add(New Binding("Text", Datasetcust2amnt, "Customer.TotalAmountBeforePromo"))
-            dblaccumulateddiscount = Val(Label44.Text) - Val(Label43.Text)
-            If dblaccumulateddiscount < 0.02 Then
-                dblaccumulateddiscount = 0
-            End If
-            Datasetcust2amnt.Dispose()
-            taccumprevious20 = Val(Label7.Text)
-            taccumprevious25 = Val(Label8.Text)
-            taccumpreviousall = taccumprevious20 + taccumprevious25
-            If taccumpreviousall > promoindex + 1 Or intPreviousPromoIndex - taccumpreviousall > 0 And intPreviousPromoIndex - taccumpreviousall < 1 And intPreviousPromoIndex <> promoindex Then
-                taccumprevious20 = promoindex
-                taccumprevious25 = 0
-                taccumpreviousall = taccumprevious20 + taccumprevious25
-            End If
-
-            lblPastHoursAccumulatedAmount.Text = secondstotime(taccumpreviousall * 3600)
-
-
-            Timerpromo.Start()
-
-            commandcust2_1.Dispose()
-            Datasetcust2_1.Dispose()
-            commandcust2.Dispose()
-            Adaptercust2.Dispose()
-            Datasetcust2.Dispose()
-            connectioncust2.Close()
+            loadcustomer()
 
             commandcust.Dispose()
             Adaptercust.Dispose()
@@ -291,6 +214,92 @@ Partial Public Class Form1
         Adaptercust.Dispose()
         Datasetcust.Dispose()
         connectioncust.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Marks the session as the customer's in ComboBox1 and loads the customer's past sessions,
+    ''' totals and promo hours; Timerpromo bills from them. btnsubmit_Click runs it once the
+    ''' password is right, Form1_Load for a restored customer's session.
+    ''' </summary>
+    Private Sub loadcustomer()
+        btnsubmit.Tag = "tagged"
+        Label13.Enabled = True
+        Label14.Enabled = True
+        Label12.Enabled = True
+        Label45.Enabled = True
+
+        comboboxtemp2 = ComboBox1.Text
+        passwordtemp2 = txtpassword.Text
+
+        Dim connectioncust2 As New System.Data.OleDb.OleDbConnection(myconnectionstringcust)
+        Dim Adaptercust2 As New OleDb.OleDbDataAdapter
+        Dim commandcust2 As OleDbCommand
+        Dim Datasetcust2 As New DataSet
+        connectioncust2.Open()
+        commandcust2 = New OleDbCommand("Select * from Customer where (CustomerName = ?) order by DateOut desc", connectioncust2)
+        commandcust2.Parameters.AddWithValue("?", ComboBox1.Text)
+        Adaptercust2.SelectCommand = commandcust2
+        Datasetcust2.Clear()
+
+        Adaptercust2.Fill(Datasetcust2, "Customer")
+
+        DataGrid1.Show()
+        DataGrid1.DataSource = Datasetcust2
+        DataGrid1.DataMember = "Customer"
+
+
+
+        DataGrid1.Tag = "tagged"
+
+        Dim commandcust2_1 As New OleDbCommand("Select SUM(HoursAccumLowSingleRate) as TotalHoursLow ,SUM(HoursAccumHighRate)as TotalHoursHigh,SUM(HoursAccumAllRate) as TotalHoursAll from Customer where (CustomerName = ? and DeleteMark Is Null) ", connectioncust2)
+        commandcust2_1.Parameters.AddWithValue("?", ComboBox1.Text)
+        Adaptercust2.SelectCommand = commandcust2_1
+        Dim Datasetcust2_1 As New DataSet
+        Datasetcust2_1.Clear()
+
+        Adaptercust2.Fill(Datasetcust2_1, "Customer")
+        Label7.DataBindings.Clear()
+        Label8.DataBindings.Clear()
+        Label7.DataBindings.Add(New Binding("Text", Datasetcust2_1, "Customer.TotalHoursLow"))
+
+        Label8.DataBindings.Add(New Binding("Text", Datasetcust2_1, "Customer.TotalHoursHigh"))
+
+
+        Dim commandcust2amnt As New OleDbCommand("Select SUM(NetPCrental) as TotalAmountAfterPromo,SUM(GrossPCrental) as TotalAmountBeforePromo from Customer where (CustomerName=? and DeleteMark Is Null) ", connectioncust2)
+        commandcust2amnt.Parameters.AddWithValue("?", ComboBox1.Text)
+        Adaptercust2.SelectCommand = commandcust2amnt
+        Dim Datasetcust2amnt As New DataSet
+        Datasetcust2amnt.Clear()
+        Adaptercust2.Fill(Datasetcust2amnt, "Customer")
+        Label43.DataBindings.Clear()
+        Label44.DataBindings.Clear()
+        Label43.DataBindings.Add(New Binding("Text", Datasetcust2amnt, "Customer.TotalAmountAfterPromo"))
+        Label44.DataBindings.Add(New Binding("Text", Datasetcust2amnt, "Customer.TotalAmountBeforePromo"))
+        dblaccumulateddiscount = Val(Label44.Text) - Val(Label43.Text)
+        If dblaccumulateddiscount < 0.02 Then
+            dblaccumulateddiscount = 0
+        End If
+        Datasetcust2amnt.Dispose()
+        taccumprevious20 = Val(Label7.Text)
+        taccumprevious25 = Val(Label8.Text)
+        taccumpreviousall = taccumprevious20 + taccumprevious25
+        If taccumpreviousall > promoindex + 1 Or intPreviousPromoIndex - taccumpreviousall > 0 And intPreviousPromoIndex - taccumpreviousall < 1 And intPreviousPromoIndex <> promoindex Then
+            taccumprevious20 = promoindex
+            taccumprevious25 = 0
+            taccumpreviousall = taccumprevious20 + taccumprevious25
+        End If
+
+        lblPastHoursAccumulatedAmount.Text = secondstotime(taccumpreviousall * 3600)
+
+
+        Timerpromo.Start()
+
+        commandcust2_1.Dispose()
+        Datasetcust2_1.Dispose()
+        commandcust2.Dispose()
+        Adaptercust2.Dispose()
+        Datasetcust2.Dispose()
+        connectioncust2.Close()
     End Sub
 
     Private Sub txtnotifyminutes20_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtnotifyminutes20.TextChanged

@@ -206,8 +206,8 @@ Partial Public Class Form1
     ''' MainForm names the form "Computer n" before showing it. A session rebuilt from a saved
     ''' Timer row (MainForm binds lbltransaction to its Tnum) is reloaded as transferreload does; if
     ''' it was running, the time since DatePaused less the power-cut credit in brownouttime is added
-    ''' to its rate and the count goes on. Its amount is shown at once, so an Out before the next
-    ''' tick bills it.
+    ''' to its rate and the count goes on. A customer's session goes on as that customer's. Its
+    ''' amount is shown at once, so an Out before the next tick bills it.
     ''' </summary>
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lblcompname.Text = Me.Text
@@ -241,6 +241,23 @@ Partial Public Class Form1
             btnIn.BackColor = Color.CornflowerBlue
             Lblwarning.BackColor = btnIn.BackColor
             Lblwarning.Text = "Open Time"
+        End If
+        If brownouttime <> 0 Then
+            ' The credit moves into DatePaused, so it counts once: a later restore counts from
+            ' there, and a later update writes DatePaused with counts that already hold it.
+            Dim con As New OleDbConnection(myconnectionstringtime)
+            con.Open()
+            Dim cmd As New OleDbCommand("Update Timer Set DatePaused = ?, BrownoutTime = 0 where TextTNUM = ?", con)
+            cmd.Parameters.AddWithValue("@DatePaused", CStr(CDate(lblpauserestores.Text).AddSeconds(brownouttime)))
+            cmd.Parameters.AddWithValue("@TextTNUM", CStr(tnumserver))
+            cmd.ExecuteNonQuery()
+            cmd.Dispose()
+            con.Close()
+            brownouttime = 0
+        End If
+        If ComboBox1.Text <> "" And ComboBox1.Text <> "unregistered" Then
+            comboboxtemp = ComboBox1.Text
+            loadcustomer()
         End If
         showamounts()
     End Sub

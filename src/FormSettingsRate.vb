@@ -26,7 +26,8 @@ Public Class FormSettingsRate
         txtgrace.Text = Val(row("GracePeriod").ToString)
         promoonrecord = Val(row("PromoName").ToString)
         previouspromo = Val(row("PreviousPromoIndex").ToString)
-        txtpromo.Text = promoonrecord
+        ' The billing (Timerpromo) takes 1000000 as no promo; the form shows it as 0.
+        txtpromo.Text = If(promoonrecord = 1000000, 0, promoonrecord)
         txtsalesaccounting.Text = Val(row("SalesAccounting").ToString)
         chknointernet.Checked = (Val(row("NoInternetAccess").ToString) = 1)
     End Sub
@@ -40,8 +41,9 @@ Public Class FormSettingsRate
                 Exit Sub
             End If
         Next
+        Dim promo As Double = If(CDbl(txtpromo.Text) = 0, 1000000, CDbl(txtpromo.Text))
         ' A changed promo keeps the one it replaces as the previous promo.
-        If CDbl(txtpromo.Text) <> promoonrecord Then previouspromo = promoonrecord
+        If promo <> promoonrecord Then previouspromo = promoonrecord
 
         Dim myconn As New OleDbConnection(myconnectionstringtime)
         myconn.Open()
@@ -51,7 +53,7 @@ Public Class FormSettingsRate
         cmd.Parameters.AddWithValue("@SingleRate", CDbl(txtsingle.Text))
         cmd.Parameters.AddWithValue("@MinimumRental", CDbl(txtminrental.Text))
         cmd.Parameters.AddWithValue("@GracePeriod", CDbl(txtgrace.Text))
-        cmd.Parameters.AddWithValue("@PromoName", CStr(CDbl(txtpromo.Text)))
+        cmd.Parameters.AddWithValue("@PromoName", CStr(promo))
         cmd.Parameters.AddWithValue("@PreviousPromoIndex", previouspromo)
         cmd.Parameters.AddWithValue("@NoInternetAccess", If(chknointernet.Checked, 1, 0))
         cmd.Parameters.AddWithValue("@SalesAccounting", CDbl(txtsalesaccounting.Text))

@@ -688,6 +688,14 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub mnusendsettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnusendsettings.Click
+        ' The Owner's password as it stands now; the start reads only the Admin's.
+        Dim da As New OleDbDataAdapter
+        Dim ds As New DataSet
+        da.SelectCommand = New OleDbCommand("Select EmployeePassword from Emppassname where EmpName = ?", New OleDbConnection(myconnectionstringtime))
+        da.SelectCommand.Parameters.AddWithValue("?", "Owner")
+        da.Fill(ds, "Emppassname")
+        da.Dispose()
+        ownerpassword = ds.Tables("Emppassname").Rows(0)("EmployeePassword").ToString
         For idx As Integer = 1 To nc
             If connectionflag(idx) = 1 Then frm(idx).sendsettings()
         Next

@@ -108,7 +108,7 @@ INSERT INTO SysTimeRecord (Name, SystemTime)
   VALUES ('systime', '12/30/1899');  -- the Access zero date: the code then uses Now (MainForm.10.vb:548)
 INSERT INTO SettingsRate (ComputerName, LowRate, HighRate, SingleRate, MinimumRental, GracePeriod,
                           PromoName, PreviousPromoIndex, NoInternetAccess, SalesAccounting)
-  VALUES ('Computer Timer', 0, 0, 0, 0, 0, '0', 0, 0, 0);
+  VALUES ('Computer Timer', 0, 0, 0, 0, 0, '1000000', 0, 0, 0);  -- 1000000: no promo, as Timerpromo bills
 -- Network control 'on' on one machine, as formSettingsIP writes it (formSettingsIP.6.vb:320-388):
 -- ('Computer 1','127.0.0.11','10001') ... one row a station, ('Server Computer','127.0.0.1',NULL),
 -- ('Gateway','127.0.0.1',NULL), ('Broadcast Computer',NULL,'10100'), ('ClientAccessPassword',pw,NULL),

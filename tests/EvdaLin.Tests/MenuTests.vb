@@ -177,6 +177,7 @@ Public Class MenuTests
             rest.Add(one.ReadString())
         Next
         Assert.Contains("serverlow20", rest)
+        Assert.Contains("serverownerpassowner", rest)
         Assert.Equal("serverclientaccess", rest(19).Substring(0, 18))
         two.BaseStream.ReadTimeout = 300
         Assert.Throws(Of IOException)(Function() two.ReadString())

@@ -74,7 +74,7 @@ Public Class StartTests
         r.btnsave.PerformClick()
         Assert.True(r.IsDisposed)
         Dim row As DataRow = Rows("interopt", "select * from SettingsRate where ComputerName='Computer Timer'").Rows(0)
-        Assert.Equal({20.0, 25, 0, 10, 5, 10, 0, 1, 24}, {"LowRate", "HighRate", "SingleRate", "MinimumRental", "GracePeriod", "PromoName", "PreviousPromoIndex", "NoInternetAccess", "SalesAccounting"}.Select(Function(c) Val(row(c).ToString)))
+        Assert.Equal({20.0, 25, 0, 10, 5, 10, 1000000, 1, 24}, {"LowRate", "HighRate", "SingleRate", "MinimumRental", "GracePeriod", "PromoName", "PreviousPromoIndex", "NoInternetAccess", "SalesAccounting"}.Select(Function(c) Val(row(c).ToString)))
         Assert.Equal("Corner Shop", row("ShopName"))
     End Sub
 

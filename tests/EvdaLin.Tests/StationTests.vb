@@ -16,9 +16,9 @@ Public Class StationTests
     ''' is dismissed; the staff name is the one the login would set) and enables it as the end of
     ''' loading does. Port 0 means network control off; otherwise station 1 listens on that port.
     ''' </summary>
-    Private Function Start(Optional ByVal grace As Double = 0, Optional ByVal minrent As Double = 0, Optional ByVal port As Integer = 0) As Form1
+    Private Function Start(Optional ByVal grace As Double = 0, Optional ByVal minrent As Double = 0, Optional ByVal port As Integer = 0, Optional ByVal promo As String = "10") As Form1
         FreshDatabases()
-        Rows("interopt", "update SettingsRate set LowRate = 3600, HighRate = 7200, MinimumRental = ?, GracePeriod = ?, PromoName = '10', SalesAccounting = 24", minrent, grace)
+        Rows("interopt", "update SettingsRate set LowRate = 3600, HighRate = 7200, MinimumRental = ?, GracePeriod = ?, PromoName = ?, SalesAccounting = 24", minrent, grace, promo)
         If port = 0 Then
             Rows("interopt", "insert into SettingsIp values ('Network Control','off','0'), ('NCPort','na','10015')")
         Else
@@ -119,7 +119,10 @@ Public Class StationTests
     Public Sub RateSwitchedWhilePausedCountsTheOtherRate()
         Dim f As Form1 = StartSession(Start())
         Assert.True(WaitFor(Function() C(f, "lbltimeall").Text = "00:00:01", 3000))
+        Assert.True(f.mnuchangerate.Enabled)
         Press(f)
+        ' Change Rate is offered only while the session runs; paused, the radios switch it.
+        Assert.False(f.mnuchangerate.Enabled)
         C(f, "Rbn25").Checked = True
         Press(f)
         Assert.Equal("rbn25", Rows("interopt", "select RadioState from Timer").Rows(0)(0))
@@ -172,7 +175,17 @@ Public Class StationTests
 
     <Fact>
     Public Sub CustomerSessionWritesItsCustomerRow()
-        Dim f As Form1 = StartSession(Start())
+        ' No promo, as the rate form saves a promo of 0.
+        FreshDatabases()
+        setuprateflag = 1
+        setupnetworkflag = 1
+        Dim r As New FormSettingsRate()
+        r.Show()
+        r.txtpromo.Text = "0"
+        r.btnsave.PerformClick()
+        setuprateflag = 0
+        setupnetworkflag = 0
+        Dim f As Form1 = StartSession(Start(promo:=CStr(Rows("interopt", "select PromoName from SettingsRate").Rows(0)(0))))
         Rows("interocu", "insert into Passname (CustomerName, CustomerPassword) values ('Ann', 'pw')")
         C(f, "ComboBox1").Text = "Ann"
         C(f, "txtpassword").Text = "pw"
@@ -231,19 +244,68 @@ Public Class StationTests
         ' Computer 2 was paused at 100 s.
         Rows("interopt", "insert into Timer (ComputerName, Tnum, TextTNUM, TransferTag, EmpName, TransactionType, RadioState, BtnInState, DateIn, DatePaused, TimeCounts20, TimeCounts25, BrownoutTime) values ('Computer 1', '7', '7', 'none', 'Owner', 'PCRental', 'rbn20', 'Pause', ?, ?, 100, 0, 20), ('Computer 2', '8', '8', 'none', 'Owner', 'PCRental', 'rbn20', 'Resume', ?, ?, 100, 0, 0)",
              CStr(Now.AddSeconds(-200)), CStr(Now.AddSeconds(-60)), CStr(Now.AddSeconds(-200)), CStr(Now.AddSeconds(-60)))
-        Rows("interopt", "update SettingsRate set LowRate = 3600, HighRate = 7200, PromoName = '10', SalesAccounting = 24")
-        Rows("interopt", "insert into SettingsIp values ('Network Control','off','0'), ('NCPort','na','10038')")
-        Using New Dialogs(LoginAs("owner"))
-            main = New MainForm
-            main.Show()
-        End Using
-        main.Enabled = True
+        Restart("10")
         Dim running As Form1 = Station(1)
         Assert.Contains(C(running, "lbltimeall").Text, {"00:02:20", "00:02:21"})
         Assert.Equal("Pause", C(running, "btnIn").Text)
         Assert.True(WaitFor(Function() C(running, "lbltimeall").Text = "00:02:22", 3000))
         Dim paused As Form1 = Station(2)
         Assert.Equal({"Resume", "00:01:40", "P 100.00", "True"}, {C(paused, "btnIn").Text, C(paused, "lbltimeall").Text, C(paused, "lblamountbig").Text, C(paused, "btnOut").Enabled.ToString})
+    End Sub
+
+    ''' <summary>The program started again on the saved sessions, network control off, with
+    ''' this promo.</summary>
+    Private Sub Restart(ByVal promo As String)
+        If main IsNot Nothing Then main.Dispose()
+        Rows("interopt", "update SettingsRate set LowRate = 3600, HighRate = 7200, PromoName = ?, SalesAccounting = 24", promo)
+        Rows("interopt", "delete from SettingsIp")
+        Rows("interopt", "insert into SettingsIp values ('Network Control','off','0'), ('NCPort','na','10038')")
+        Using New Dialogs(LoginAs("owner"))
+            main = New MainForm
+            main.Show()
+        End Using
+        main.Enabled = True
+    End Sub
+
+    <Fact>
+    Public Sub PowerCutCreditCountsOnceWhateverRestartsAndUpdatesFollow()
+        FreshDatabases()
+        ' Running at 100 s when saved 200 s ago, 100 s of it a power cut: 200 s counted at the restore.
+        Rows("interopt", "insert into Timer (ComputerName, Tnum, TextTNUM, TransferTag, EmpName, TransactionType, RadioState, BtnInState, DateIn, DatePaused, TimeCounts20, TimeCounts25, BrownoutTime) values ('Computer 1', '7', '7', 'none', 'Owner', 'PCRental', 'rbn20', 'Pause', ?, ?, 100, 0, 100)",
+             CStr(Now.AddSeconds(-300)), CStr(Now.AddSeconds(-200)))
+        Restart("10")
+        Dim seconds As Func(Of Double) = Function() TimeSpan.Parse(C(Station(1), "lbltimeall").Text).TotalSeconds
+        Assert.InRange(seconds(), 200, 202)
+        Restart("10")
+        Assert.InRange(seconds(), 200, 204)
+        ' Pause and resume write DatePaused anew with the counts.
+        C(main, "Button1").PerformClick()
+        Press(Station(1))
+        Assert.True(WaitFor(Function() CStr(Rows("interopt", "select BtnInState from Timer").Rows(0)(0)) = "Resume"))
+        Press(Station(1))
+        Assert.True(WaitFor(Function() CStr(Rows("interopt", "select BtnInState from Timer").Rows(0)(0)) = "Pause"))
+        Dim resumed As Double = seconds()
+        Restart("10")
+        Assert.InRange(seconds(), resumed, resumed + 3)
+    End Sub
+
+    <Fact>
+    Public Sub RestoredCustomersSessionIsBilledWithThePromoAndWritesItsCustomerRow()
+        FreshDatabases()
+        ' Promo 1: every second hour is free. Ann had 1 hour; this paused session has 4000 s more,
+        ' of which the first 3600 s are free.
+        Rows("interocu", "insert into Passname (CustomerName, CustomerPassword) values ('Ann', 'pw')")
+        Rows("interocu", "insert into Customer (CustomerName, HoursAccumLowSingleRate, HoursAccumHighRate, HoursAccumAllRate, NetPCrental, GrossPCrental) values ('Ann', 1, 0, 1, 3600, 3600)")
+        Rows("interopt", "insert into Timer (ComputerName, Tnum, TextTNUM, TransferTag, EmpName, TransactionType, RadioState, BtnInState, DateIn, DatePaused, TimeCounts20, TimeCounts25, CustomerName) values ('Computer 1', '7', '7', 'none', 'Owner', 'PCRental', 'rbn20', 'Resume', ?, ?, 4000, 0, 'Ann')",
+             CStr(Now.AddSeconds(-5000)), CStr(Now.AddSeconds(-60)))
+        Restart("1")
+        Dim f As Form1 = Station(1)
+        Assert.True(WaitFor(Function() C(f, "lblPromoDiscountAmount").Text = "P 3,600.00", 4000))
+        C(main, "Button1").PerformClick()
+        Press(f, "btnOut")
+        Assert.True(WaitFor(Function() Rows("interops", "select * from Sales").Rows.Count = 1, 3000))
+        Assert.Equal({"400", "4000"}, Texts(Rows("interops", "select * from Sales").Rows(0), "NetPCrental", "GrossPCrental"))
+        Assert.Equal({"Ann", "400"}, Texts(Rows("interocu", "select * from Customer where DateOut is not null").Rows(0), "CustomerName", "NetPCrental"))
     End Sub
 
     ''' <summary>
