@@ -94,6 +94,9 @@ Partial Public Class MainForm
             ElseIf btnview.Text = "View All" Then
                 btnview.Text = "Hide All"
                 frmView.Show()
+                ' Sent back, then activated, as the station buttons do: Mono does not raise it.
+                frmView.SendToBack()
+                frmView.Activate()
                 Timerview.Start()
             End If
         End If
