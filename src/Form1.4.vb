@@ -78,7 +78,7 @@ Partial Public Class Form1
         Me.btnRefresh = New System.Windows.Forms.Button
         Me.Timerpromo = New System.Windows.Forms.Timer(Me.components)
         Me.Label19 = New System.Windows.Forms.Label
-        Me.DataGrid1 = New System.Windows.Forms.DataGrid
+        Me.DataGrid1 = New SessionsGrid
         Me.lblamountview = New System.Windows.Forms.Label
         Me.Label16 = New System.Windows.Forms.Label
         Me.lblPresentHoursAccumulatedAmount = New System.Windows.Forms.Label

@@ -4,7 +4,7 @@ Partial Class FormCustInfo
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.cbxname = New System.Windows.Forms.ComboBox
-        Me.DataGrid1 = New System.Windows.Forms.DataGrid
+        Me.DataGrid1 = New SessionsGrid
         Me.Label1 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
         Me.Label3 = New System.Windows.Forms.Label

@@ -145,13 +145,22 @@ Public Class DialogTests
     <Fact>
     Public Sub CustomerInfoShowsACustomersSessionsAndTotals()
         Dim m As MainForm = StartMain()
-        Rows("interocu", "insert into Passname (CustomerName) values ('Ann'), ('Bob')")
+        Rows("interocu", "insert into Passname (CustomerName) values ('Ann'), ('Bob'), ('Cy')")
         Rows("interocu", "insert into Customer values ('Ann','1/2/2024 10:00:00 AM',1.5,0,1.5,30,27,null), ('Ann','1/3/2024 9:00:00 AM',0,2,2,50,50,null), ('Ann','1/4/2024 9:00:00 AM',1,0,1,20,20,'x'), ('Bob','1/3/2024 9:00:00 AM',3,0,3,60,60,null)")
         Dim shown As String = ""
         Using New Dialogs(New Action(Of Form)(Sub(f As Form)
                               Dim ci As FormCustInfo = f
-                              ci.cbxname.SelectedIndex = ci.cbxname.FindStringExact("Ann")
-                              shown = CType(ci.DataGrid1.DataSource, DataTable).Rows.Count & "|" & ci.lblhourslow.Text & "|" & ci.lblhourshigh.Text & "|" & ci.lblhoursall.Text & "|" & ci.lblamountbefore.Text & "|" & ci.lblamountafter.Text
+                              ' Focus into the grid and out: a customer with no sessions, then one with.
+                              Try
+                                  For Each name As String In {"Cy", "Ann"}
+                                      ci.cbxname.SelectedIndex = ci.cbxname.FindStringExact(name)
+                                      ci.DataGrid1.Select()
+                                      ci.cbxname.Select()
+                                  Next
+                              Catch ex As Exception
+                                  shown = ex.GetType.Name
+                              End Try
+                              shown &= CType(ci.DataGrid1.DataSource, DataTable).Rows.Count & "|" & ci.lblhourslow.Text & "|" & ci.lblhourshigh.Text & "|" & ci.lblhoursall.Text & "|" & ci.lblamountbefore.Text & "|" & ci.lblamountafter.Text
                               ci.Close()
                           End Sub))
             m.mnuCustInfo.PerformClick()

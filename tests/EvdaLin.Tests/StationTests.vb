@@ -203,6 +203,35 @@ Public Class StationTests
     End Sub
 
     <Fact>
+    Public Sub PreviousLogInGridTakesAndLosesFocusInEveryState()
+        Dim f As Form1 = StartSession(Start())
+        Dim grid As DataGrid = C(f, "DataGrid1")
+        Rows("interocu", "insert into Passname (CustomerName, CustomerPassword) values ('Ann', 'pw'), ('Bob', 'pw')")
+        Rows("interocu", "insert into Customer values ('Bob','1/3/2024 9:00:00 AM',3,0,3,60,60,null)")
+        ' Focus goes into the grid, and out at the next state: fresh, a customer with no sessions,
+        ' back to unregistered, a customer with a session (shown, and still focused at Out), then
+        ' emptied by Out.
+        For Each name As String In {"", "Ann", "unregistered", "Bob", "out"}
+            If name = "out" Then
+                Press(f)
+                Press(f, "btnOut")
+                Assert.True(WaitFor(Function() C(f, "btnIn").Text = "In", 4000))
+                C(main, "Button1").PerformClick()
+            ElseIf name <> "" Then
+                C(f, "ComboBox1").Text = name
+                C(f, "txtpassword").Text = "pw"
+                C(f, "btnSubmit").PerformClick()
+            End If
+            C(f, "ComboBox1").Select()
+            If name = "Bob" Then Assert.Equal(1, grid.VisibleRowCount)
+            grid.Select()
+            Assert.True(grid.ContainsFocus)
+        Next
+        C(f, "ComboBox1").Select()
+        Assert.Equal(1, Rows("interops", "select * from Sales where CustomerName = 'Bob'").Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub MinimumRentalIsTheLeastCharged()
         Dim f As Form1 = StartSession(Start(minrent:=50))
         Assert.True(WaitFor(Function() C(f, "lbltimeall").Text = "00:00:01", 3000))
