@@ -181,15 +181,18 @@ Partial Public Class Form1
                 Lblwarning.Text = "Open Time"
                 lblrbn.Tag = "rbn20"
                 If networkcontrol = "on" And connectionflag(s) = 1 And clientreconnect <> 21 And clientreconnect <> 31 Then
-                    Dim Writer As New BinaryWriter(Stream)
-                    ' The low-rate message is sent only when no single rate is set but a low or
-                    ' high rate is. In every other case, including all three rates being zero, the
-                    ' single-rate message is sent.
-                    If ratesingle = 0 And (ratelow <> 0 Or ratehigh <> 0) Then
-                        Writer.Write("inratelow" & tnumserver)
-                    Else
-                        Writer.Write("inratesingle" & tnumserver)
-                    End If
+                    Try
+                        Dim Writer As New BinaryWriter(Stream)
+                        ' The low-rate message is sent only when no single rate is set but a low
+                        ' or high rate is. In every other case, including all three rates being
+                        ' zero, the single-rate message is sent. A failed write is ignored.
+                        If ratesingle = 0 And (ratelow <> 0 Or ratehigh <> 0) Then
+                            Writer.Write("inratelow" & tnumserver)
+                        Else
+                            Writer.Write("inratesingle" & tnumserver)
+                        End If
+                    Catch ex As Exception
+                    End Try
                 End If
                 If transactiontype = String.Empty Then transactiontype = "PCRental"
                 ' DatePaused and DateIn both start as the session start time. The tnum and
@@ -469,14 +472,17 @@ Partial Public Class Form1
                 lblrbn.Tag = "rbn25"
 
                 If networkcontrol = "on" And connectionflag(s) = 1 And clientreconnect <> 21 And clientreconnect <> 51 Then
-                    Dim Writer As New BinaryWriter(Stream)
-                    ' Both branches send the high-rate message, whatever the single-rate setting
-                    ' is.
-                    If ratesingle <> 0 Then
-                        Writer.Write("inratehigh" & tnumserver)
-                    Else
-                        Writer.Write("inratehigh" & tnumserver)
-                    End If
+                    Try
+                        Dim Writer As New BinaryWriter(Stream)
+                        ' With a single rate set the single-rate message is sent, as on the other
+                        ' rate. A failed write is ignored.
+                        If ratesingle <> 0 Then
+                            Writer.Write("inratesingle" & tnumserver)
+                        Else
+                            Writer.Write("inratehigh" & tnumserver)
+                        End If
+                    Catch ex As Exception
+                    End Try
                 End If
                 If transactiontype = String.Empty Then transactiontype = "PCRental"
                 Dim cmdinsert11 As New OleDbCommand("INSERT INTO Timer(TransferTag,EmpName,tnum,TextTNUM,TransactionType,ComputerName,RadioState,BtnInState,DatePaused,DateIn) VALUES ('" & lbltransaction.Tag & "',?,'" & Val(lbltransaction.Text) & "','" & Val(lbltransaction.Text) & "',?,'" & lblcompname.Text & "','rbn25','Pause','" & dateloginsales & "','" & dateloginsales & "')", conntimertime02)

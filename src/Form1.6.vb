@@ -125,29 +125,33 @@ Partial Public Class Form1
 
                             If clientstatus = "runninglow" Then
 
-                                Rbn20.Checked = True
-                                Rbn20.Enabled = True
-                                Rbn25.Checked = False
-                                Rbn25.Enabled = False
+                                Me.Invoke(New MethodInvoker(Sub()
+                                                                Rbn20.Checked = True
+                                                                Rbn20.Enabled = True
+                                                                Rbn25.Checked = False
+                                                                Rbn25.Enabled = False
+                                                            End Sub))
 
                                 clientreconnect = 3
 
                                 GoTo losergotoheLpp
                             ElseIf clientstatus = "runninghigh" Then
 
-                                Rbn20.Checked = False
-                                Rbn20.Enabled = False
-                                Rbn25.Checked = True
-                                Rbn25.Enabled = True
+                                Me.Invoke(New MethodInvoker(Sub()
+                                                                Rbn20.Checked = False
+                                                                Rbn20.Enabled = False
+                                                                Rbn25.Checked = True
+                                                                Rbn25.Enabled = True
+                                                            End Sub))
 
                                 clientreconnect = 5
                                 GoTo losergotoheLpp
                             ElseIf clientstatus = "runningsingle" Then
-                                Rbn20.Checked = True
+                                Me.Invoke(New MethodInvoker(Sub() Rbn20.Checked = True))
                                 clientreconnect = 3
                                 GoTo losergotoheLpp
                             ElseIf clientstatus = "paused" Then
-                                Rbn20.Checked = True
+                                Me.Invoke(New MethodInvoker(Sub() Rbn20.Checked = True))
                                 clientreconnect = 2
                                 GoTo losergotoheLpp
                             End If
@@ -159,20 +163,24 @@ Partial Public Class Form1
 
                                 If ((btnIn.Text = "Resume") And (pausestrict = 1)) Then 'force ending of pause on the client
                                     'pause will not continue irregardless of pausetime allowed
-                                    Rbn20.Checked = True
-                                    Rbn20.Enabled = True
-                                    Rbn25.Checked = False
-                                    Rbn25.Enabled = False
+                                    Me.Invoke(New MethodInvoker(Sub()
+                                                                    Rbn20.Checked = True
+                                                                    Rbn20.Enabled = True
+                                                                    Rbn25.Checked = False
+                                                                    Rbn25.Enabled = False
+                                                                End Sub))
 
                                     clientreconnect = 32
 
                                     GoTo losergotoheLpp
                                 ElseIf btnIn.Text = "Pause" Then 'force pause on the client
 
-                                    Rbn20.Checked = True
-                                    Rbn20.Enabled = True
-                                    Rbn25.Checked = False
-                                    Rbn25.Enabled = False
+                                    Me.Invoke(New MethodInvoker(Sub()
+                                                                    Rbn20.Checked = True
+                                                                    Rbn20.Enabled = True
+                                                                    Rbn25.Checked = False
+                                                                    Rbn25.Enabled = False
+                                                                End Sub))
 
                                     clientreconnect = 62
 
@@ -183,10 +191,12 @@ Partial Public Class Form1
 
                                 If ((btnIn.Text = "Resume") And (pausestrict = 1)) Then 'force ending of pause on the client
 
-                                    Rbn20.Checked = False
-                                    Rbn20.Enabled = False
-                                    Rbn25.Checked = True
-                                    Rbn25.Enabled = True
+                                    Me.Invoke(New MethodInvoker(Sub()
+                                                                    Rbn20.Checked = False
+                                                                    Rbn20.Enabled = False
+                                                                    Rbn25.Checked = True
+                                                                    Rbn25.Enabled = True
+                                                                End Sub))
 
                                     clientreconnect = 52
 
@@ -194,10 +204,12 @@ Partial Public Class Form1
 
                                 ElseIf btnIn.Text = "Pause" Then 'force pause on the client
 
-                                    Rbn20.Checked = False
-                                    Rbn20.Enabled = False
-                                    Rbn25.Checked = True
-                                    Rbn25.Enabled = True
+                                    Me.Invoke(New MethodInvoker(Sub()
+                                                                    Rbn20.Checked = False
+                                                                    Rbn20.Enabled = False
+                                                                    Rbn25.Checked = True
+                                                                    Rbn25.Enabled = True
+                                                                End Sub))
 
                                     clientreconnect = 72
 
@@ -208,7 +220,7 @@ Partial Public Class Form1
 
                                 If ((btnIn.Text = "Resume") And (pausestrict = 1)) Then 'force ending of pause on the client
 
-                                    Rbn20.Checked = True
+                                    Me.Invoke(New MethodInvoker(Sub() Rbn20.Checked = True))
                                     clientreconnect = 32
 
                                     GoTo losergotoheLpp
@@ -251,7 +263,7 @@ Partial Public Class Form1
                         ElseIf receiveData = "freesession" Then
 
                             transactiontype = "FreeSession"
-                            lbltransactiontype.Text = transactiontype
+                            Me.Invoke(New MethodInvoker(Sub() lbltransactiontype.Text = transactiontype))
                             freesessionflag = 1
                             GoTo losergotoheLpp
 
@@ -275,7 +287,7 @@ Partial Public Class Form1
 
                             If Val(receiveData.Substring(10)) > dblitemsamount Then
                                 dblitemsamount = Val(receiveData.Substring(10)) 'global
-                                lblMiscSalesAmount.Text = "P " & dblitemsamount.ToString("N")
+                                Me.Invoke(New MethodInvoker(Sub() lblMiscSalesAmount.Text = "P " & dblitemsamount.ToString("N")))
                                 miscamountclientchangedflag = 1
                             End If
                             GoTo losergotoheLpp
@@ -422,6 +434,7 @@ Partial Public Class Form1
 
                                             GoTo flag100
                                         Catch Except As Exception
+                                                reinitialize()
                                             GoTo flag100
                                         End Try
                                     End If
@@ -448,9 +461,9 @@ Partial Public Class Form1
 
                                         transactiontype = "ClientTime"
 
-                                        lbltransaction.Text = tnumserverfromclient
+                                        Me.Invoke(New MethodInvoker(Sub() lbltransaction.Text = tnumserverfromclient))
 
-                                        lbltimeall.Text = secondstotime(onconnecttotaltime)
+                                        Me.Invoke(New MethodInvoker(Sub() lbltimeall.Text = secondstotime(onconnecttotaltime)))
 
                                         Dim LMyConnectionSale As New OleDbConnection(myconnectionstringsale)
                                         LMyConnectionSale.Open()
@@ -466,7 +479,7 @@ Partial Public Class Form1
                                         transactiontype = String.Empty
 
 
-                                        lbltransaction.Text = ""
+                                        Me.Invoke(New MethodInvoker(Sub() lbltransaction.Text = ""))
 
                                         Try
                                             Activities.Write("tnumserver" & CStr(0))
@@ -486,12 +499,13 @@ Partial Public Class Form1
                                         reinitialize()
 
                                     Catch exceps As Exception
-
+                                        ' A failed step leaves the station idle and taking clients again.
+                                        reinitialize()
                                     End Try
                                 ElseIf tnumserver <> 0 And tnumserverfromclient = 0 Then
                                     reinitializingflag = 1 'set flag to prevent client from sending another data to this server
 
-                                    lbltransaction.Text = tnumserver
+                                    Me.Invoke(New MethodInvoker(Sub() lbltransaction.Text = tnumserver))
                                     lbltransaction.Tag = "transfer"
 
                                     Dim LMyConnectionUpTimer As New OleDbConnection(myconnectionstringtime)
@@ -525,7 +539,7 @@ Partial Public Class Form1
 
                                     reinitializingflag = 1
 
-                                    lbltransaction.Text = tnumserver 'put the other records in transfer
+                                    Me.Invoke(New MethodInvoker(Sub() lbltransaction.Text = tnumserver)) 'put the other records in transfer
                                     lbltransaction.Tag = "transfer"
 
                                     Dim LMyConnectionUpTimer As New OleDbConnection(myconnectionstringtime)
@@ -585,7 +599,7 @@ flag100:
 
                                         reinitializingflag = 1 'set flag to prevent client from sending another data to this server
 
-                                        lbltransaction.Text = tnumserver
+                                        Me.Invoke(New MethodInvoker(Sub() lbltransaction.Text = tnumserver))
                                         lbltransaction.Tag = "transfer"
 
                                         Dim LMyConnectionUpTimer As New OleDbConnection(myconnectionstringtime)
@@ -625,7 +639,7 @@ flag100:
                                         Dim strtimerentalsales As String
                                         If intGracePeriodCountDown > 0 Then
                                             strtimerentalsales = "00:00:00"
-                                            lbltimeall.Text = strtimerentalsales
+                                            Me.Invoke(New MethodInvoker(Sub() lbltimeall.Text = strtimerentalsales))
                                         Else
                                             strtimerentalsales = lbltimeall.Text
                                         End If
@@ -689,8 +703,10 @@ flag100:
                                         LMyConnectionDelTimer.Close()
                                         outflag(z) = "out"
                                         inflag(z) = ""
-                                        btnIn.BackColor = SystemColors.Control 'announce vs logged out timer
-                                        lblnotifyall.BackColor = SystemColors.Control
+                                        Me.Invoke(New MethodInvoker(Sub()
+                                                                        btnIn.BackColor = SystemColors.Control 'announce vs logged out timer
+                                                                        lblnotifyall.BackColor = SystemColors.Control
+                                                                    End Sub))
 
                                         ' Hidden on the form's thread: from this one it waits on the
                                         ' window system for good under Mono.
@@ -713,7 +729,9 @@ flag100:
 
 
                                     Catch exceps As Exception
-
+                                        ' A failed step keeps the session, and the station takes clients again to
+                                        ' end it when this one connects again.
+                                        reinitializingflag = 0
                                     End Try
 
                                 ElseIf tnumserver = 0 And tnumserverfromclient <> 0 And clientstillingraceflag = 1 Then

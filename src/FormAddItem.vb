@@ -51,9 +51,11 @@ Public Class FormAddItem
             mycommandtimeins1.Dispose()
             MsgBox("New item added.", MsgBoxStyle.Information, "ZenraVex")
         Else
+            myconnectiontime.Close()
             MsgBox("Item name already registered. Please choose another name.", MsgBoxStyle.Information, "ZenraVex") : txtitemname.SelectAll() : txtitemname.Focus() : Exit Sub
         End If
         mycommandtime.Dispose()
+        myconnectiontime.Close()
         ' Reload refreshes both lists and clears every input after a successful add.
         FormAddItem_Load(sender, e)
     End Sub

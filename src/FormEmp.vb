@@ -309,7 +309,7 @@ Public Class FormEmp
             Conntime.Close()
 
         Catch exc As Exception
-            MsgBox("Invalid character ' used in name or password entry", MsgBoxStyle.Information, "ZenraVex")
+            MsgBox(exc.Message, MsgBoxStyle.Information, Me.Text)
             txtpassword.SelectAll()
             txtpassword.Focus()
         End Try

@@ -13,7 +13,7 @@ Partial Public Class MainForm
 
         ' mycon and mycons stay in use for most of this method. mycon carries the network
         ' settings, rates and sessions; mycons carries the Sales maxima. The outer Catch closes
-        ' only mycon.
+        ' both.
         Dim mycon As New OleDb.OleDbConnection(myconnectionstringtime)
 
         Dim mycons As New OleDb.OleDbConnection(myconnectionstringsale)
@@ -709,6 +709,7 @@ Partial Public Class MainForm
                     myemploginaddcommand11.ExecuteNonQuery()
                     myemploginaddcommand11.Dispose()
                     myconlog1.Close()
+                    myconsysrecord.Close()
                 ElseIf timerstate = 0 Then
 
 
@@ -1579,12 +1580,12 @@ Partial Public Class MainForm
             'Get value of registry key
             Dim reg1 As Microsoft.Win32.RegistryKey
 
-            reg1 = Reg.CreateSubKey("Software\Microsoft\Windows")
             Try
+                reg1 = Reg.CreateSubKey("Software\Microsoft\Windows")
                 ' Count and Maximum are compared with inttnummax and intEntryNumber just read from
                 ' the database. A difference writes one "database altered or system restored" row.
                 ' Because of the ElseIf, only one row is written even when both differ. A failed
-                ' registry read is ignored.
+                ' registry read, or a key the user may not open, is ignored.
                 tnummaxonrecord = reg1.GetValue("Count")
             Catch exreg As Exception
             End Try
@@ -2052,6 +2053,7 @@ Partial Public Class MainForm
         Catch ex As Exception
             Try
                 mycon.Close()
+                mycons.Close()
             Catch ex27 As Exception
             End Try
 
@@ -2197,10 +2199,14 @@ Partial Public Class MainForm
     ''' Keeps the registry values that the next start compares with the Sales and Timer maxima.
     ''' </summary>
     Private Sub Timermaxtnum_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timermaxtnum.Tick
-        Dim reg1 As Microsoft.Win32.RegistryKey = Reg.CreateSubKey("Software\Microsoft\Windows")
-        reg1.SetValue("Count", inttnummax)
-        reg1.SetValue("Maximum", intEntryNumber)
-        reg1.Close()
+        ' Without write access to the key the values are not kept, as at the start.
+        Try
+            Dim reg1 As Microsoft.Win32.RegistryKey = Reg.CreateSubKey("Software\Microsoft\Windows")
+            reg1.SetValue("Count", inttnummax)
+            reg1.SetValue("Maximum", intEntryNumber)
+            reg1.Close()
+        Catch ex As Exception
+        End Try
     End Sub
 
     ''' <summary>

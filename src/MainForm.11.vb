@@ -186,6 +186,7 @@ Partial Public Class MainForm
 
                 adp6.Fill(ds6, "Timer")
                 If j = 101 Then
+                    frm(101).Dispose()
                     frm(101) = New Form1
                     frm(101).MdiParent = Me
 

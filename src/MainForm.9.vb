@@ -243,6 +243,7 @@ Partial Public Class MainForm
         ' ShowDialog is modal, so bc does not return until the login form closes. broadcastportl
         ' is already set by then, so code that runs while the dialog is open sees the new value.
         frmLogin.ShowDialog()
+        frmLogin.Dispose()
     End Sub
 
     ''' <summary>

@@ -83,11 +83,11 @@ Module Module1
             ' compacterrorflag is 0 only after a successful compaction, and callers check it.
             compacterrorflag = 0
         Catch ex As Exception
-            ' On failure the partial copy is deleted and compacterrorflag is set to 1. If that
-            ' delete throws, the flag keeps its previous value.
+            ' On failure compacterrorflag is set to 1, then the partial copy is deleted; a delete
+            ' that throws is ignored.
             Try
-                myfile.Delete()
                 compacterrorflag = 1
+                myfile.Delete()
             Catch
             End Try
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation, "ZenraVex")
@@ -107,8 +107,8 @@ Module Module1
             compacterrorflag = 0
         Catch ex As Exception
             Try
-                myfile.Delete()
                 compacterrorflag = 1
+                myfile.Delete()
             Catch
             End Try
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation, "ZenraVex")
@@ -128,8 +128,8 @@ Module Module1
             compacterrorflag = 0
         Catch ex As Exception
             Try
-                myfile.Delete()
                 compacterrorflag = 1
+                myfile.Delete()
             Catch
             End Try
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation, "ZenraVex")
@@ -149,8 +149,8 @@ Module Module1
             compacterrorflag = 0
         Catch ex As Exception
             Try
-                myfile.Delete()
                 compacterrorflag = 1
+                myfile.Delete()
             Catch
             End Try
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation, "ZenraVex")
@@ -194,10 +194,10 @@ Module Module1
             compacterrorflag = 0
         Catch ex As Exception
             Try
+                compacterrorflag = 1
                 myfilecu.Delete()
                 myfilet.Delete()
                 myfiles.Delete()
-                compacterrorflag = 1
             Catch
             End Try
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation, "ZenraVex")

@@ -98,7 +98,9 @@ Partial Public Class formSettingsIP
             End If
             ' A computer's txtIp box may sit on either tab page, so both pages are searched with
             ' the same checks. cname2, mycontrol and ipm are indexed from 1 to N and need room for
-            ' index N.
+            ' index N. ipm and portm start empty, so an earlier attempt's entries do not count.
+            Array.Clear(ipm, 0, ipm.Length)
+            Array.Clear(portm, 0, portm.Length)
             For ipcount = 1 To Val(Me.txtnc.Text)
                 For Each ctrl In Me.TabPage1.Controls
                     If ctrl.Name = "txtIp" & ipcount Then
@@ -173,10 +175,9 @@ Partial Public Class formSettingsIP
                             db.Close()
                             Exit Sub
                         Else
-                            ' CDbl throws on text that is not a number, such as "12a", so that
-                            ' input ends the handler with an exception instead of a message. The
-                            ' range is inclusive, so 10000 and 32000 both pass.
-                            If CDbl(mycontrol2(ipcount).Text) < 10000 Or CDbl(mycontrol2(ipcount).Text) > 32000 Then
+                            ' Text that is not a number, such as "12a", is invalid too. The range
+                            ' is inclusive, so 10000 and 32000 both pass.
+                            If Not IsNumeric(mycontrol2(ipcount).Text) OrElse (CDbl(mycontrol2(ipcount).Text) < 10000 Or CDbl(mycontrol2(ipcount).Text) > 32000) Then
                                 MsgBox("Server Port number of Computer " & ipcount & " is invalid." & ControlChars.CrLf & ControlChars.CrLf & "Valid port range is 10000 to 32000.", MsgBoxStyle.Information, "ZenraVex")
                                 ctrl.Focus()
                                 db.Close()
@@ -212,7 +213,7 @@ Partial Public Class formSettingsIP
                             db.Close()
                             Exit Sub
                         Else
-                            If CDbl(mycontrol2(ipcount).Text) < 10000 Or CDbl(mycontrol2(ipcount).Text) > 32000 Then
+                            If Not IsNumeric(mycontrol2(ipcount).Text) OrElse (CDbl(mycontrol2(ipcount).Text) < 10000 Or CDbl(mycontrol2(ipcount).Text) > 32000) Then
                                 MsgBox("Server Port number of Computer " & ipcount & " is invalid." & ControlChars.CrLf & ControlChars.CrLf & "Valid port range is 10000 to 32000.", MsgBoxStyle.Information, "ZenraVex")
                                 ctrl.Focus()
                                 db.Close()
@@ -290,7 +291,7 @@ Partial Public Class formSettingsIP
                 db.Close()
                 Exit Sub
             Else
-                If CDbl(Me.txtptbroadcast.Text) < 10000 Or CDbl(Me.txtptbroadcast.Text) > 32000 Then
+                If Not IsNumeric(Me.txtptbroadcast.Text) OrElse (CDbl(Me.txtptbroadcast.Text) < 10000 Or CDbl(Me.txtptbroadcast.Text) > 32000) Then
                     MsgBox("Broadcast Port number is invalid." & ControlChars.CrLf & ControlChars.CrLf & "Valid port range is 10000 to 32000.", MsgBoxStyle.Information, "ZenraVex")
                     Me.txtptbroadcast.SelectAll()
                     Me.txtptbroadcast.Focus()
@@ -359,9 +360,9 @@ Partial Public Class formSettingsIP
 
             ' NCPort is derived from the computer count N as (N × 23 − 8) + 10000 and stored as
             ' text. For 5 computers that is 10107, and for 10 it is 10222. The off branch repeats
-            ' this formula, so change both together. CDbl throws on text such as "3abc", even
-            ' though Val at the start reads it as 3.
-            Dim cmd10 As New OleDbCommand("INSERT INTO SettingsIp(ComputerName,IpAddress,ComputerPort) VALUES ('NCPort','na','" & ((CDbl(Me.txtnc.Text) * 23) - 8) + 10000 & "')", db)
+            ' this formula, so change both together. N is read with Val, as at the start, so
+            ' "3abc" counts 3.
+            Dim cmd10 As New OleDbCommand("INSERT INTO SettingsIp(ComputerName,IpAddress,ComputerPort) VALUES ('NCPort','na','" & ((Val(Me.txtnc.Text) * 23) - 8) + 10000 & "')", db)
             cmd10.ExecuteNonQuery()
             cmd10.Dispose()
 
@@ -417,9 +418,9 @@ Partial Public Class formSettingsIP
 
         Else
             If Me.rbnoff.Checked = True Then
-                ' Turning control off deletes and rewrites only the Network Control and NCPort
-                ' rows, and adds a RebootClient row. Client, gateway, server, password and
-                ' broadcast rows stay as saved.
+                ' Turning control off deletes and rewrites only the Network Control, NCPort and
+                ' RebootClient rows. Client, gateway, server, password and broadcast rows stay as
+                ' saved.
                 Dim cmd71 As New OleDbCommand("DELETE FROM SettingsIp where ComputerName ='Network Control'", db)
                 cmd71.ExecuteNonQuery()
                 cmd71.Dispose()
@@ -428,7 +429,7 @@ Partial Public Class formSettingsIP
                 cmd69.ExecuteNonQuery()
                 cmd69.Dispose()
 
-                Dim cmd70 As New OleDbCommand("INSERT INTO SettingsIp(ComputerName,IpAddress,ComputerPort) VALUES ('NCPort','na','" & ((CDbl(Me.txtnc.Text) * 23) - 8) + 10000 & "')", db)
+                Dim cmd70 As New OleDbCommand("INSERT INTO SettingsIp(ComputerName,IpAddress,ComputerPort) VALUES ('NCPort','na','" & ((Val(Me.txtnc.Text) * 23) - 8) + 10000 & "')", db)
                 cmd70.ExecuteNonQuery()
                 cmd70.Dispose()
 
@@ -439,6 +440,9 @@ Partial Public Class formSettingsIP
                 cmd21.Dispose()
 
                 rebootclient = 0
+                Dim cmd72 As New OleDbCommand("DELETE FROM SettingsIp where ComputerName ='RebootClient'", db)
+                cmd72.ExecuteNonQuery()
+                cmd72.Dispose()
                 Dim cmd00 As New OleDbCommand("INSERT INTO SettingsIp(ComputerName,IpAddress,ComputerPort) VALUES ('RebootClient','na','0')", db)
                 cmd00.ExecuteNonQuery()
                 cmd00.Dispose()

@@ -424,7 +424,7 @@ Partial Public Class formSettingsIP
     Private Sub txtclientpassword_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtclientpassword.KeyPress
         Select Case Asc(e.KeyChar)
             ' Letters in both cases and digits pass through, as do control keys such as Backspace.
-            Case 32 To 47, 58 To 63, 91 To 96, 125 To 255
+            Case 32 To 47, 58 To 63, 91 To 96, 123 To 255
                 MsgBox("Please use alphanumeric characters only.", vbOKOnly + vbInformation, "ZenraVex")
                 e.Handled = True
         End Select

@@ -89,6 +89,35 @@ Public Class MenuTests
         Assert.Equal({"items", "network"}, tags)
     End Sub
 
+    ''' <summary>How many of this process's open files are the database file named.</summary>
+    Private Shared Function OpenHandles(ByVal file As String) As Integer
+        Dim ls As Process = Process.Start(New ProcessStartInfo("ls", "-l /proc/" & Process.GetCurrentProcess.Id & "/fd") With {.RedirectStandardOutput = True, .UseShellExecute = False})
+        Return ls.StandardOutput.ReadToEnd.Split(ControlChars.Lf).Count(Function(l) l.EndsWith("/" & file))
+    End Function
+
+    <Fact>
+    Public Sub ItemsAreAddedAndRepricedAndLeaveNoDatabaseOpen()
+        Dim f As New FormAddItem
+        f.Show()
+        Try
+            Using d As New Dialogs()
+                For Each item As String() In {({"Soda", "15"}), ({"Chips", "7"})}
+                    f.txtitemname.Text = item(0)
+                    f.txtprice1.Text = item(1)
+                    f.btnadd.PerformClick()
+                Next
+                Assert.Equal(0, OpenHandles("interopt.dll"))
+                f.cbxitemname1.SelectedIndex = f.cbxitemname1.FindStringExact("Soda")
+                f.txtprice2.Text = "9"
+                f.btnedit.PerformClick()
+                Assert.Equal({"New item added.", "New item added.", "Item price changed."}, d.Seen)
+            End Using
+        Finally
+            f.Dispose()
+        End Try
+        Assert.Equal({"Chips|7", "Soda|9"}, Rows("interopt", "select ItemName, ItemPrice from Items order by ItemName").Rows.Cast(Of DataRow).Select(Function(r) r(0) & "|" & r(1)))
+    End Sub
+
     <Fact>
     Public Sub CloseProgramsSavesTheListLowerCased()
         Using d As New Dialogs(New Action(Of Form)(Sub(f)

@@ -88,6 +88,8 @@ Public Class NetworkTests
         Dim ips(100) As String
         ips(1) = "127.0.0.11" : ips(2) = "127.0.0.12" : ips(3) = "127.0.0.13"
         clientip = ips
+        ' The listeners must reach the station windows through Invoke.
+        Control.CheckForIllegalCrossThreadCalls = True
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -100,6 +102,7 @@ Public Class NetworkTests
             f.Dispose()
         Next
         main.Dispose()
+        Control.CheckForIllegalCrossThreadCalls = False
     End Sub
 
     ''' <summary>A field or a WithEvents control (a property) of a form.</summary>
@@ -159,14 +162,15 @@ Public Class NetworkTests
         Return c
     End Function
 
-    ''' <summary>A client with no session of its own connected to the station at port.</summary>
-    Private Function Greeted(ByVal port As Integer) As Client
+    ''' <summary>A client connected to the station at port, with no session of its own or with
+    ''' session tnum of that many seconds.</summary>
+    Private Function Greeted(ByVal port As Integer, Optional ByVal seconds As Integer = 0, Optional ByVal tnum As Integer = 0) As Client
         Dim c As Client = Connect(port)
         c.Send("clientstatusrunningdual", "clientlow20", "clienthigh25", "clientsingle0", "clientminrent0", "clientgrace0", "checkrate")
         Assert.True(WaitFor(Function() c.Has("requesttotaltime")))
-        c.Send("onconnecttotaltime0")
+        c.Send("onconnecttotaltime" & seconds)
         Assert.True(WaitFor(Function() c.Has("requesttnumserver")))
-        c.Send("tnumserverfromclient0")
+        c.Send("tnumserverfromclient" & tnum)
         Return c
     End Function
 
@@ -223,6 +227,20 @@ Public Class NetworkTests
     End Sub
 
     <Fact>
+    Public Sub InWithTheConnectionGoneStillStartsTheSession()
+        Dim f As Form1 = Station(1, 14022)
+        ' Still marked connected, with no stream to write to.
+        connectionflag(1) = 1
+        CType(Ctl(f, "Rbn20"), RadioButton).Checked = True
+        Using d As New Dialogs()
+            Press(f, "btnIn")
+            Assert.Empty(d.Seen)
+        End Using
+        Assert.Equal("Pause", Ctl(f, "btnIn").Text)
+        Assert.Equal(1, Rows("interopt", "select * from Timer where ComputerName = 'Computer 1'").Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub PauseAndResumeWaitForTheClientsOk()
         Dim c As Client = Connected(1, 14031)
         Dim f As Form1 = stations(0)
@@ -261,7 +279,14 @@ Public Class NetworkTests
         StartSession(f, c)
         c.Close()
         Assert.True(WaitFor(Function() connectionflag(2) = 0))
-        ' It comes back with no session of its own, within 5 minutes of the start.
+        ' It comes back with no session of its own, within 5 minutes of the start, while the sale
+        ' cannot be written; the station takes it again once it can.
+        Rows("interops", "alter table Sales rename to SalesGone")
+        Dim failed As Client = Greeted(14081)
+        Assert.True(WaitFor(Function() connectionflag(2) = 1))
+        Rows("interops", "alter table SalesGone rename to Sales")
+        failed.Close()
+        Assert.True(WaitFor(Function() connectionflag(2) = 0))
         Dim back As Client = Greeted(14081)
         Assert.True(WaitFor(Function() back.Has("tnumserver0")))
         Assert.True(WaitFor(Function() Not f.Visible And Ctl(f, "btnIn").Text = "In"))
@@ -273,6 +298,23 @@ Public Class NetworkTests
         CType(Ctl(f, "Rbn20"), RadioButton).Checked = True
         Press(f, "btnIn")
         Assert.True(WaitFor(Function() again.Has("inratelow2")))
+    End Sub
+
+    <Fact>
+    Public Sub ClientsSessionThatTheStationLacksIsBilledAsClientTime()
+        Station(1, 14091)
+        ' The first time the sale cannot be written; the station takes the client again.
+        Rows("interops", "alter table Sales rename to SalesGone")
+        Dim failed As Client = Greeted(14091, 130, 7)
+        Assert.True(WaitFor(Function() connectionflag(1) = 1))
+        Rows("interops", "alter table SalesGone rename to Sales")
+        failed.Close()
+        Assert.True(WaitFor(Function() connectionflag(1) = 0))
+        Dim c As Client = Greeted(14091, 130, 7)
+        Assert.True(WaitFor(Function() c.Has("out2")))
+        Assert.True(c.Has("tnumserver0"))
+        Dim sale As DataRow = Rows("interops", "select * from Sales").Rows(0)
+        Assert.Equal({"ClientTime", "7", "00:02:10"}, {sale("TransactionType"), sale("TextTNUM"), sale("HoursRental")})
     End Sub
 
     <Fact>

@@ -88,7 +88,8 @@ Public Class StartTests
         Try
             f.rbnon.Checked = True
             f.rbnlenient.Checked = True
-            f.txtnc.Text = "3"
+            ' Val reads the count, as the save's first check does.
+            f.txtnc.Text = "3@"
             f.txtIp1.Text = "127.0.0.11"
             f.txtIp2.Text = "127.0.0.12"
             f.txtIp3.Text = "127.0.0.13"
@@ -103,8 +104,15 @@ Public Class StartTests
             ' program.
             IO.File.Delete(Dir & "interocu.dll")
             Using d As New Dialogs()
+                ' A port that is not a number is refused with the range message.
+                f.txtpt2.Text = "15002@"
+                f.btnSave.PerformClick()
+                f.txtpt2.Text = "15002"
+                f.txtptbroadcast.Text = "15000@"
+                f.btnSave.PerformClick()
+                f.txtptbroadcast.Text = "15000"
                 Assert.Throws(Of IO.FileNotFoundException)(Sub() f.btnSave.PerformClick())
-                Assert.Equal({"Settings saved. Please restart this program."}, d.Seen)
+                Assert.Equal({"Server Port number of Computer 2 is invalid.", "Broadcast Port number is invalid.", "Settings saved. Please restart this program."}, d.Seen.Select(Function(m) m.Split(ControlChars.Cr)(0)))
             End Using
         Finally
             networkcontrol = "on"
