@@ -730,7 +730,7 @@ flag100:
 
                                     Catch exceps As Exception
                                         ' A failed step keeps the session, and the station takes clients again to
-                                        ' end it when this one connects again.
+                                        ' end it when the client connects again.
                                         reinitializingflag = 0
                                     End Try
 

@@ -186,7 +186,7 @@ Partial Public Class MainForm
 
                 adp6.Fill(ds6, "Timer")
                 If j = 101 Then
-                    frm(101).Dispose()
+                    If frm(101) IsNot Nothing Then frm(101).Dispose()
                     frm(101) = New Form1
                     frm(101).MdiParent = Me
 

@@ -199,8 +199,8 @@ Partial Public Class MainForm
 
             If j = 101 Then 'load computer 101
                 ' The form for Computer 101 is built fresh as an MDI child whenever it is the
-                ' destination; the idle one it replaces is disposed.
-                frm(101).Dispose()
+                ' destination; the idle one it replaces, if any, is disposed.
+                If frm(101) IsNot Nothing Then frm(101).Dispose()
                 frm(101) = New Form1
                 frm(101).MdiParent = Me
             End If
