@@ -4,6 +4,15 @@ Imports System.Net.Sockets
 Imports System.Math
 Imports System.Net.IPAddress
 Imports System.IO
+Imports System.Data.SqlClient
+Imports VB = Microsoft.VisualBasic
+Imports System.Management
+Imports System.Net.Mail
+Imports Microsoft.VisualBasic.FileIO
+Imports CrystalDecisions.CrystalReports.Engine
+Imports ADODB
+Imports System.Char
+Imports System.Object
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

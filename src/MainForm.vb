@@ -1,5 +1,6 @@
 Imports ADODB 'ADODB
 Imports JRO.JetEngine 'jro
+Imports System.Net.WebRequestMethods
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 

@@ -9,7 +9,7 @@ CREATE TABLE Passname (
 
 CREATE TABLE Customer (                      -- only read in this tree; writer code is absent
   CustomerName            TEXT COLLATE NOCASE,
-  DateOut                 TEXT COLLATE NOCASE, -- ORDER BY DateOut DESC (Form1.7.vb:202)
+  DateOut                 TEXT COLLATE NOCASE, -- ORDER BY DateOut DESC (Form1.Customer.vb:239)
   HoursAccumLowSingleRate REAL,
   HoursAccumHighRate      REAL,
   HoursAccumAllRate       REAL,
@@ -18,4 +18,4 @@ CREATE TABLE Customer (                      -- only read in this tree; writer c
   DeleteMark              TEXT COLLATE NOCASE  -- only tested with Is Null
 );
 
--- Passname 'unregistered' is inserted by the code itself (MainForm.10.vb:424-429).
+-- Passname 'unregistered' is inserted by the code itself (MainForm.Load.vb:424-429).

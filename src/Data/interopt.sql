@@ -101,15 +101,15 @@ CREATE TABLE Items (
 
 -- Seed rows for a first start: only the rows that the code reads and that nothing inserts.
 -- Rates are zero and SettingsIp is empty, so the first start asks for the rates (FormSettingsRate)
--- and the network settings (formSettingsIP), as MainForm.10.vb:1499-1525 intends.
+-- and the network settings (formSettingsIP), as MainForm.Load.vb:1503-1525 intends.
 INSERT INTO Emppassname (EmpName, EmployeePassword) VALUES ('Owner', 'owner'), ('Admin', 'admin');
 INSERT INTO AdminPriv (Name) VALUES ('DoNotChange');          -- all flags 0
 INSERT INTO SysTimeRecord (Name, SystemTime)
-  VALUES ('systime', '12/30/1899');  -- the Access zero date: the code then uses Now (MainForm.10.vb:548)
+  VALUES ('systime', '12/30/1899');  -- the Access zero date: the code then uses Now (MainForm.Load.vb:548)
 INSERT INTO SettingsRate (ComputerName, LowRate, HighRate, SingleRate, MinimumRental, GracePeriod,
                           PromoName, PreviousPromoIndex, NoInternetAccess, SalesAccounting)
   VALUES ('Computer Timer', 0, 0, 0, 0, 0, '1000000', 0, 0, 0);  -- 1000000: no promo, as Timerpromo bills
--- Network control 'on' on one machine, as formSettingsIP writes it (formSettingsIP.6.vb:320-388):
+-- Network control 'on' on one machine, as formSettingsIP writes it (formSettingsIP.Save.vb:326-388):
 -- ('Computer 1','127.0.0.11','10001') ... one row a station, ('Server Computer','127.0.0.1',NULL),
 -- ('Gateway','127.0.0.1',NULL), ('Broadcast Computer',NULL,'10100'), ('ClientAccessPassword',pw,NULL),
 -- ('NCPort','na', N*23-8+10000), ('Network Control','on','0' lenient | '1' strict), ('RebootClient','na','0').

@@ -99,7 +99,7 @@ Module ClientStation
         End SyncLock
     End Sub
 
-    ' The rate block the server checks against its own rates (Form1.6.vb: checkrate).
+    ' The rate block the server checks against its own rates (Form1.Listener.vb: checkrate).
     Private Sub SendRates()
         If Not Stored.ContainsKey("serverlow") Then
             Send("clientstatus")

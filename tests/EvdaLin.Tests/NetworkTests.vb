@@ -154,7 +154,7 @@ Public Class NetworkTests
     End Function
 
     ''' <summary>A client with the server's rates connected to a new station n: the exchange of
-    ''' Form1.6.vb from checkrate to tnumserverfromclient, which marks the station connected.</summary>
+    ''' Form1.Listener.vb from checkrate to tnumserverfromclient, which marks the station connected.</summary>
     Private Function Connected(ByVal n As Integer, ByVal port As Integer) As Client
         Station(n, port)
         Dim c As Client = Greeted(port)

@@ -1,4 +1,0 @@
-Partial Public Class formSettingsIP
-    Inherits System.Windows.Forms.Form
-
-End Class
