@@ -455,7 +455,7 @@ Partial Public Class Form1
 
 #Region "Client"
 
-    Private Sub OnDataRival(ByVal vMsg As String)
+    Private Sub OnDataArrival(ByVal vMsg As String)
         returnedData = vMsg
     End Sub
 

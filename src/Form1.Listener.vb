@@ -69,7 +69,7 @@ Partial Public Class Form1
                         receiveData = FPS.ReadString() ' read what's sent by the client... dito magsusulat ng form/response na ipapakita ng client
                         If reinitializingflag = 1 Then
                             Thread.Sleep(1000)
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
                         End If
 
 
@@ -108,19 +108,19 @@ Partial Public Class Form1
                             End If
                             If clientratemessage = "" Then 'rate is similar to client's, time can be requested
                                 Activities.Write("requesttotaltime")
-                                GoTo losergotoheLpp
+                                GoTo nextmessage
                             Else
                                 getz()
                                 If z <> 101 Then
                                     connectionflag(z) = 1
                                 End If
-                                GoTo losergotoheLpp
+                                GoTo nextmessage
                             End If
                         ElseIf receiveData = "alcon2" Then
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
                         ElseIf receiveData = "clientrequesttimefromserver" Then
                             Activities.Write("serversendsystime" & CStr(Now()))
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
                         ElseIf receiveData = "servercanconstructnew" Then
 
                             If clientstatus = "runninglow" Then
@@ -134,7 +134,7 @@ Partial Public Class Form1
 
                                 clientreconnect = 3
 
-                                GoTo losergotoheLpp
+                                GoTo nextmessage
                             ElseIf clientstatus = "runninghigh" Then
 
                                 Me.Invoke(New MethodInvoker(Sub()
@@ -145,15 +145,15 @@ Partial Public Class Form1
                                                             End Sub))
 
                                 clientreconnect = 5
-                                GoTo losergotoheLpp
+                                GoTo nextmessage
                             ElseIf clientstatus = "runningsingle" Then
                                 Me.Invoke(New MethodInvoker(Sub() Rbn20.Checked = True))
                                 clientreconnect = 3
-                                GoTo losergotoheLpp
+                                GoTo nextmessage
                             ElseIf clientstatus = "paused" Then
                                 Me.Invoke(New MethodInvoker(Sub() Rbn20.Checked = True))
                                 clientreconnect = 2
-                                GoTo losergotoheLpp
+                                GoTo nextmessage
                             End If
 
                         ElseIf receiveData = "servercancompare" Then
@@ -172,7 +172,7 @@ Partial Public Class Form1
 
                                     clientreconnect = 32
 
-                                    GoTo losergotoheLpp
+                                    GoTo nextmessage
                                 ElseIf btnIn.Text = "Pause" Then 'force pause on the client
 
                                     Me.Invoke(New MethodInvoker(Sub()
@@ -184,7 +184,7 @@ Partial Public Class Form1
 
                                     clientreconnect = 62
 
-                                    GoTo losergotoheLpp
+                                    GoTo nextmessage
                                 End If
 
                             ElseIf clientstatus = "runninghigh" Then
@@ -200,7 +200,7 @@ Partial Public Class Form1
 
                                     clientreconnect = 52
 
-                                    GoTo losergotoheLpp
+                                    GoTo nextmessage
 
                                 ElseIf btnIn.Text = "Pause" Then 'force pause on the client
 
@@ -213,7 +213,7 @@ Partial Public Class Form1
 
                                     clientreconnect = 72
 
-                                    GoTo losergotoheLpp
+                                    GoTo nextmessage
                                 End If
 
                             ElseIf clientstatus = "runningsingle" Then
@@ -223,7 +223,7 @@ Partial Public Class Form1
                                     Me.Invoke(New MethodInvoker(Sub() Rbn20.Checked = True))
                                     clientreconnect = 32
 
-                                    GoTo losergotoheLpp
+                                    GoTo nextmessage
                                 End If
 
                             ElseIf clientstatus = "paused" Then
@@ -248,39 +248,39 @@ Partial Public Class Form1
                                 End If
                             End If
 
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
 
                         ElseIf receiveData = "oktoresume" Then
 
                             oktoresumeflag = 1
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
 
                         ElseIf receiveData = "clientstillingrace" Then
 
                             clientstillingraceflag = 1
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
 
                         ElseIf receiveData = "freesession" Then
 
                             transactiontype = "FreeSession"
                             Me.Invoke(New MethodInvoker(Sub() lbltransactiontype.Text = transactiontype))
                             freesessionflag = 1
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
 
                         ElseIf receiveData.Substring(0, 9) = "totaltime" Then
 
                             tcountsall = Val(receiveData.Substring(9)) 'global
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
 
                         ElseIf receiveData.Substring(0, 9) = "clientlow" Then
 
                             CPULow = Val(receiveData.Substring(9))
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
 
                         ElseIf receiveData.Substring(0, 10) = "clienthigh" Then
 
                             CPUHigh = Val(receiveData.Substring(10))
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
 
 
                         ElseIf receiveData.Substring(0, 10) = "miscamount" Then
@@ -290,68 +290,68 @@ Partial Public Class Form1
                                 Me.Invoke(New MethodInvoker(Sub() lblMiscSalesAmount.Text = "P " & dblitemsamount.ToString("N")))
                                 miscamountclientchangedflag = 1
                             End If
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
 
 
                         ElseIf receiveData.Substring(0, 10) = "tcountslow" Then
 
                             tcounts20 = Val(receiveData.Substring(10)) 'global
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
 
                         ElseIf receiveData.Substring(0, 10) = "totalpause" Then
 
                             pauseds = Val(receiveData.Substring(10)) 'global
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
 
 
                         ElseIf receiveData.Substring(0, 11) = "tcountshigh" Then
 
                             tcounts25 = Val(receiveData.Substring(11)) 'global
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
 
                         ElseIf receiveData.Substring(0, 12) = "clientsingle" Then
 
                             CPUSingle = Val(receiveData.Substring(12))
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
 
                         ElseIf receiveData.Substring(0, 12) = "clientstatus" Then
 
                             clientstatus = receiveData.Substring(12)
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
 
                         ElseIf receiveData.Substring(0, 11) = "clientgrace" Then
 
                             CGrace = Val(receiveData.Substring(11))
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
 
 
                         ElseIf receiveData.Substring(0, 12) = "employnamein" Then
 
                             emplogin = receiveData.Substring(12)
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
 
                         ElseIf receiveData.Substring(0, 13) = "clientminrent" Then
 
 
                             CMinRent = Val(receiveData.Substring(13))
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
 
                         ElseIf receiveData.Substring(0, 15) = "clientdatelogin" Then
 
 
                             dateloginsales = CDate(receiveData.Substring(15))
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
 
                         ElseIf receiveData.Substring(0, 17) = "clientgrosspcrent" Then
 
                             clientgrosspcrental = Val(receiveData.Substring(17))
 
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
 
                         ElseIf receiveData.Substring(0, 18) = "onconnecttotaltime" Then
                             onconnecttotaltime = Val(receiveData.Substring(18))
                             Activities.Write("requesttnumserver")
-                            GoTo losergotoheLpp
+                            GoTo nextmessage
 
                         ElseIf receiveData.Substring(0, 20) = "tnumserverfromclient" Then
                             tnumserverfromclient = Val(receiveData.Substring(20))
@@ -432,10 +432,10 @@ Partial Public Class Form1
                                             reinitialize()
 
 
-                                            GoTo flag100
+                                            GoTo markconnected
                                         Catch Except As Exception
                                                 reinitialize()
-                                            GoTo flag100
+                                            GoTo markconnected
                                         End Try
                                     End If
 
@@ -526,9 +526,9 @@ Partial Public Class Form1
 
                                     Try
                                         Stream.Close()
-                                        GoTo flag100
+                                        GoTo markconnected
                                     Catch exep As Exception
-                                        GoTo flag100 '  transfer to server sysdate and reinit client's sysdate
+                                        GoTo markconnected '  transfer to server sysdate and reinit client's sysdate
                                     End Try
 
 
@@ -585,7 +585,7 @@ Partial Public Class Form1
                                     LMyConnectionUpTimer.Close()
                                     LInsCMDUpTimer.Dispose()
                                 End If
-flag100:
+markconnected:
                                 getz()
                                 If z <> 101 Then
                                     connectionflag(z) = 1
@@ -622,9 +622,9 @@ flag100:
 
                                         Try
                                             Stream.Close()
-                                            GoTo flag101
+                                            GoTo markconnected2
                                         Catch exep As Exception
-                                            GoTo flag101 '  transfer to server sysdate and reinit client's sysdate
+                                            GoTo markconnected2 '  transfer to server sysdate and reinit client's sysdate
                                         End Try
 
                                     End If
@@ -750,7 +750,7 @@ flag100:
 
                                     reinitialize() 'on main form activities
                                 End If
-flag101:
+markconnected2:
                                 getz()
                                 If z <> 101 Then
                                     connectionflag(z) = 1
@@ -758,7 +758,7 @@ flag101:
                             End If
                         End If
 
-                        GoTo losergotoheLpp
+                        GoTo nextmessage
 
                     Catch exceps As Exception
                         If z <> 101 Then
@@ -769,7 +769,7 @@ flag101:
                         GoTo outermostloop
 
                     End Try
-losergotoheLpp:
+nextmessage:
                 End While
             Catch exceps As Exception
             End Try

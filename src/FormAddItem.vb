@@ -203,7 +203,7 @@ Public Class FormAddItem
         FormAddItem_Load(sender, e)
     End Sub
 
-    Private Sub txtitemname_KeyPress1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtitemname.KeyPress
+    Private Sub txtitemname_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtitemname.KeyPress
         If e.KeyChar = ChrW(Keys.Enter) Then txtprice1.Focus()
         Select Case Asc(e.KeyChar)
             ' The apostrophe is refused at the keyboard.

@@ -86,7 +86,7 @@ Public Class FormEmp
         dstime.Dispose()
         datime.Dispose()
         Conntime.Close()
-        Form8_Load(sender, e)
+        FormEmp_Load(sender, e)
     End Sub
 
 
@@ -94,7 +94,7 @@ Public Class FormEmp
         Me.Close()
     End Sub
 
-    Private Sub Form8_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormEmp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If employname = "Owner" Then
             Dim Conn As New OleDbConnection(myconnectionstringtime)
             Dim daPriv As New OleDbDataAdapter
@@ -313,7 +313,7 @@ Public Class FormEmp
             txtpassword.SelectAll()
             txtpassword.Focus()
         End Try
-        Form8_Load(sender, e)
+        FormEmp_Load(sender, e)
     End Sub
 
     Private Sub btndelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndelete.Click
@@ -347,7 +347,7 @@ Public Class FormEmp
         Else
             MsgBox("Employee name not deleted.", MsgBoxStyle.Information, "ZenraVex")
         End If
-        Form8_Load(sender, e)
+        FormEmp_Load(sender, e)
     End Sub
 
     Private Sub txtpasswordconfirmadd_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtpasswordconfirmadd.KeyPress

@@ -10,7 +10,7 @@ Partial Public Class MainForm
 
 
     Sub UDPArrival(ByVal vData As String)
-        recievedData = vData
+        receivedData = vData
         Dim i As Integer
         Dim ctr As Control
 
@@ -18,7 +18,7 @@ Partial Public Class MainForm
             ' The payload must equal the client's address, then "Start" or "Resume", then the
             ' access password, with no separators. Anything else, including an unknown address, is
             ' ignored.
-            If (recievedData = clientip(i) & "Start" & clientaccesspassword) Or (recievedData = clientip(i) & "Resume" & clientaccesspassword) Then 'computer wants to connect to server
+            If (receivedData = clientip(i) & "Start" & clientaccesspassword) Or (receivedData = clientip(i) & "Resume" & clientaccesspassword) Then 'computer wants to connect to server
                 MsgBox("Computer " & i & " is requesting for connection.", MsgBoxStyle.Information, "ZenraVex")
                 ' Only the first control named "lblNet" plus the computer number is hidden.
                 ' Computers are numbered 1 to nc.

@@ -406,7 +406,7 @@ Partial Public Class MainForm
     Private Const WM_CLOSE As Int32 = &H10
     Private tnuma As String ' Used for auto log out
     Private ctrllblnet As Control
-    Private recievedData As String
+    Private receivedData As String
 
 #Region " Declarations "
 
