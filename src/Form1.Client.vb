@@ -129,18 +129,18 @@ Partial Public Class Form1
         If miscamountclientchangedflag = 1 And Val(lbltransaction.Text) <> 0 Then
 
             miscamountclientchangedflag = 0
-            Dim cmdbtnin As OleDbCommand
-            Dim myconbtnin As OleDbConnection
-            myconbtnin = New OleDbConnection(myconnectionstringtime)
-            myconbtnin.Open()
-            cmdbtnin = New OleDbCommand("Update Timer Set OtherItemsTemp = ?, Quantity = '0',Particulars = '',ItemPrice = '0',ItemTotal = '0',Quantity2 = '0',Particulars2 = '',ItemPrice2 = '0',ItemTotal2 = '0',Quantity3 = '0',Particulars3 = '',ItemPrice3 = '0',ItemTotal3 = '0',Quantity4 = '0',Particulars4 = '',ItemPrice4 = '0',ItemTotal4 = '0',Quantity5 = '1',Particulars5 = 'no details from client computer',ItemPrice5 = ?,ItemTotal5 = ? where TextTNUM = ?", myconbtnin)
-            cmdbtnin.Parameters.AddWithValue("?", CStr(dblitemsamount))
-            cmdbtnin.Parameters.AddWithValue("?", CStr(dblitemsamount))
-            cmdbtnin.Parameters.AddWithValue("?", CStr(dblitemsamount))
-            cmdbtnin.Parameters.AddWithValue("?", lbltransaction.Text)
-            cmdbtnin.ExecuteNonQuery()
-            myconbtnin.Close()
-            cmdbtnin.Dispose()
+            Dim cmditems As OleDbCommand
+            Dim myconitems As OleDbConnection
+            myconitems = New OleDbConnection(myconnectionstringtime)
+            myconitems.Open()
+            cmditems = New OleDbCommand("Update Timer Set OtherItemsTemp = ?, Quantity = '0',Particulars = '',ItemPrice = '0',ItemTotal = '0',Quantity2 = '0',Particulars2 = '',ItemPrice2 = '0',ItemTotal2 = '0',Quantity3 = '0',Particulars3 = '',ItemPrice3 = '0',ItemTotal3 = '0',Quantity4 = '0',Particulars4 = '',ItemPrice4 = '0',ItemTotal4 = '0',Quantity5 = '1',Particulars5 = 'no details from client computer',ItemPrice5 = ?,ItemTotal5 = ? where TextTNUM = ?", myconitems)
+            cmditems.Parameters.AddWithValue("?", CStr(dblitemsamount))
+            cmditems.Parameters.AddWithValue("?", CStr(dblitemsamount))
+            cmditems.Parameters.AddWithValue("?", CStr(dblitemsamount))
+            cmditems.Parameters.AddWithValue("?", lbltransaction.Text)
+            cmditems.ExecuteNonQuery()
+            myconitems.Close()
+            cmditems.Dispose()
         End If
     End Sub
 

@@ -242,12 +242,12 @@ Partial Public Class Form1
         ' intpromocount is the number of whole promo cycles of promoindex + 1 hours already
         ' reached; with promoindex 10 and 23.5 hours accumulated it is Int(23.5 / 11) = 2.
         intpromocount = Int((taccumpresentall) / (promoindex + 1))
-        Dim righthourrange, lefthourrange As Integer
-        ' righthourrange and lefthourrange bracket the last hour of the current cycle, 32 and
+        Dim freehourstart, freehourend As Integer
+        ' freehourstart and freehourend bracket the last hour of the current cycle, 32 and
         ' 33 in the example above; during that hour the charge stays frozen, so that hour is
         ' free.
-        righthourrange = (promoindex + 1) * (intpromocount + 1) - 1
-        lefthourrange = (promoindex + 1) * (intpromocount + 1)
+        freehourstart = (promoindex + 1) * (intpromocount + 1) - 1
+        freehourend = (promoindex + 1) * (intpromocount + 1)
         ' Blends the two hourly rates by the seconds spent at each; 1800 s at 20 and 5400 s at
         ' 25 gives 0.25 * 20 + 0.75 * 25 = 23.75 per hour.
         dbldiscountindex = tcounts20 / (tcounts20 + tcounts25) * ratelow + tcounts25 / (tcounts20 + tcounts25) * ratehigh
@@ -288,15 +288,15 @@ Partial Public Class Form1
             Label19.Text = ""
         ElseIf taccumpresentall > promoindex Then
 
-            ' Inside the free hour the bill is taken at righthourrange rather than at the
-            ' present hours, so it does not grow until lefthourrange.
-            If taccumpresentall >= righthourrange And taccumpresentall <= lefthourrange Then
+            ' Inside the free hour the bill is taken at freehourstart rather than at the
+            ' present hours, so it does not grow until freehourend.
+            If taccumpresentall >= freehourstart And taccumpresentall <= freehourend Then
 
                 ' When the stored hours end in the last hour of a cycle, the fraction is
                 ' dropped and the cycle count is taken relative to those whole hours.
                 If (Int(taccumpreviousall) + 1) Mod (promoindex + 1) = 0 Then
                     taccumpreviousall = Int(taccumpreviousall)
-                    intpromocount = (righthourrange - Int(taccumpreviousall)) / (1 + promoindex)
+                    intpromocount = (freehourstart - Int(taccumpreviousall)) / (1 + promoindex)
                 End If
                 ' While the grace period is counting down nothing is charged and no promo
                 ' hours are recorded.
@@ -306,9 +306,9 @@ Partial Public Class Form1
                 Else
                     ' Billed hours are the hours up to the free hour, less free hours already
                     ' earned, less hours from earlier sessions, priced at the blended rate.
-                    dblAmountallafterpromo = (righthourrange - intpromocount - taccumpreviousall) * dbldiscountindex
+                    dblAmountallafterpromo = (freehourstart - intpromocount - taccumpreviousall) * dbldiscountindex
                     tpromoavailed = intpromocount
-                    ' Free time runs out at lefthourrange; with promoindex 10, 2 cycles and
+                    ' Free time runs out at freehourend; with promoindex 10, 2 cycles and
                     ' 32.25 hours present, (10 * 3 + 3) - 32.25 = 0.75 hours, shown as 45
                     ' minutes.
                     Label19.Text = "Promo Time Left : " + secondstotime(((promoindex) * (intpromocount + 1) + (intpromocount + 1)) * 3600 - taccumpresentall * 3600)
@@ -322,7 +322,7 @@ Partial Public Class Form1
             Else
                 If (Int(taccumpreviousall) + 1) Mod (promoindex + 1) = 0 Then
                     taccumpreviousall = Int(taccumpreviousall)
-                    intpromocount = (righthourrange - Int(taccumpreviousall)) / (1 + promoindex)
+                    intpromocount = (freehourstart - Int(taccumpreviousall)) / (1 + promoindex)
                 End If
 
 

@@ -145,9 +145,9 @@ Partial Public Class Form1
                     getz()
                     notconnectedinflag = 0
                     intEmpLogEntryNumber = intEmpLogEntryNumber + 1
-                    Dim dis501 As String = employname & " - timer " & z & " log in not connected to client : TNUM = " & lbltransaction.Text
+                    Dim logtext As String = employname & " - timer " & z & " log in not connected to client : TNUM = " & lbltransaction.Text
                     Dim cmdinsert002 As New OleDbCommand("INSERT INTO EmpLogin (EmpName,DateIn,TimeIn,Dateout,Timeout,EntryNumber) VALUES (?,'" & Now & "','" & Now.ToShortTimeString & "','" & Now & "','" & Now.ToShortTimeString & "','" & intEmpLogEntryNumber & "')", conntimertime02)
-                    cmdinsert002.Parameters.AddWithValue("?", dis501)
+                    cmdinsert002.Parameters.AddWithValue("?", logtext)
                     cmdinsert002.ExecuteNonQuery()
                     cmdinsert002.Dispose()
                 End If
@@ -359,11 +359,11 @@ Partial Public Class Form1
                     getz()
                     notconnectedresumeflag = 0
                     intEmpLogEntryNumber = intEmpLogEntryNumber + 1
-                    Dim dis501 As String = employname & " - timer " & z & " resume not connected to client : TNUM = " & lbltransaction.Text
+                    Dim logtext As String = employname & " - timer " & z & " resume not connected to client : TNUM = " & lbltransaction.Text
                     ' The log entry reuses the update's connection, which stays open until after
                     ' this insert.
                     Dim cmdinsert002 As New OleDbCommand("INSERT INTO EmpLogin (EmpName,DateIn,TimeIn,Dateout,Timeout,EntryNumber) VALUES (?,'" & Now & "','" & Now.ToShortTimeString & "','" & Now & "','" & Now.ToShortTimeString & "','" & intEmpLogEntryNumber & "')", conntimertime05)
-                    cmdinsert002.Parameters.AddWithValue("?", dis501)
+                    cmdinsert002.Parameters.AddWithValue("?", logtext)
                     cmdinsert002.ExecuteNonQuery()
                     cmdinsert002.Dispose()
                 End If
@@ -438,9 +438,9 @@ Partial Public Class Form1
                     getz()
                     notconnectedinflag = 0
                     intEmpLogEntryNumber = intEmpLogEntryNumber + 1
-                    Dim dis501 As String = employname & " - timer " & z & " log in not connected to client : TNUM = " & lbltransaction.Text
+                    Dim logtext As String = employname & " - timer " & z & " log in not connected to client : TNUM = " & lbltransaction.Text
                     Dim cmdinsert002 As New OleDbCommand("INSERT INTO EmpLogin (EmpName,DateIn,TimeIn,Dateout,Timeout,EntryNumber) VALUES (?,'" & Now & "','" & Now.ToShortTimeString & "','" & Now & "','" & Now.ToShortTimeString & "','" & intEmpLogEntryNumber & "')", conntimertime02)
-                    cmdinsert002.Parameters.AddWithValue("?", dis501)
+                    cmdinsert002.Parameters.AddWithValue("?", logtext)
                     cmdinsert002.ExecuteNonQuery()
                     cmdinsert002.Dispose()
                 End If
@@ -642,9 +642,9 @@ Partial Public Class Form1
                     getz()
                     notconnectedresumeflag = 0
                     intEmpLogEntryNumber = intEmpLogEntryNumber + 1
-                    Dim dis501 As String = employname & " - timer " & z & " resume not connected to client : TNUM = " & lbltransaction.Text
+                    Dim logtext As String = employname & " - timer " & z & " resume not connected to client : TNUM = " & lbltransaction.Text
                     Dim cmdinsert002 As New OleDbCommand("INSERT INTO EmpLogin (EmpName,DateIn,TimeIn,Dateout,Timeout,EntryNumber) VALUES (?,'" & Now & "','" & Now.ToShortTimeString & "','" & Now & "','" & Now.ToShortTimeString & "','" & intEmpLogEntryNumber & "')", conntimertime05)
-                    cmdinsert002.Parameters.AddWithValue("?", dis501)
+                    cmdinsert002.Parameters.AddWithValue("?", logtext)
                     cmdinsert002.ExecuteNonQuery()
                     cmdinsert002.Dispose()
                 End If
@@ -833,10 +833,10 @@ Partial Public Class Form1
         AddSqlTextParameters(LCmdInsert, employname & " - timer " & z & " log out : TNUM = " & lbltransaction.Text, CStr(Now()), Now.ToShortTimeString(), CStr(Now()), Now.ToShortTimeString(), intEmpLogEntryNumber)
         LCmdInsert.ExecuteNonQuery()
         LCmdInsert.Dispose()
-        Dim LInsCMDDelTimer As New OleDbCommand("DELETE FROM Timer where (TextTNUM = ?)", LMyConnectionDelTimer)
-        AddSqlTextParameters(LInsCMDDelTimer, Val(lbltransaction.Text))
-        LInsCMDDelTimer.ExecuteNonQuery()
-        LInsCMDDelTimer.Dispose()
+        Dim LCmdDelTimer As New OleDbCommand("DELETE FROM Timer where (TextTNUM = ?)", LMyConnectionDelTimer)
+        AddSqlTextParameters(LCmdDelTimer, Val(lbltransaction.Text))
+        LCmdDelTimer.ExecuteNonQuery()
+        LCmdDelTimer.Dispose()
         LMyConnectionDelTimer.Close()
 
         outflag(z) = "out"

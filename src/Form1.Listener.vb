@@ -14,7 +14,7 @@ Partial Public Class Form1
         End If
 
         Dim flag As Integer
-        Dim CPULow, CPUHigh, CPUSingle, CGrace, CMinRent As Double
+        Dim clientratelow, clientratehigh, clientratesingle, CGrace, CMinRent As Double
 
         ''''sendee's code to read data sent from client
         Do
@@ -28,8 +28,8 @@ Partial Public Class Form1
         flag = 0
         While True
             gotonconnecttotaltimeflag = 0
-            Dim FPS As BinaryReader
-            Dim Activities As BinaryWriter
+            Dim reader As BinaryReader
+            Dim writer As BinaryWriter
             Dim receiveData As String
 
             Try
@@ -49,16 +49,16 @@ Partial Public Class Form1
                 Client = Listener.AcceptTcpClient
 
                 Stream = Client.GetStream
-                Activities = New BinaryWriter(Stream)
-                FPS = New BinaryReader(Stream)
+                writer = New BinaryWriter(Stream)
+                reader = New BinaryReader(Stream)
                 clientstillingraceflag = 0
 
-                Activities.Write("sysdateserver" & CStr(Now()))
+                writer.Write("sysdateserver" & CStr(Now()))
 
                 If nointernetaccess = 1 Then
-                    Activities.Write("dontallowinternetfromserver")
+                    writer.Write("dontallowinternetfromserver")
                 ElseIf nointernetaccess = 0 Then
-                    Activities.Write("allowinternetfromserver")
+                    writer.Write("allowinternetfromserver")
                 End If
                 While True
                     Try
@@ -66,7 +66,7 @@ Partial Public Class Form1
 
                         getz()
 
-                        receiveData = FPS.ReadString() ' read what's sent by the client... dito magsusulat ng form/response na ipapakita ng client
+                        receiveData = reader.ReadString() ' read what's sent by the client... dito magsusulat ng form/response na ipapakita ng client
                         If reinitializingflag = 1 Then
                             Thread.Sleep(1000)
                             GoTo nextmessage
@@ -78,9 +78,9 @@ Partial Public Class Form1
                             If clientstatus = "runningdual" Then
                                 If ratesingle <> 0 Then
                                     clientratemessage = "Client timer is not configured for single rate."
-                                ElseIf ratelow <> CPULow Then
+                                ElseIf ratelow <> clientratelow Then
                                     clientratemessage = "Client's Low Rate is different."
-                                ElseIf ratehigh <> CPUHigh Then
+                                ElseIf ratehigh <> clientratehigh Then
                                     clientratemessage = "Client's High Rate is different."
                                 ElseIf minrentalrate <> CMinRent Then
                                     clientratemessage = "Client's Minimum Rental Rate is different."
@@ -93,7 +93,7 @@ Partial Public Class Form1
                             ElseIf clientstatus = "runningsingle" Then
                                 If ratesingle = 0 Then
                                     clientratemessage = "Client timer is not configured for dual rate."
-                                ElseIf ratesingle <> CPUSingle Then
+                                ElseIf ratesingle <> clientratesingle Then
                                     clientratemessage = "Client's Single Rate is different."
                                 ElseIf minrentalrate <> CMinRent Then
                                     clientratemessage = "Client's Minimum Rental Rate is different."
@@ -107,7 +107,7 @@ Partial Public Class Form1
                                     "Please press 'Tools' then 'Send Settings to Clients'."
                             End If
                             If clientratemessage = "" Then 'rate is similar to client's, time can be requested
-                                Activities.Write("requesttotaltime")
+                                writer.Write("requesttotaltime")
                                 GoTo nextmessage
                             Else
                                 getz()
@@ -119,7 +119,7 @@ Partial Public Class Form1
                         ElseIf receiveData = "alcon2" Then
                             GoTo nextmessage
                         ElseIf receiveData = "clientrequesttimefromserver" Then
-                            Activities.Write("serversendsystime" & CStr(Now()))
+                            writer.Write("serversendsystime" & CStr(Now()))
                             GoTo nextmessage
                         ElseIf receiveData = "servercanconstructnew" Then
 
@@ -237,14 +237,14 @@ Partial Public Class Form1
                                     Dim LMyConnection As New OleDbConnection(myconnectionstringtime)
                                     LMyConnection.Open()
 
-                                    Dim LInsCMD As New OleDbCommand("Update Timer Set BtnInState = ?, TimeCounts20 = ?,TimeCounts25 = ?,RadioState = ?,DatePaused = ?,TotalTime = ? where TextTNUM = ?", LMyConnection)
-                                    AddSqlTextParameters(LInsCMD, btnIn.Text, tcounts20, tcounts25, lblrbn.Tag, Now(), tcountsall, Val(lbltransaction.Text))
+                                    Dim LCmdUpdate As New OleDbCommand("Update Timer Set BtnInState = ?, TimeCounts20 = ?,TimeCounts25 = ?,RadioState = ?,DatePaused = ?,TotalTime = ? where TextTNUM = ?", LMyConnection)
+                                    AddSqlTextParameters(LCmdUpdate, btnIn.Text, tcounts20, tcounts25, lblrbn.Tag, Now(), tcountsall, Val(lbltransaction.Text))
 
 
-                                    LInsCMD.ExecuteNonQuery()
+                                    LCmdUpdate.ExecuteNonQuery()
 
                                     LMyConnection.Close()
-                                    LInsCMD.Dispose()
+                                    LCmdUpdate.Dispose()
                                 End If
                             End If
 
@@ -274,12 +274,12 @@ Partial Public Class Form1
 
                         ElseIf receiveData.Substring(0, 9) = "clientlow" Then
 
-                            CPULow = Val(receiveData.Substring(9))
+                            clientratelow = Val(receiveData.Substring(9))
                             GoTo nextmessage
 
                         ElseIf receiveData.Substring(0, 10) = "clienthigh" Then
 
-                            CPUHigh = Val(receiveData.Substring(10))
+                            clientratehigh = Val(receiveData.Substring(10))
                             GoTo nextmessage
 
 
@@ -311,7 +311,7 @@ Partial Public Class Form1
 
                         ElseIf receiveData.Substring(0, 12) = "clientsingle" Then
 
-                            CPUSingle = Val(receiveData.Substring(12))
+                            clientratesingle = Val(receiveData.Substring(12))
                             GoTo nextmessage
 
                         ElseIf receiveData.Substring(0, 12) = "clientstatus" Then
@@ -350,7 +350,7 @@ Partial Public Class Form1
 
                         ElseIf receiveData.Substring(0, 18) = "onconnecttotaltime" Then
                             onconnecttotaltime = Val(receiveData.Substring(18))
-                            Activities.Write("requesttnumserver")
+                            writer.Write("requesttnumserver")
                             GoTo nextmessage
 
                         ElseIf receiveData.Substring(0, 20) = "tnumserverfromclient" Then
@@ -381,8 +381,8 @@ Partial Public Class Form1
                                 If tnumserver = 0 And tnumserverfromclient = 0 Then 'connection was just resumed, but no client timer started,'' its tnum and totaltime = 0
 
 
-                                    Activities.Write("serversendsystime" & CStr(Now()))
-                                    Activities.Write("requestclienttimer")
+                                    writer.Write("serversendsystime" & CStr(Now()))
+                                    writer.Write("requestclienttimer")
 
 
                                 ElseIf tnumserver = 0 And tnumserverfromclient <> 0 Then 'started and must load timer
@@ -407,11 +407,11 @@ Partial Public Class Form1
 
 
                                             Try
-                                                Activities.Write("tnumserver" & CStr(0))
+                                                writer.Write("tnumserver" & CStr(0))
                                             Catch exceps As Exception
                                             End Try
                                             Try
-                                                Activities.Write("out2")
+                                                writer.Write("out2")
                                             Catch exceps As Exception
 
                                             End Try
@@ -482,10 +482,10 @@ Partial Public Class Form1
                                         Me.Invoke(New MethodInvoker(Sub() lbltransaction.Text = ""))
 
                                         Try
-                                            Activities.Write("tnumserver" & CStr(0))
+                                            writer.Write("tnumserver" & CStr(0))
                                         Catch exceps As Exception
                                         End Try
-                                        Activities.Write("out2")
+                                        writer.Write("out2")
 
                                         Try
                                             Client.Close()
@@ -510,13 +510,13 @@ Partial Public Class Form1
 
                                     Dim LMyConnectionUpTimer As New OleDbConnection(myconnectionstringtime)
                                     LMyConnectionUpTimer.Open()
-                                    Dim LInsCMDUpTimer As New OleDbCommand("Update Timer Set TransferTag = 'transfer' where TextTNUM = ?", LMyConnectionUpTimer)
-                                    AddSqlTextParameters(LInsCMDUpTimer, Val(lbltransaction.Text))
+                                    Dim LCmdUpTimer As New OleDbCommand("Update Timer Set TransferTag = 'transfer' where TextTNUM = ?", LMyConnectionUpTimer)
+                                    AddSqlTextParameters(LCmdUpTimer, Val(lbltransaction.Text))
 
 
-                                    LInsCMDUpTimer.ExecuteNonQuery()
+                                    LCmdUpTimer.ExecuteNonQuery()
                                     LMyConnectionUpTimer.Close()
-                                    LInsCMDUpTimer.Dispose()
+                                    LCmdUpTimer.Dispose()
 
 
                                     Try
@@ -533,8 +533,8 @@ Partial Public Class Form1
 
 
                                 ElseIf tnumserver <> 0 And tnumserverfromclient <> 0 And tnumserver = tnumserverfromclient Then
-                                    Activities.Write("serversendsystime" & CStr(Now()))
-                                    Activities.Write("requestcompareclienttimer")
+                                    writer.Write("serversendsystime" & CStr(Now()))
+                                    writer.Write("requestcompareclienttimer")
                                 ElseIf tnumserver <> 0 And tnumserverfromclient <> 0 And tnumserver <> tnumserverfromclient Then
 
                                     reinitializingflag = 1
@@ -544,10 +544,10 @@ Partial Public Class Form1
 
                                     Dim LMyConnectionUpTimer As New OleDbConnection(myconnectionstringtime)
                                     LMyConnectionUpTimer.Open()
-                                    Dim LInsCMDUpTimer As New OleDbCommand("Update Timer Set TransferTag = 'transfer' where TextTNUM = ?", LMyConnectionUpTimer)
-                                    AddSqlTextParameters(LInsCMDUpTimer, Val(lbltransaction.Text))
+                                    Dim LCmdUpTimer As New OleDbCommand("Update Timer Set TransferTag = 'transfer' where TextTNUM = ?", LMyConnectionUpTimer)
+                                    AddSqlTextParameters(LCmdUpTimer, Val(lbltransaction.Text))
 
-                                    LInsCMDUpTimer.ExecuteNonQuery()
+                                    LCmdUpTimer.ExecuteNonQuery()
                                     If tnumserverfromclient = 999999999 Then 'to transfer records from restoring
                                         intEmpLogEntryNumber = intEmpLogEntryNumber + 1
 
@@ -558,11 +558,11 @@ Partial Public Class Form1
                                         LCmdInsertBak.ExecuteNonQuery()
                                         LCmdInsertBak.Dispose()
                                         Try
-                                            Activities.Write("tnumserver" & CStr(0))
+                                            writer.Write("tnumserver" & CStr(0))
                                         Catch exceps As Exception
                                         End Try
                                         Try
-                                            Activities.Write("out2")
+                                            writer.Write("out2")
                                         Catch exceps As Exception
 
                                         End Try
@@ -583,7 +583,7 @@ Partial Public Class Form1
                                     End If
 
                                     LMyConnectionUpTimer.Close()
-                                    LInsCMDUpTimer.Dispose()
+                                    LCmdUpTimer.Dispose()
                                 End If
 markconnected:
                                 getz()
@@ -593,7 +593,7 @@ markconnected:
                             ElseIf onconnecttotaltime = 0 Then
 
                                 If tnumserver = 0 And tnumserverfromclient = 0 Then
-                                    If clientstillingraceflag = 1 Then clientstillingraceflag = 0 : Activities.Write("requestclienttimer")
+                                    If clientstillingraceflag = 1 Then clientstillingraceflag = 0 : writer.Write("requestclienttimer")
                                 ElseIf tnumserver <> 0 And tnumserverfromclient = 0 And (lbltransaction.Tag <> "transfer") Then
                                     If tcountsall > 5 * 60 Then  '' be sure haven't logged out first before resetting totaltime
 
@@ -604,13 +604,13 @@ markconnected:
 
                                         Dim LMyConnectionUpTimer As New OleDbConnection(myconnectionstringtime)
                                         LMyConnectionUpTimer.Open()
-                                        Dim LInsCMDUpTimer As New OleDbCommand("Update Timer Set TransferTag = 'transfer' where TextTNUM = ?", LMyConnectionUpTimer)
-                                        AddSqlTextParameters(LInsCMDUpTimer, Val(lbltransaction.Text))
+                                        Dim LCmdUpTimer As New OleDbCommand("Update Timer Set TransferTag = 'transfer' where TextTNUM = ?", LMyConnectionUpTimer)
+                                        AddSqlTextParameters(LCmdUpTimer, Val(lbltransaction.Text))
 
 
-                                        LInsCMDUpTimer.ExecuteNonQuery()
+                                        LCmdUpTimer.ExecuteNonQuery()
                                         LMyConnectionUpTimer.Close()
-                                        LInsCMDUpTimer.Dispose()
+                                        LCmdUpTimer.Dispose()
 
 
                                         Try
@@ -693,11 +693,11 @@ markconnected:
                                         LCmdInsert.ExecuteNonQuery()
                                         LCmdInsert.Dispose()
 
-                                        Dim LInsCMDDelTimer As New OleDbCommand("DELETE FROM Timer where (TextTNUM = ?)", LMyConnectionDelTimer)
-                                        AddSqlTextParameters(LInsCMDDelTimer, tnumserver)
+                                        Dim LCmdDelTimer As New OleDbCommand("DELETE FROM Timer where (TextTNUM = ?)", LMyConnectionDelTimer)
+                                        AddSqlTextParameters(LCmdDelTimer, tnumserver)
 
-                                        LInsCMDDelTimer.ExecuteNonQuery()
-                                        LInsCMDDelTimer.Dispose()
+                                        LCmdDelTimer.ExecuteNonQuery()
+                                        LCmdDelTimer.Dispose()
 
 
                                         LMyConnectionDelTimer.Close()
@@ -714,7 +714,7 @@ markconnected:
 
                                         tnumserver = 0
 
-                                        Activities.Write("tnumserver" & CStr(tnumserver))
+                                        writer.Write("tnumserver" & CStr(tnumserver))
 
                                         Try
                                             Client.Close()
@@ -738,7 +738,7 @@ markconnected:
 
 
                                     reinitializingflag = 1
-                                    Activities.Write("out2")
+                                    writer.Write("out2")
                                     Try
                                         Client.Close()
                                     Catch expt As Exception

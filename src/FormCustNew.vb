@@ -27,11 +27,11 @@ Public Class FormCustNew
                 txtpassword.Focus()
                 Exit Sub
             End If
-            Dim myconnectionstring As New System.Data.OleDb.OleDbConnection(myconnectionstringcust)
+            Dim myconnection As New System.Data.OleDb.OleDbConnection(myconnectionstringcust)
             Dim mydataadapter As New OleDb.OleDbDataAdapter
             Dim mydataset As New DataSet
-            myconnectionstring.Open()
-            Dim cmd As New OleDb.OleDbCommand("Select * from Passname where CustomerName = ? ", myconnectionstring)
+            myconnection.Open()
+            Dim cmd As New OleDb.OleDbCommand("Select * from Passname where CustomerName = ? ", myconnection)
             cmd.Parameters.AddWithValue("@CustomerName", txtname.Text)
             mydataadapter.SelectCommand = cmd
             mydataset.Clear()
@@ -40,13 +40,13 @@ Public Class FormCustNew
             Dim i As Integer = Me.BindingContext.Item(mydataset, "Passname").Count
 
             If i = 0 Then
-                Dim myconnectionstring2 As New System.Data.OleDb.OleDbConnection(myconnectionstringcust)
-                myconnectionstring2.Open()
-                Dim cmd2 As New OleDb.OleDbCommand("INSERT INTO Passname(CustomerName,CustomerPassword,DateRegistered) VALUES (? , ?,now)", myconnectionstring2)
+                Dim myconnection2 As New System.Data.OleDb.OleDbConnection(myconnectionstringcust)
+                myconnection2.Open()
+                Dim cmd2 As New OleDb.OleDbCommand("INSERT INTO Passname(CustomerName,CustomerPassword,DateRegistered) VALUES (? , ?,now)", myconnection2)
                 cmd2.Parameters.AddWithValue("@CustomerName", txtname.Text)
                 cmd2.Parameters.AddWithValue("@CustomerPassword", Me.txtpassword.Text)
                 cmd2.ExecuteNonQuery()
-                myconnectionstring2.Close()
+                myconnection2.Close()
                 cmd2.Dispose()
                 MsgBox(vbCrLf & vbCrLf & "New name created." & "                " & vbCrLf & vbCrLf, MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "ZenraVex")
                 Me.Close()
@@ -57,7 +57,7 @@ Public Class FormCustNew
             End If
 
             cmd.Dispose()
-            myconnectionstring.Close()
+            myconnection.Close()
         Else
             If txtname.Text = Nothing Then
                 MsgBox("Name field is empty.", MsgBoxStyle.Information, "ZenraVex")
@@ -75,11 +75,11 @@ Public Class FormCustNew
                 txtpasswordconfirm.Focus()
                 Exit Sub
             End If
-            Dim myconnectionstring As New System.Data.OleDb.OleDbConnection(myconnectionstringcust)
+            Dim myconnection As New System.Data.OleDb.OleDbConnection(myconnectionstringcust)
             Dim mydataadapter As New OleDb.OleDbDataAdapter
             Dim mydataset As New DataSet
-            myconnectionstring.Open()
-            Dim cmd As New OleDb.OleDbCommand("Select * from Passname where (CustomerName = ?) AND (CustomerPassword = ?)", myconnectionstring)
+            myconnection.Open()
+            Dim cmd As New OleDb.OleDbCommand("Select * from Passname where (CustomerName = ?) AND (CustomerPassword = ?)", myconnection)
             cmd.Parameters.AddWithValue("@CustomerName", txtname.Text)
             cmd.Parameters.AddWithValue("@CustomerPassword", txtpassword.Text)
             mydataadapter.SelectCommand = cmd
@@ -89,14 +89,14 @@ Public Class FormCustNew
             Dim i As Integer = Me.BindingContext.Item(mydataset, "Passname").Count
 
             If i <> 0 Then
-                Dim myconnectionstring2 As New System.Data.OleDb.OleDbConnection(myconnectionstringcust)
-                myconnectionstring2.Open()
-                Dim cmd2 As New OleDb.OleDbCommand("Update Passname SET CustomerPassword = ? where (CustomerName = ?) AND (CustomerPassword = ?) ", myconnectionstring2)
+                Dim myconnection2 As New System.Data.OleDb.OleDbConnection(myconnectionstringcust)
+                myconnection2.Open()
+                Dim cmd2 As New OleDb.OleDbCommand("Update Passname SET CustomerPassword = ? where (CustomerName = ?) AND (CustomerPassword = ?) ", myconnection2)
                 cmd2.Parameters.AddWithValue("@NewPassword", txtpasswordconfirm.Text)
                 cmd2.Parameters.AddWithValue("@CustomerName", txtname.Text)
                 cmd2.Parameters.AddWithValue("@CustomerPassword", txtpassword.Text)
                 cmd2.ExecuteNonQuery()
-                myconnectionstring2.Close()
+                myconnection2.Close()
                 cmd2.Dispose()
 
                 MsgBox("Password changed.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "ZenraVex")
@@ -107,7 +107,7 @@ Public Class FormCustNew
             End If
 
             cmd.Dispose()
-            myconnectionstring.Close()
+            myconnection.Close()
 
         End If
 

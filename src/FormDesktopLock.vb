@@ -18,15 +18,15 @@ Public Class FormDesktopLock
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Try
             Dim registryval As Object
-            Dim i As Integer
-            Dim noviewbutton As RegistryKey
+            Dim nodrives As Integer
+            Dim machinekey2 As RegistryKey
             Dim regkey2 As RegistryKey
             Dim noview As Integer
             Dim hklm As RegistryKey
             Dim hkcu As RegistryKey
             hklm = Registry.LocalMachine
             hkcu = Registry.CurrentUser
-            i = 0
+            nodrives = 0
             noview = 0
 
             ' "Show All Drives" writes 0 to both values in both hives and returns before the masks
@@ -52,98 +52,98 @@ Public Class FormDesktopLock
             ' 67108863 is 2^26 - 1, one set bit per letter A..Z, so every drive starts hidden.
             ' Each checked box clears its own bit. For example, C and D checked gives 67108863 - 4
             ' - 8 = 67108851. Only A..O have boxes, so P..Z always stay set.
-            i = 67108863
+            nodrives = 67108863
 
             ' Subtracting is only correct because each bit is set in the start value and each box
             ' subtracts it at most once. A new box must use a power of two not used by any other
             ' box.
             If Me.cbxa.Checked = True Then
-                i = i - 1
+                nodrives = nodrives - 1
                 ' Tag mirrors the checked state as 1 or 0 each time Apply runs.
                 Me.cbxa.Tag = 1
             ElseIf Me.cbxa.Checked = False Then
                 Me.cbxa.Tag = 0
             End If
             If Me.cbxb.Checked = True Then
-                i = i - 2
+                nodrives = nodrives - 2
                 Me.cbxb.Tag = 1
             ElseIf Me.cbxb.Checked = False Then
                 Me.cbxb.Tag = 0
             End If
             If Me.cbxc.Checked = True Then
-                i = i - 4
+                nodrives = nodrives - 4
                 Me.cbxc.Tag = 1
             ElseIf Me.cbxc.Checked = False Then
                 Me.cbxc.Tag = 0
             End If
             If Me.cbxd.Checked = True Then
-                i = i - 8
+                nodrives = nodrives - 8
                 Me.cbxd.Tag = 1
             ElseIf Me.cbxd.Checked = False Then
                 Me.cbxd.Tag = 0
             End If
             If Me.cbxe.Checked = True Then
-                i = i - 16
+                nodrives = nodrives - 16
                 Me.cbxe.Tag = 1
             ElseIf Me.cbxe.Checked = False Then
                 Me.cbxe.Tag = 0
             End If
             If Me.cbxf.Checked = True Then
-                i = i - 32
+                nodrives = nodrives - 32
                 Me.cbxf.Tag = 1
             ElseIf Me.cbxf.Checked = False Then
                 Me.cbxf.Tag = 0
             End If
             If Me.cbxg.Checked = True Then
-                i = i - 64
+                nodrives = nodrives - 64
                 Me.cbxg.Tag = 1
             ElseIf Me.cbxg.Checked = False Then
                 Me.cbxg.Tag = 0
             End If
             If Me.cbxh.Checked = True Then
-                i = i - 128
+                nodrives = nodrives - 128
                 Me.cbxh.Tag = 1
             ElseIf Me.cbxh.Checked = False Then
                 Me.cbxh.Tag = 0
             End If
             If Me.cbxi.Checked = True Then
-                i = i - 256
+                nodrives = nodrives - 256
                 Me.cbxi.Tag = 1
             ElseIf Me.cbxi.Checked = False Then
                 Me.cbxi.Tag = 0
             End If
             If Me.cbxj.Checked = True Then
-                i = i - 512
+                nodrives = nodrives - 512
                 Me.cbxj.Tag = 1
             ElseIf Me.cbxj.Checked = False Then
                 Me.cbxj.Tag = 0
             End If
             If Me.cbxk.Checked = True Then
-                i = i - 1024
+                nodrives = nodrives - 1024
                 Me.cbxk.Tag = 1
             ElseIf Me.cbxk.Checked = False Then
                 Me.cbxk.Tag = 0
             End If
             If Me.cbxl.Checked = True Then
-                i = i - 2048
+                nodrives = nodrives - 2048
                 Me.cbxl.Tag = 1
             ElseIf Me.cbxl.Checked = False Then
                 Me.cbxl.Tag = 0
             End If
             If Me.cbxm.Checked = True Then
-                i = i - 4096
+                nodrives = nodrives - 4096
                 Me.cbxm.Tag = 1
             ElseIf Me.cbxm.Checked = False Then
                 Me.cbxm.Tag = 0
             End If
             If Me.cbxn.Checked = True Then
-                i = i - 8192
+                nodrives = nodrives - 8192
                 Me.cbxn.Tag = 1
             ElseIf Me.cbxn.Checked = False Then
                 Me.cbxn.Tag = 0
             End If
             If Me.cbxo.Checked = True Then
-                i = i - 16384
+                nodrives = nodrives - 16384
                 Me.cbxo.Tag = 1
             ElseIf Me.cbxo.Checked = False Then
                 Me.cbxo.Tag = 0
@@ -246,15 +246,15 @@ Public Class FormDesktopLock
             End If
 
             ' Boxing the Integer makes SetValue store it as a DWORD.
-            registryval = i
+            registryval = nodrives
             regkey2 = hkcu.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer")
             regkey2.SetValue("NoDrives", registryval)
             regkey2.SetValue("NoViewOnDrive", noview)
             regkey2.Close()
-            noviewbutton = hklm.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer")
-            noviewbutton.SetValue("NoDrives", registryval)
-            noviewbutton.SetValue("NoViewOnDrive", noview)
-            noviewbutton.Close()
+            machinekey2 = hklm.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer")
+            machinekey2.SetValue("NoDrives", registryval)
+            machinekey2.SetValue("NoViewOnDrive", noview)
+            machinekey2.Close()
             MsgBox("The new settings will be in effect after a reboot.", MsgBoxStyle.Information, "ZenraVex")
             ' Set before Close so the Closing handler lets the form go.
             Me.allowcloseflag = 1
@@ -328,12 +328,12 @@ Public Class FormDesktopLock
         End If
         ' Runs after the enable pass because that pass re-enables every box, including the system
         ' drive's. This re-locks it and keeps its bit cleared in both masks.
-        Dim ds As String
-        ds = Environment.SystemDirectory
-        ds = Strings.Left(ds, 1).ToLower
+        Dim systemdrive As String
+        systemdrive = Environment.SystemDirectory
+        systemdrive = Strings.Left(systemdrive, 1).ToLower
         ' Only C, D and E are handled. On any other system drive letter, no box is locked or
         ' forced on.
-        Select Case ds
+        Select Case systemdrive
             Case "c"
                 Me.cbxc.Enabled = False
                 Me.CheckBoxc.Enabled = False
@@ -357,10 +357,10 @@ Public Class FormDesktopLock
     ''' CheckedChanged handler.
     ''' </summary>
     Private Sub FormDesktopLock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim ds As String
-        ds = Environment.SystemDirectory
-        ds = Strings.Left(ds, 1).ToLower
-        Select Case ds
+        Dim systemdrive As String
+        systemdrive = Environment.SystemDirectory
+        systemdrive = Strings.Left(systemdrive, 1).ToLower
+        Select Case systemdrive
             Case "c"
                 Me.cbxc.Enabled = False
                 Me.CheckBoxc.Enabled = False

@@ -293,11 +293,11 @@ Public Class FormEmp
             datime.Fill(dstime, "Emppassname")
 
             If Me.BindingContext(dstime, "Emppassname").Count = 0 Then
-                Dim content76 As New OleDbCommand("INSERT INTO Emppassname(EmpName,EmployeePassword) VALUES (? , ?)", Conntime)
-                content76.Parameters.AddWithValue("?", txtname.Text)
-                content76.Parameters.AddWithValue("?", txtpassword.Text)
-                content76.ExecuteNonQuery()
-                content76.Dispose()
+                Dim insertcommand As New OleDbCommand("INSERT INTO Emppassname(EmpName,EmployeePassword) VALUES (? , ?)", Conntime)
+                insertcommand.Parameters.AddWithValue("?", txtname.Text)
+                insertcommand.Parameters.AddWithValue("?", txtpassword.Text)
+                insertcommand.ExecuteNonQuery()
+                insertcommand.Dispose()
                 MsgBox("New employee name added.", MsgBoxStyle.Information, "ZenraVex")
             Else
                 MsgBox("Employee name already registered. Please choose another name.", MsgBoxStyle.Information, "ZenraVex")
@@ -334,10 +334,10 @@ Public Class FormEmp
             Dim datime As New OleDbDataAdapter
             Dim dstime As New DataSet
             Conntime.Open()
-            Dim content76 As New OleDbCommand("DELETE FROM Emppassname WHERE EmpName = ?", Conntime)
-            content76.Parameters.AddWithValue("?", ComboBox2.Text)
-            content76.ExecuteNonQuery()
-            content76.Dispose()
+            Dim deletecommand As New OleDbCommand("DELETE FROM Emppassname WHERE EmpName = ?", Conntime)
+            deletecommand.Parameters.AddWithValue("?", ComboBox2.Text)
+            deletecommand.ExecuteNonQuery()
+            deletecommand.Dispose()
             dstime.Dispose()
             datime.Dispose()
             Conntime.Close()
@@ -653,13 +653,13 @@ Public Class FormEmp
     End Sub
 
     Private Sub FormEmp_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Dim file131 As New IO.FileInfo(AppDomain.CurrentDomain.BaseDirectory & "interocu.dll")
-        file131.CopyTo(AppDomain.CurrentDomain.BaseDirectory & "interobc.dll", True)
+        Dim filecopycu As New IO.FileInfo(AppDomain.CurrentDomain.BaseDirectory & "interocu.dll")
+        filecopycu.CopyTo(AppDomain.CurrentDomain.BaseDirectory & "interobc.dll", True)
 
-        Dim file201 As New IO.FileInfo(AppDomain.CurrentDomain.BaseDirectory & "interops.dll")
-        file201.CopyTo(AppDomain.CurrentDomain.BaseDirectory & "interobs.dll", True)
+        Dim filecopys As New IO.FileInfo(AppDomain.CurrentDomain.BaseDirectory & "interops.dll")
+        filecopys.CopyTo(AppDomain.CurrentDomain.BaseDirectory & "interobs.dll", True)
 
-        Dim file541 As New IO.FileInfo(AppDomain.CurrentDomain.BaseDirectory & "interopt.dll")
-        file541.CopyTo(AppDomain.CurrentDomain.BaseDirectory & "interobt.dll", True)
+        Dim filecopyt As New IO.FileInfo(AppDomain.CurrentDomain.BaseDirectory & "interopt.dll")
+        filecopyt.CopyTo(AppDomain.CurrentDomain.BaseDirectory & "interobt.dll", True)
     End Sub
 End Class

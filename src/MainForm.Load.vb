@@ -457,8 +457,8 @@ Partial Public Class MainForm
                      MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "ZenraVex")
 
                 If result2 = MsgBoxResult.Yes Then
-                    Dim frmrepairrestorebytes2 As New FormRepairRestore() 'New class
-                    frmrepairrestorebytes2.ShowDialog()
+                    Dim frmrepairrestore As New FormRepairRestore()
+                    frmrepairrestore.ShowDialog()
                 Else
                     MsgBox("Please reinstall program if error persists.", _
                            MsgBoxStyle.Exclamation, "ZenraVex")
@@ -512,8 +512,8 @@ Partial Public Class MainForm
                      MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "ZenraVex")
 
                 If result2 = MsgBoxResult.Yes Then
-                    Dim frmrepairrestorebytes2 As New FormRepairRestore() 'New class
-                    frmrepairrestorebytes2.ShowDialog()
+                    Dim frmrepairrestore As New FormRepairRestore()
+                    frmrepairrestore.ShowDialog()
                 Else
                     MsgBox("Please reinstall program if error persists.", _
                            MsgBoxStyle.Exclamation, "ZenraVex")
@@ -602,8 +602,8 @@ Partial Public Class MainForm
                      MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "ZenraVex")
 
                 If result2 = MsgBoxResult.Yes Then
-                    Dim frmrepairrestorebytes2 As New FormRepairRestore() 'New class
-                    frmrepairrestorebytes2.ShowDialog()
+                    Dim frmrepairrestore As New FormRepairRestore()
+                    frmrepairrestore.ShowDialog()
                 Else
                     MsgBox("Please reinstall program if error persists.", _
                            MsgBoxStyle.Exclamation, "ZenraVex")
@@ -970,62 +970,62 @@ Partial Public Class MainForm
            New OleDb.OleDbConnection(myconnectionstringtime)
             Dim adminprivdataadapter1 As OleDb.OleDbDataAdapter = _
                 New OleDb.OleDbDataAdapter
-            Dim adminrestordatasetcreateview1 As DataSet = New DataSet
+            Dim adminprivdatasetcreateview1 As DataSet = New DataSet
             mycon4.Open()
 
             Dim admininternalcommand As OleDb.OleDbCommand = _
                     New OleDb.OleDbCommand("Select * from AdminPriv where Name='DoNotChange'" _
                     , mycon4)
             adminprivdataadapter1.SelectCommand = admininternalcommand
-            adminrestordatasetcreateview1.Clear()
-            adminprivdataadapter1.Fill(adminrestordatasetcreateview1, "AdminPriv")
+            adminprivdatasetcreateview1.Clear()
+            adminprivdataadapter1.Fill(adminprivdatasetcreateview1, "AdminPriv")
 
             lbltemp.DataBindings.Clear()
-            lbltemp.DataBindings.Add(New Binding("Text", adminrestordatasetcreateview1, _
+            lbltemp.DataBindings.Add(New Binding("Text", adminprivdatasetcreateview1, _
                         "AdminPriv.chkitems"))
             adminitems = Val(lbltemp.Text)
 
             lbltemp.DataBindings.Clear()
-            lbltemp.DataBindings.Add(New Binding("Text", adminrestordatasetcreateview1, _
+            lbltemp.DataBindings.Add(New Binding("Text", adminprivdatasetcreateview1, _
                         "AdminPriv.chkeditdatabase"))
             admindatabase = Val(lbltemp.Text)
 
             lbltemp.DataBindings.Clear()
-            lbltemp.DataBindings.Add(New Binding("Text", adminrestordatasetcreateview1, _
+            lbltemp.DataBindings.Add(New Binding("Text", adminprivdatasetcreateview1, _
                         "AdminPriv.chkemployees"))
             adminemployees = Val(lbltemp.Text)
 
             lbltemp.DataBindings.Clear()
-            lbltemp.DataBindings.Add(New Binding("Text", adminrestordatasetcreateview1, _
+            lbltemp.DataBindings.Add(New Binding("Text", adminprivdatasetcreateview1, _
                         "AdminPriv.chkrestoredatabase"))
             adminrestore = Val(lbltemp.Text)
 
             lbltemp.DataBindings.Clear()
-            lbltemp.DataBindings.Add(New Binding("Text", adminrestordatasetcreateview1, _
+            lbltemp.DataBindings.Add(New Binding("Text", adminprivdatasetcreateview1, _
                         "AdminPriv.chkmonthly"))
             adminmonthly = Val(lbltemp.Text)
 
             lbltemp.DataBindings.Clear()
-            lbltemp.DataBindings.Add(New Binding("Text", adminrestordatasetcreateview1, _
+            lbltemp.DataBindings.Add(New Binding("Text", adminprivdatasetcreateview1, _
                         "AdminPriv.chknetwork"))
             adminnetwork = Val(lbltemp.Text)
             ' adminrate always equals adminnetwork, because no separate rate column is read.
             adminrate = adminnetwork
 
             lbltemp.DataBindings.Clear()
-            lbltemp.DataBindings.Add(New Binding("Text", adminrestordatasetcreateview1, _
+            lbltemp.DataBindings.Add(New Binding("Text", adminprivdatasetcreateview1, _
                         "AdminPriv.chkfreesession"))
             adminfreesession = Val(lbltemp.Text)
 
             lbltemp.DataBindings.Clear()
-            lbltemp.DataBindings.Add(New Binding("Text", adminrestordatasetcreateview1, _
+            lbltemp.DataBindings.Add(New Binding("Text", adminprivdatasetcreateview1, _
                         "AdminPriv.chkdesktop"))
             admindesktop = Val(lbltemp.Text)
             lbltemp.DataBindings.Clear()
 
             admininternalcommand.Dispose()
             adminprivdataadapter1.Dispose()
-            adminrestordatasetcreateview1.Dispose()
+            adminprivdatasetcreateview1.Dispose()
             mycon4.Close()
 
             Dim ipdataadapter As OleDb.OleDbDataAdapter
@@ -1271,16 +1271,16 @@ Partial Public Class MainForm
 
                 'get client access password
 
-                Dim clientaccesscode As OleDb.OleDbCommand = New OleDb.OleDbCommand( _
+                Dim clientaccesscommand As OleDb.OleDbCommand = New OleDb.OleDbCommand( _
                 "Select * from SettingsIp where ComputerName ='ClientAccessPassword'", mycon)
-                ipdataadapter.SelectCommand = clientaccesscode
+                ipdataadapter.SelectCommand = clientaccesscommand
                 ipdataset.Clear()
                 ipdataadapter.Fill(ipdataset, "SettingsIp")
                 lbltemp.DataBindings.Add(New Binding("Text", ipdataset, _
                             "SettingsIp.IPAddress"))
                 clientaccesspassword = lbltemp.Text
                 lbltemp.DataBindings.Clear()
-                clientaccesscode.Dispose()
+                clientaccesscommand.Dispose()
                 If networkcontrol = "on" Then StartUDPReceiver()
 
             ElseIf networkcontrol = "off" Then
@@ -1332,9 +1332,9 @@ Partial Public Class MainForm
 
             End If
 
-            Dim icr As OleDb.OleDbCommand
-            icr = New OleDb.OleDbCommand("Select * from SettingsRate where ComputerName ='Computer Timer'", mycon)
-            ipdataadapter.SelectCommand = icr
+            Dim ratecommand As OleDb.OleDbCommand
+            ratecommand = New OleDb.OleDbCommand("Select * from SettingsRate where ComputerName ='Computer Timer'", mycon)
+            ipdataadapter.SelectCommand = ratecommand
             ipdataset.Clear()
             ipdataadapter.Fill(ipdataset, "SettingsRate")
             lbllow.DataBindings.Add(New Binding("Text", ipdataset, _
@@ -1488,7 +1488,7 @@ Partial Public Class MainForm
             lbltemp.DataBindings.Clear()
             lbltemp.Text = ""
 
-            icr.Dispose()
+            ratecommand.Dispose()
             Timertime.Start()
 
             mnuLogin.Enabled = False
@@ -1654,9 +1654,9 @@ Partial Public Class MainForm
             Catch ex44 As Exception
             End Try
 
-            Dim xcc As OleDb.OleDbCommand = New OleDb.OleDbCommand( _
+            Dim timerselectcommand As OleDb.OleDbCommand = New OleDb.OleDbCommand( _
             "Select * from Timer", mycon)
-            ipdataadapter.SelectCommand = xcc
+            ipdataadapter.SelectCommand = timerselectcommand
             ipdataset.Clear()
             ipdataadapter.Fill(ipdataset, "Timer")
 
@@ -1694,7 +1694,7 @@ Partial Public Class MainForm
 
                 Next
 
-                xcc.Dispose()
+                timerselectcommand.Dispose()
 
                 TimerProgressBar1.Start()
                 ipdataadapter.Dispose()
@@ -1720,7 +1720,7 @@ Partial Public Class MainForm
             deletenullcommand.ExecuteNonQuery()
             deletenullcommand.Dispose()
 
-            xcc.Dispose()
+            timerselectcommand.Dispose()
 
             Dim zdataset(101) As DataSet
 
@@ -2063,8 +2063,8 @@ Partial Public Class MainForm
                  MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "ZenraVex")
 
             If result2 = MsgBoxResult.Yes Then
-                Dim frmrepairrestorebytes2 As New FormRepairRestore() 'New class
-                frmrepairrestorebytes2.ShowDialog()
+                Dim frmrepairrestore As New FormRepairRestore()
+                frmrepairrestore.ShowDialog()
                 ' Loading stopped part way, the window may be disabled: the databases are read
                 ' anew on the next start.
                 MsgBox("Please restart this program.", MsgBoxStyle.Information, Me.Text)

@@ -82,18 +82,18 @@ Partial Public Class MainForm
                     intEmpLogEntryNumber += 1
                     Dim strempname As String = employname & " - timer " & CStr(i) & " transfer not connected to client : TNUM = " & frm(i).lbltransaction.Text
 
-                    Dim myConnectionefff As OleDbConnection
-                    Dim myCommandefff As OleDbCommand
+                    Dim myConnectionemplog As OleDbConnection
+                    Dim myCommandemplog As OleDbCommand
 
-                    myConnectionefff = New OleDbConnection(myconnectionstringtime)
-                    myConnectionefff.Open()
+                    myConnectionemplog = New OleDbConnection(myconnectionstringtime)
+                    myConnectionemplog.Open()
 
                     ' Doubling single quotes keeps an apostrophe in the name from ending the SQL
                     ' literal, e.g. Jo's becomes Jo''s.
-                    myCommandefff = New OleDbCommand("INSERT INTO EmpLogin (EmpName,DateIn,TimeIn,Dateout,Timeout,EntryNumber) VALUES ('" & Replace(strempname, "'", "''") & "','" & CStr(Now) & "','" & Now.ToShortTimeString & "','" & CStr(Now) & "','" & Now.ToShortTimeString & "','" & CStr(intEmpLogEntryNumber) & "')", myConnectionefff)
-                    myCommandefff.ExecuteNonQuery()
-                    myCommandefff.Dispose()
-                    myConnectionefff.Close()
+                    myCommandemplog = New OleDbCommand("INSERT INTO EmpLogin (EmpName,DateIn,TimeIn,Dateout,Timeout,EntryNumber) VALUES ('" & Replace(strempname, "'", "''") & "','" & CStr(Now) & "','" & Now.ToShortTimeString & "','" & CStr(Now) & "','" & Now.ToShortTimeString & "','" & CStr(intEmpLogEntryNumber) & "')", myConnectionemplog)
+                    myCommandemplog.ExecuteNonQuery()
+                    myCommandemplog.Dispose()
+                    myConnectionemplog.Close()
                 End If
 
             End If

@@ -165,10 +165,10 @@ Module Module1
             connectionrestoreinterops = "Provider=Microsoft.Jet.oLEDB.4.0;Data Source=" & AppDomain.CurrentDomain.BaseDirectory & "interopt.dll;Jet OLEDB:Database Password=" & dbp
             connectionrestoreinteroct = "Provider=Microsoft.Jet.oLEDB.4.0;Data Source=" & AppDomain.CurrentDomain.BaseDirectory & "interocu.dll;Jet OLEDB:Database Password=" & dbp
 
-            Dim mycncheckinterops As New OleDb.OleDbConnection(connectionrestoreinterops)
-            mycncheckinterops.Close()
-            Dim mycncheckinteroct As New OleDb.OleDbConnection(connectionrestoreinteroct)
-            mycncheckinteroct.Close()
+            Dim mycncheckinteropt As New OleDb.OleDbConnection(connectionrestoreinterops)
+            mycncheckinteropt.Close()
+            Dim mycncheckinterocu As New OleDb.OleDbConnection(connectionrestoreinteroct)
+            mycncheckinterocu.Close()
         Catch
         End Try
 

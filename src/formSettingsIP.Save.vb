@@ -405,12 +405,12 @@ Partial Public Class formSettingsIP
 
             ' Each CopyTo overwrites its target and throws if the source file is missing, which
             ' stops the handler before the form closes.
-            Dim dir3 As New IO.FileInfo(AppDomain.CurrentDomain.BaseDirectory & "interocu.dll")
-            dir3.CopyTo(AppDomain.CurrentDomain.BaseDirectory & "interobc.dll", True)
-            Dim dir4 As New IO.FileInfo(AppDomain.CurrentDomain.BaseDirectory & "interops.dll")
-            dir4.CopyTo(AppDomain.CurrentDomain.BaseDirectory & "interobs.dll", True)
-            Dim dir As New IO.FileInfo(AppDomain.CurrentDomain.BaseDirectory & "interopt.dll")
-            dir.CopyTo(AppDomain.CurrentDomain.BaseDirectory & "interobt.dll", True)
+            Dim filecopycu As New IO.FileInfo(AppDomain.CurrentDomain.BaseDirectory & "interocu.dll")
+            filecopycu.CopyTo(AppDomain.CurrentDomain.BaseDirectory & "interobc.dll", True)
+            Dim filecopys As New IO.FileInfo(AppDomain.CurrentDomain.BaseDirectory & "interops.dll")
+            filecopys.CopyTo(AppDomain.CurrentDomain.BaseDirectory & "interobs.dll", True)
+            Dim filecopyt As New IO.FileInfo(AppDomain.CurrentDomain.BaseDirectory & "interopt.dll")
+            filecopyt.CopyTo(AppDomain.CurrentDomain.BaseDirectory & "interobt.dll", True)
             ' Close raises the form's closing events. The End statement after it stops the whole
             ' process, so nothing later in the handler runs.
             Me.Close()
@@ -459,12 +459,12 @@ Partial Public Class formSettingsIP
                 cmd12.Dispose()
                 db1.Close()
 
-                Dim dir3 As New IO.FileInfo(AppDomain.CurrentDomain.BaseDirectory & "interocu.dll")
-                dir3.CopyTo(AppDomain.CurrentDomain.BaseDirectory & "interobc.dll", True)
-                Dim dir4 As New IO.FileInfo(AppDomain.CurrentDomain.BaseDirectory & "interops.dll")
-                dir4.CopyTo(AppDomain.CurrentDomain.BaseDirectory & "interobs.dll", True)
-                Dim dir As New IO.FileInfo(AppDomain.CurrentDomain.BaseDirectory & "interopt.dll")
-                dir.CopyTo(AppDomain.CurrentDomain.BaseDirectory & "interobt.dll", True)
+                Dim filecopycu As New IO.FileInfo(AppDomain.CurrentDomain.BaseDirectory & "interocu.dll")
+                filecopycu.CopyTo(AppDomain.CurrentDomain.BaseDirectory & "interobc.dll", True)
+                Dim filecopys As New IO.FileInfo(AppDomain.CurrentDomain.BaseDirectory & "interops.dll")
+                filecopys.CopyTo(AppDomain.CurrentDomain.BaseDirectory & "interobs.dll", True)
+                Dim filecopyt As New IO.FileInfo(AppDomain.CurrentDomain.BaseDirectory & "interopt.dll")
+                filecopyt.CopyTo(AppDomain.CurrentDomain.BaseDirectory & "interobt.dll", True)
                 Me.Close()
                 End
 
