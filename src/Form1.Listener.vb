@@ -53,7 +53,7 @@ Partial Public Class Form1
                 reader = New BinaryReader(Stream)
                 clientstillingraceflag = 0
 
-                writer.Write("sysdateserver" & CStr(Now()))
+                writer.Write("sysdateserver" & Now())
 
                 If nointernetaccess = 1 Then
                     writer.Write("dontallowinternetfromserver")
@@ -119,7 +119,7 @@ Partial Public Class Form1
                         ElseIf receiveData = "alcon2" Then
                             GoTo nextmessage
                         ElseIf receiveData = "clientrequesttimefromserver" Then
-                            writer.Write("serversendsystime" & CStr(Now()))
+                            writer.Write("serversendsystime" & Now())
                             GoTo nextmessage
                         ElseIf receiveData = "servercanconstructnew" Then
 
@@ -381,7 +381,7 @@ Partial Public Class Form1
                                 If tnumserver = 0 And tnumserverfromclient = 0 Then 'connection was just resumed, but no client timer started,'' its tnum and totaltime = 0
 
 
-                                    writer.Write("serversendsystime" & CStr(Now()))
+                                    writer.Write("serversendsystime" & Now())
                                     writer.Write("requestclienttimer")
 
 
@@ -407,7 +407,7 @@ Partial Public Class Form1
 
 
                                             Try
-                                                writer.Write("tnumserver" & CStr(0))
+                                                writer.Write("tnumserver0")
                                             Catch exceps As Exception
                                             End Try
                                             Try
@@ -482,7 +482,7 @@ Partial Public Class Form1
                                         Me.Invoke(New MethodInvoker(Sub() lbltransaction.Text = ""))
 
                                         Try
-                                            writer.Write("tnumserver" & CStr(0))
+                                            writer.Write("tnumserver0")
                                         Catch exceps As Exception
                                         End Try
                                         writer.Write("out2")
@@ -533,7 +533,7 @@ Partial Public Class Form1
 
 
                                 ElseIf tnumserver <> 0 And tnumserverfromclient <> 0 And tnumserver = tnumserverfromclient Then
-                                    writer.Write("serversendsystime" & CStr(Now()))
+                                    writer.Write("serversendsystime" & Now())
                                     writer.Write("requestcompareclienttimer")
                                 ElseIf tnumserver <> 0 And tnumserverfromclient <> 0 And tnumserver <> tnumserverfromclient Then
 
@@ -558,7 +558,7 @@ Partial Public Class Form1
                                         LCmdInsertBak.ExecuteNonQuery()
                                         LCmdInsertBak.Dispose()
                                         Try
-                                            writer.Write("tnumserver" & CStr(0))
+                                            writer.Write("tnumserver0")
                                         Catch exceps As Exception
                                         End Try
                                         Try
@@ -714,7 +714,7 @@ markconnected:
 
                                         tnumserver = 0
 
-                                        writer.Write("tnumserver" & CStr(tnumserver))
+                                        writer.Write("tnumserver" & tnumserver)
 
                                         Try
                                             Client.Close()

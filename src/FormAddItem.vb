@@ -23,7 +23,7 @@ Public Class FormAddItem
         If txtitemname.Text <> String.Empty Then
             ' Safe because the field is known non-empty here; only the first character is checked,
             ' so trailing spaces are kept.
-            If txtitemname.Text.Substring(0, 1).ToString = " " Then MsgBox("Please remove all leading spaces before the text.", _
+            If txtitemname.Text.Substring(0, 1) = " " Then MsgBox("Please remove all leading spaces before the text.", _
             MsgBoxStyle.Information, "ZenraVex") : txtitemname.Focus() : txtitemname.SelectAll() : Exit Sub
         End If
         '//////////////////////////////////////////////////////////////

@@ -6,7 +6,7 @@ Public Class FormSummary
 
     Public Sub timesummary(ByVal index As Integer, ByVal timeIn As String, ByVal notify As String, ByVal totalTime As String, ByVal amount As String)
         Do While ListView1.Items.Count < index
-            ListView1.Items.Add("Computer " & CStr(ListView1.Items.Count + 1)).SubItems.AddRange(New String() {"", "", "", ""})
+            ListView1.Items.Add("Computer " & (ListView1.Items.Count + 1)).SubItems.AddRange(New String() {"", "", "", ""})
         Loop
         With ListView1.Items(index - 1)
             .SubItems(1).Text = timeIn

@@ -47,12 +47,12 @@ Partial Public Class MainForm
 
             ' A button reading "Pause" means the timer is running.
             If frm(i).btnIn.Text = "Pause" Then
-                MsgBox("Please pause timer of Computer " & CStr(i) & ".", MsgBoxStyle.Information, "ZenraVex")
+                MsgBox("Please pause timer of Computer " & i & ".", MsgBoxStyle.Information, "ZenraVex")
                 Exit Sub
             End If
 
             If frm(i).btnOut.Enabled = False Then
-                MsgBox("Computer " & CStr(i) & " is not yet ready for transfer. Please try again.", MsgBoxStyle.Information, "ZenraVex")
+                MsgBox("Computer " & i & " is not yet ready for transfer. Please try again.", MsgBoxStyle.Information, "ZenraVex")
                 Exit Sub
             End If
 
@@ -70,7 +70,7 @@ Partial Public Class MainForm
                 End If
 
                 ' Yes aborts so staff can wait for the client. No forces the transfer.
-                If MsgBox("Computer " & CStr(i) & " is not connected. Wait for connection?" & vbCrLf & vbCrLf & "(Press 'No' to transfer anyway.)", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "ZenraVex") = MsgBoxResult.Yes Then
+                If MsgBox("Computer " & i & " is not connected. Wait for connection?" & vbCrLf & vbCrLf & "(Press 'No' to transfer anyway.)", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "ZenraVex") = MsgBoxResult.Yes Then
                     Exit Sub
                 Else
                     ' The value 11 marks a forced transfer of an unconnected source. It makes the
@@ -80,7 +80,7 @@ Partial Public Class MainForm
                     ' The entry number is incremented before the insert. The row records the
                     ' forced transfer, with identical in and out times.
                     intEmpLogEntryNumber += 1
-                    Dim strempname As String = employname & " - timer " & CStr(i) & " transfer not connected to client : TNUM = " & frm(i).lbltransaction.Text
+                    Dim strempname As String = employname & " - timer " & i & " transfer not connected to client : TNUM = " & frm(i).lbltransaction.Text
 
                     Dim myConnectionemplog As OleDbConnection
                     Dim myCommandemplog As OleDbCommand
@@ -90,7 +90,7 @@ Partial Public Class MainForm
 
                     ' Doubling single quotes keeps an apostrophe in the name from ending the SQL
                     ' literal, e.g. Jo's becomes Jo''s.
-                    myCommandemplog = New OleDbCommand("INSERT INTO EmpLogin (EmpName,DateIn,TimeIn,Dateout,Timeout,EntryNumber) VALUES ('" & Replace(strempname, "'", "''") & "','" & CStr(Now) & "','" & Now.ToShortTimeString & "','" & CStr(Now) & "','" & Now.ToShortTimeString & "','" & CStr(intEmpLogEntryNumber) & "')", myConnectionemplog)
+                    myCommandemplog = New OleDbCommand("INSERT INTO EmpLogin (EmpName,DateIn,TimeIn,Dateout,Timeout,EntryNumber) VALUES ('" & Replace(strempname, "'", "''") & "','" & Now & "','" & Now.ToShortTimeString & "','" & Now & "','" & Now.ToShortTimeString & "','" & intEmpLogEntryNumber & "')", myConnectionemplog)
                     myCommandemplog.ExecuteNonQuery()
                     myCommandemplog.Dispose()
                     myConnectionemplog.Close()
@@ -125,8 +125,8 @@ Partial Public Class MainForm
             Dim destinationstring As String
             ' These names must match ComputerName in the Timer table exactly, e.g. i = 7 gives
             ' "Computer 7".
-            sourcestring = "Computer " & CStr(i)
-            destinationstring = "Computer " & CStr(j)
+            sourcestring = "Computer " & i
+            destinationstring = "Computer " & j
 
 
             Dim myConnection3 As OleDbConnection
@@ -167,7 +167,7 @@ Partial Public Class MainForm
             myConnection5.Open()
 
             ' The transfer number is written to both Tnum and TextTNUM.
-            myCommand5 = New OleDbCommand("INSERT INTO Transfer(Tnum,TextTNUM,SourceComputer,DestinationComputer,DateTransfer,TimeTransfer,Empname) VALUES ('" & tnuma & "','" & tnuma & "','" & sourcestring & "','" & destinationstring & "','" & CStr(Now) & "','" & Now.ToShortTimeString & "','" & Replace(employname, "'", "''") & "')", myConnection5)
+            myCommand5 = New OleDbCommand("INSERT INTO Transfer(Tnum,TextTNUM,SourceComputer,DestinationComputer,DateTransfer,TimeTransfer,Empname) VALUES ('" & tnuma & "','" & tnuma & "','" & sourcestring & "','" & destinationstring & "','" & Now & "','" & Now.ToShortTimeString & "','" & Replace(employname, "'", "''") & "')", myConnection5)
 
             myCommand5.ExecuteNonQuery()
 
@@ -242,7 +242,7 @@ Partial Public Class MainForm
             frm(j).lbltransactiontype.DataBindings.Clear()
             frm(j).lblemplogin.DataBindings.Clear()
 
-            frm(j).Text = "Computer " & CStr(j)
+            frm(j).Text = "Computer " & j
 
 
             frm(j).lbltransaction.DataBindings.Add(New Binding("Text", myDataset2, "Timer.Tnum")) 'added 
@@ -271,7 +271,7 @@ Partial Public Class MainForm
                 ' The loop stops at the first control named Button101 and keeps it in
                 ' MyButton(101), tagged "open".
                 For Each ctrl In Me.Controls
-                    If ctrl.Name = "Button" & CStr(j) Then
+                    If ctrl.Name = "Button" & j Then
                         MyButton(j) = ctrl
                         MyButton(j).Tag = "open" 'added 
                         Exit For
@@ -469,7 +469,7 @@ Partial Public Class MainForm
 
         ' The row is found by the login date and time strings. Both must match how they were
         ' written at login, and DateIn is compared as a # date literal.
-        myCommand = New OleDbCommand("Update Emplogin Set DateOut = '" & datenow1 & "',TimeOut = '" & timeoutstring & "' where (DateIn = #" & CStr(Module1.timelogin) & "# and TimeIn= '" & strtimelogin & "')", myConnection)
+        myCommand = New OleDbCommand("Update Emplogin Set DateOut = '" & datenow1 & "',TimeOut = '" & timeoutstring & "' where (DateIn = #" & Module1.timelogin & "# and TimeIn= '" & strtimelogin & "')", myConnection)
 
         myCommand.ExecuteNonQuery()
         myCommand.Dispose()
@@ -481,7 +481,7 @@ Partial Public Class MainForm
         For cc = 1 To nc
 
             For Each ctrl In Me.Controls 'Look for Each control in the form
-                If ctrl.Name = "Button" & CStr(cc) Then
+                If ctrl.Name = "Button" & cc Then
                     ctrl.Enabled = False
                     Exit For
                 End If
@@ -539,7 +539,7 @@ Partial Public Class MainForm
             Label1.Text = employname
             For cc = 1 To nc
                 For Each ctrl In Me.Controls
-                    If ctrl.Name = "Button" & CStr(cc) Then
+                    If ctrl.Name = "Button" & cc Then
                         ctrl.Enabled = True
                         Exit For
                     End If
@@ -567,7 +567,7 @@ Partial Public Class MainForm
         If promoindex = 0 Or promoindex = 1000000 Then
             lblpromo.Text = "Promo = None"
         Else
-            lblpromo.Text = "Promo = " & CStr(promoindex) & " + 1"
+            lblpromo.Text = "Promo = " & promoindex & " + 1"
 
         End If
 

@@ -128,8 +128,8 @@ Partial Public Class MainForm
                 frm(j).lbltransaction.Tag = "transfer"
 
             End If
-                mycomp1 = "Computer " & CType(i, String)
-                mycomp2 = "Computer " & CType(j, String)
+                mycomp1 = "Computer " & i
+                mycomp2 = "Computer " & j
                 Dim con10 As New OleDbConnection(myconnectionstringtime)
                 Dim adp10 As New OleDbDataAdapter
                 Dim ds10 As New DataSet
@@ -160,12 +160,12 @@ Partial Public Class MainForm
                 ' follow the column order of the insert.
                 cmd5.Parameters.AddWithValue("?", If(tnuma, ""))
                 cmd5.Parameters.AddWithValue("?", If(tnuma, ""))
-                cmd5.Parameters.AddWithValue("?", CType(mycomp1, String))
-                cmd5.Parameters.AddWithValue("?", CType(mycomp2, String))
+                cmd5.Parameters.AddWithValue("?", mycomp1)
+                cmd5.Parameters.AddWithValue("?", mycomp2)
                 ' DateTransfer gets the full current date and time as text. TimeTransfer gets only
                 ' the short time.
                 cmd5.Parameters.AddWithValue("?", CType(Now, String))
-                cmd5.Parameters.AddWithValue("?", CType(Now.ToShortTimeString, String))
+                cmd5.Parameters.AddWithValue("?", Now.ToShortTimeString)
                 cmd5.Parameters.AddWithValue("?", If(employname, ""))
                 cmd5.ExecuteNonQuery()
                 cmd5.Dispose()
@@ -225,7 +225,7 @@ Partial Public Class MainForm
                 frm(j).lbltransactiontype.DataBindings.Clear()
                 frm(j).lblemplogin.DataBindings.Clear()
 
-                frm(j).Text = "Computer " & CType(j, String)
+                frm(j).Text = "Computer " & j
 
                 frm(j).lbltransaction.DataBindings.Add(New Binding("Text", ds6, "Timer.Tnum"))
                 frm(j).lblcompnametemp.DataBindings.Add(New Binding("Text", ds6, "Timer.ComputerName"))
@@ -248,7 +248,7 @@ Partial Public Class MainForm
 
                 If j = 101 Then
                     For Each ctrl In Me.Controls
-                        If ctrl.Name = "Button" & CType(j, String) Then
+                        If ctrl.Name = "Button" & j Then
                             MyButton(j) = ctrl
                             MyButton(j).Tag = "open"
                             Exit For
