@@ -184,10 +184,7 @@ Partial Public Class Form1
             btnsubmit_Click(sender, e)
         End If
 
-        Dim asciichar As Integer
-        asciichar = Asc(e.KeyChar)
-
-        Select Case asciichar
+        Select Case Asc(e.KeyChar)
             ' Blocks space, punctuation and codes above 122; letters, digits, "@" (64) and
             ' control keys below 32 such as Backspace and Enter still pass.
             Case 32 To 47, 58 To 63, 91 To 96, 123 To 255
@@ -206,10 +203,7 @@ Partial Public Class Form1
             txtnotifyminutes20.Focus()
         End If
 
-        Dim asciichar As Integer
-        asciichar = Asc(e.KeyChar)
-
-        Select Case asciichar
+        Select Case Asc(e.KeyChar)
             Case 32 To 47, 58 To 63, 91 To 96, 123 To 255
                 MsgBox("Invalid character used.", 64, "ZenraVex")
                 e.Handled = True
@@ -225,10 +219,7 @@ Partial Public Class Form1
             txtnotifyminutes25.Focus()
         End If
 
-        Dim asciichar As Integer
-        asciichar = Asc(e.KeyChar)
-
-        Select Case asciichar
+        Select Case Asc(e.KeyChar)
             Case 32 To 47, 58 To 63, 91 To 96, 123 To 255
                 MsgBox("Invalid character used.", 64, "ZenraVex")
                 e.Handled = True
@@ -441,10 +432,7 @@ Partial Public Class Form1
             txtpassword.Focus()
         End If
 
-        Dim asciichar As Integer
-        asciichar = Asc(e.KeyChar)
-
-        Select Case asciichar
+        Select Case Asc(e.KeyChar)
             Case 32 To 47, 58 To 63, 91 To 96, 123 To 255
                 MsgBox("Please use alphanumeric characters only.", 64, "ZenraVex")
                 e.Handled = True

@@ -32,8 +32,7 @@ Public Class FormAddItem
         Dim datasettime As DataSet = New DataSet
         Dim mycommandtime As OleDbCommand
         myconnectiontime.Open()
-        Dim strtime As String = "Select * from Items where ItemName = ? "
-        mycommandtime = New OleDbCommand(strtime, myconnectiontime)
+        mycommandtime = New OleDbCommand("Select * from Items where ItemName = ? ", myconnectiontime)
         mycommandtime.Parameters.AddWithValue("@ItemName", txtitemname.Text)
         dataadaptertime.SelectCommand = mycommandtime
         datasettime.Clear()
@@ -140,8 +139,7 @@ Public Class FormAddItem
         Dim datasetprice2 As DataSet = New DataSet
         Dim mycommandprice2 As OleDbCommand
         myconnectionprice2.Open()
-        Dim strprice2 As String = "Select * from Items where ItemName = ?"
-        mycommandprice2 = New OleDbCommand(strprice2, myconnectionprice2)
+        mycommandprice2 = New OleDbCommand("Select * from Items where ItemName = ?", myconnectionprice2)
         mycommandprice2.Parameters.AddWithValue("@ItemName", cbxitemname1.Text)
         dataadapterprice2.SelectCommand = mycommandprice2
         dataadapterprice2.Fill(datasetprice2, "Items")
@@ -167,8 +165,7 @@ Public Class FormAddItem
         Dim mycommandtime As OleDbCommand
         myconnectiontime.Open()
         Dim datasettime As DataSet = New DataSet
-        Dim strtime As String = "Select * from Timer"
-        mycommandtime = New OleDbCommand(strtime, myconnectiontime)
+        mycommandtime = New OleDbCommand("Select * from Timer", myconnectiontime)
         dataadaptertime.SelectCommand = mycommandtime
         dataadaptertime.Fill(datasettime, "Timer")
 

@@ -37,9 +37,7 @@ Public Class FormCustNew
             mydataset.Clear()
             mydataadapter.Fill(mydataset, "Passname")
 
-            Dim i As Integer = Me.BindingContext.Item(mydataset, "Passname").Count
-
-            If i = 0 Then
+            If Me.BindingContext.Item(mydataset, "Passname").Count = 0 Then
                 Dim myconnection2 As New System.Data.OleDb.OleDbConnection(myconnectionstringcust)
                 myconnection2.Open()
                 Dim cmd2 As New OleDb.OleDbCommand("INSERT INTO Passname(CustomerName,CustomerPassword,DateRegistered) VALUES (? , ?,now)", myconnection2)
@@ -86,9 +84,7 @@ Public Class FormCustNew
             mydataset.Clear()
             mydataadapter.Fill(mydataset, "Passname")
 
-            Dim i As Integer = Me.BindingContext.Item(mydataset, "Passname").Count
-
-            If i <> 0 Then
+            If Me.BindingContext.Item(mydataset, "Passname").Count <> 0 Then
                 Dim myconnection2 As New System.Data.OleDb.OleDbConnection(myconnectionstringcust)
                 myconnection2.Open()
                 Dim cmd2 As New OleDb.OleDbCommand("Update Passname SET CustomerPassword = ? where (CustomerName = ?) AND (CustomerPassword = ?) ", myconnection2)
@@ -117,8 +113,7 @@ Public Class FormCustNew
         If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Enter) Then
             Btnsubmit_Click(sender, e)
         End If
-        Dim asciival = Asc(e.KeyChar)
-        Select ((asciival))
+        Select Case Asc(e.KeyChar)
             Case 32 To 47, 58 To 63, 91 To 96, 123 To 255
                 MsgBox("Please use alphanumeric characters only.")
                 e.Handled = True
@@ -134,8 +129,7 @@ Public Class FormCustNew
             Me.txtpassword.Focus()
 
         End If
-        Dim asciival = Asc(e.KeyChar)
-        Select ((asciival))
+        Select Case Asc(e.KeyChar)
             Case 32 To 47, 58 To 63, 91 To 96, 123 To 255
                 MsgBox("Please use alphanumeric characters only.", MsgBoxStyle.Information, "ZenraVex")
                 e.Handled = True
@@ -146,8 +140,7 @@ Public Class FormCustNew
         If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Enter) Then
             Me.txtpasswordconfirm.Focus()
         End If
-        Dim asciival = Asc(e.KeyChar)
-        Select ((asciival))
+        Select Case Asc(e.KeyChar)
             Case 32 To 47, 58 To 63, 91 To 96, 123 To 255
                 MsgBox("Please use alphanumeric characters only.", MsgBoxStyle.Information, "ZenraVex")
                 e.Handled = True

@@ -218,8 +218,7 @@ Public Class FormEmp
         If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Return) Then
             Btnsubmit_Click(sender, e)
         Else
-            Dim keyascii As Integer = CInt(Asc(e.KeyChar))
-            Select Case keyascii
+            Select Case Asc(e.KeyChar)
                 Case 32
                     MsgBox("Please use alphanumeric characters only.", MsgBoxStyle.Information, "ZenraVex")
                     e.Handled = True
@@ -327,9 +326,7 @@ Public Class FormEmp
             MsgBox("Cannot delete account 'All'.", MsgBoxStyle.Information, "ZenraVex")
             Exit Sub
         End If
-        Dim answer3 As Integer
-        answer3 = MsgBox("Delete employee " & ComboBox2.Text & " ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
-        If answer3 = vbYes Then
+        If MsgBox("Delete employee " & ComboBox2.Text & " ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = vbYes Then
             Dim Conntime As New OleDbConnection(myconnectionstringtime)
             Dim datime As New OleDbDataAdapter
             Dim dstime As New DataSet
@@ -354,8 +351,7 @@ Public Class FormEmp
         If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Return) Then
             btnadd_Click(sender, e)
         Else
-            Dim keyascii As Integer = CInt(Asc(e.KeyChar))
-            Select Case keyascii
+            Select Case Asc(e.KeyChar)
                 Case 32
                     MsgBox("Please use alphanumeric characters only.", MsgBoxStyle.Information, "ZenraVex")
                     e.Handled = True
@@ -389,8 +385,7 @@ Public Class FormEmp
         If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Return) Then
             txtpassword.Focus()
         Else
-            Dim keyascii As Integer = CInt(Asc(e.KeyChar))
-            Select Case keyascii
+            Select Case Asc(e.KeyChar)
                 Case 32
                     MsgBox("Please use alphanumeric characters only.", MsgBoxStyle.Information, "ZenraVex")
                     e.Handled = True
@@ -414,8 +409,7 @@ Public Class FormEmp
         If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Return) Then
             txtpasswordconfirmadd.Focus()
         Else
-            Dim keyascii As Integer = CInt(Asc(e.KeyChar))
-            Select Case keyascii
+            Select Case Asc(e.KeyChar)
                 Case 32
                     MsgBox("Please use alphanumeric characters only.", MsgBoxStyle.Information, "ZenraVex")
                     e.Handled = True
@@ -439,8 +433,7 @@ Public Class FormEmp
         If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Return) Then
             txtnewpassword.Focus()
         Else
-            Dim keyascii As Integer = CInt(Asc(e.KeyChar))
-            Select Case keyascii
+            Select Case Asc(e.KeyChar)
                 Case 32
                     MsgBox("Please use alphanumeric characters only.", MsgBoxStyle.Information, "ZenraVex")
                     e.Handled = True
@@ -464,8 +457,7 @@ Public Class FormEmp
         If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Return) Then
             txtpasswordconfirm.Focus()
         Else
-            Dim keyascii As Integer = CInt(Asc(e.KeyChar))
-            Select Case keyascii
+            Select Case Asc(e.KeyChar)
                 Case 32
                     MsgBox("Please use alphanumeric characters only.", MsgBoxStyle.Information, "ZenraVex")
                     e.Handled = True

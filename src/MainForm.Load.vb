@@ -453,10 +453,8 @@ Partial Public Class MainForm
                 Catch ex32cust As Exception
                 End Try
 
-                Dim result2 As MsgBoxResult = MsgBox("Repair/Restore database?", _
-                     MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "ZenraVex")
-
-                If result2 = MsgBoxResult.Yes Then
+                If MsgBox("Repair/Restore database?", _
+                     MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "ZenraVex") = MsgBoxResult.Yes Then
                     Dim frmrepairrestore As New FormRepairRestore()
                     frmrepairrestore.ShowDialog()
                 Else
@@ -508,10 +506,8 @@ Partial Public Class MainForm
 
                 MsgBox(ex.ToString)
 
-                Dim result2 As MsgBoxResult = MsgBox("Repair/Restore database?", _
-                     MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "ZenraVex")
-
-                If result2 = MsgBoxResult.Yes Then
+                If MsgBox("Repair/Restore database?", _
+                     MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "ZenraVex") = MsgBoxResult.Yes Then
                     Dim frmrepairrestore As New FormRepairRestore()
                     frmrepairrestore.ShowDialog()
                 Else
@@ -598,10 +594,8 @@ Partial Public Class MainForm
 
                 MsgBox(ex.ToString)
 
-                Dim result2 As MsgBoxResult = MsgBox("Repair/Restore database?", _
-                     MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "ZenraVex")
-
-                If result2 = MsgBoxResult.Yes Then
+                If MsgBox("Repair/Restore database?", _
+                     MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "ZenraVex") = MsgBoxResult.Yes Then
                     Dim frmrepairrestore As New FormRepairRestore()
                     frmrepairrestore.ShowDialog()
                 Else
@@ -613,16 +607,13 @@ Partial Public Class MainForm
 
             End Try
             'If system time changed to a past time
-            Dim dtcurrent As Date
             Dim oldtime As String
-            Dim newtime As String
             Dim dtnewtime As Date
             Dim dtnewtimetemp As Date
             Dim elapsedtime As System.TimeSpan
-            dtcurrent = Now
             ' A negative value means the clock now reads earlier than the last recorded system
             ' time.
-            elapsedtime = dtcurrent.Subtract(initialtimesys)
+            elapsedtime = Now.Subtract(initialtimesys)
 
 
             If elapsedtime.TotalSeconds < 0 Then
@@ -675,7 +666,6 @@ Partial Public Class MainForm
                     ' drops the seconds, so their time columns usually show the same minute as the
                     ' login row.
                     dtnewtimetemp = System.DateTime.Now.AddSeconds(5)
-                    newtime = dtnewtimetemp.ToShortTimeString()
 
                     oldtime = "timeonrecord = " & dtnewtime.ToShortDateString _
                     & " " & dtnewtime.ToShortTimeString
@@ -727,7 +717,6 @@ Partial Public Class MainForm
                     timelogin = Now
                     strtimelogin = timelogin.ToShortTimeString
                     dtnewtimetemp = System.DateTime.Now.AddSeconds(5)
-                    newtime = dtnewtimetemp.ToShortTimeString()
 
                     oldtime = "oldtime = " & initialtimesys.ToShortDateString _
                     & " " & initialtimesys.ToShortTimeString
@@ -842,7 +831,6 @@ Partial Public Class MainForm
                     timelogin = Now
                     strtimelogin = timelogin.ToShortTimeString
                     dtnewtimetemp = System.DateTime.Now.AddSeconds(5)
-                    newtime = dtnewtimetemp.ToShortTimeString()
 
                     oldtime = "oldtime = " & initialtimesys.ToShortDateString _
                     & " " & initialtimesys.ToShortTimeString
@@ -1782,13 +1770,11 @@ Partial Public Class MainForm
 
                     If intbrownoutflag = 1 Then
                         dateafterbrownout = Now
-                        Dim elapsedtime2 As System.TimeSpan
-                        elapsedtime2 = dateafterbrownout.Subtract(dateofbrownout)
                         ' Every session restored from Timer gains the whole gap in its
                         ' BrownoutTime. For example, a last recorded time of 14:00:00 and a start
                         ' at 14:40:00 give 2400 seconds, so a stored 300 becomes 2700. This block
                         ' runs only when the power-cut form set intbrownoutflag.
-                        brownouttimenow = elapsedtime2.TotalSeconds
+                        brownouttimenow = dateafterbrownout.Subtract(dateofbrownout).TotalSeconds
                         brownouttime = brownouttime + brownouttimenow
 
                         Dim computername2 As String = "Computer " & i
@@ -1919,12 +1905,9 @@ Partial Public Class MainForm
             ' Computer 101 is handled outside the nc loop, so it is rebuilt whatever nc is. Its
             ' button Tag is "open" only when it has a saved session and "" otherwise. Numbered
             ' computers get "open" either way.
-            Dim computernamezz As String
-            computernamezz = "Computer 101"
             zdataset(101) = New DataSet
 
-            Dim commandzz As OleDb.OleDbCommand = New OleDb.OleDbCommand("Select * from Timer where (ComputerName='" _
-            & computernamezz & "')", mycon)
+            Dim commandzz As OleDb.OleDbCommand = New OleDb.OleDbCommand("Select * from Timer where (ComputerName='Computer 101')", mycon)
 
             ipdataadapter.SelectCommand = commandzz
 
@@ -2059,10 +2042,8 @@ Partial Public Class MainForm
 
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation, "ZenraVex")
 
-            Dim result2 As MsgBoxResult = MsgBox("Repair/Restore database?", _
-                 MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "ZenraVex")
-
-            If result2 = MsgBoxResult.Yes Then
+            If MsgBox("Repair/Restore database?", _
+                 MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "ZenraVex") = MsgBoxResult.Yes Then
                 Dim frmrepairrestore As New FormRepairRestore()
                 frmrepairrestore.ShowDialog()
                 ' Loading stopped part way, the window may be disabled: the databases are read

@@ -187,13 +187,11 @@ Partial Public Class MainForm
             Dim myDataset2 As DataSet
             myConnection2 = New OleDbConnection(myconnectionstringtime)
             myDataAdapter2 = New OleDbDataAdapter
-            Dim strCommand2 As String 'added
-            strCommand2 = "Computer " & CStr(j)
             myDataset2 = New DataSet
             myDataset2.Clear()
 
             ' This returns the renamed source row, now stored under the destination's name.
-            myCommand2 = New OleDbCommand("Select * from Timer where (ComputerName='" & strCommand2 & "')", myConnection2)
+            myCommand2 = New OleDbCommand("Select * from Timer where (ComputerName='" & destinationstring & "')", myConnection2)
             myDataAdapter2.SelectCommand = myCommand2
             myDataAdapter2.Fill(myDataset2, "Timer")
 

@@ -105,9 +105,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click
-        Dim response As MsgBoxResult
-        response = MsgBox("Quit Program?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "ZenraVex")
-        If response = MsgBoxResult.Yes Then
+        If MsgBox("Quit Program?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "ZenraVex") = MsgBoxResult.Yes Then
             Me.Close()
         End If
     End Sub
@@ -174,14 +172,12 @@ Partial Public Class MainForm
                 Dim con6 As New OleDbConnection(myconnectionstringtime)
                 Dim adp6 As New OleDbDataAdapter
                 Dim cmd4 As OleDbCommand
-                Dim dt6 As String
-                dt6 = "Computer " & CType(j, String)
                 Dim ds6 As New DataSet
                 ds6.Clear()
                 ' This query runs after the rename above, so filtering on the destination name
                 ' finds the row that was just moved.
                 cmd4 = New OleDbCommand("Select * from Timer where (ComputerName=?)", con6)
-                cmd4.Parameters.AddWithValue("?", dt6)
+                cmd4.Parameters.AddWithValue("?", mycomp2)
                 adp6.SelectCommand = cmd4
 
                 adp6.Fill(ds6, "Timer")

@@ -159,15 +159,15 @@ Module Module1
 
     Public Sub compactdb3()
         Try
-            Dim connectionrestoreinterops As String
-            Dim connectionrestoreinteroct As String
+            Dim connectioninteropt As String
+            Dim connectioninterocu As String
 
-            connectionrestoreinterops = "Provider=Microsoft.Jet.oLEDB.4.0;Data Source=" & AppDomain.CurrentDomain.BaseDirectory & "interopt.dll;Jet OLEDB:Database Password=" & dbp
-            connectionrestoreinteroct = "Provider=Microsoft.Jet.oLEDB.4.0;Data Source=" & AppDomain.CurrentDomain.BaseDirectory & "interocu.dll;Jet OLEDB:Database Password=" & dbp
+            connectioninteropt = "Provider=Microsoft.Jet.oLEDB.4.0;Data Source=" & AppDomain.CurrentDomain.BaseDirectory & "interopt.dll;Jet OLEDB:Database Password=" & dbp
+            connectioninterocu = "Provider=Microsoft.Jet.oLEDB.4.0;Data Source=" & AppDomain.CurrentDomain.BaseDirectory & "interocu.dll;Jet OLEDB:Database Password=" & dbp
 
-            Dim mycncheckinteropt As New OleDb.OleDbConnection(connectionrestoreinterops)
+            Dim mycncheckinteropt As New OleDb.OleDbConnection(connectioninteropt)
             mycncheckinteropt.Close()
-            Dim mycncheckinterocu As New OleDb.OleDbConnection(connectionrestoreinteroct)
+            Dim mycncheckinterocu As New OleDb.OleDbConnection(connectioninterocu)
             mycncheckinterocu.Close()
         Catch
         End Try
@@ -278,13 +278,9 @@ Module Module1
         frmSplash.Show()
 
         Try
-            Dim lpWindowname As String
-            lpWindowname = "ZenraVex Server - www.cafeadmin.example"
-            Dim hwnd As Long
             ' A window with exactly this title means another copy is already running, so End stops
             ' this process at once. The splash has already been shown by then and goes with it.
-            hwnd = FindWindow(vbNullString, lpWindowname)
-            If hwnd <> 0 Then
+            If FindWindow(vbNullString, "ZenraVex Server - www.cafeadmin.example") <> 0 Then
                 End
             End If
         Catch ex As Exception
