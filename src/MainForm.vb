@@ -274,7 +274,7 @@ Partial Public Class MainForm
 
     'Local Declarations
 
-#Region " Part 1 "
+#Region " Local Declarations "
     Dim tnummaxonrecord As Int32
     Dim salesmaxonrecord As Int32
     Dim salesEntryNumber As Long

@@ -12,9 +12,9 @@ Public Class StationTests
     Private main As MainForm
 
     ''' <summary>
-    ''' Seeds the rates and network settings, starts MainForm (its login dialog, still a stand-in,
-    ''' is dismissed; the staff name is the one the login would set) and enables it as the end of
-    ''' loading does. Port 0 means network control off; otherwise station 1 listens on that port.
+    ''' Seeds the rates and network settings, starts MainForm (its login dialog answered as Owner)
+    ''' and enables it as the end of loading does. Port 0 means network control off; otherwise
+    ''' station 1 listens on that port.
     ''' </summary>
     Private Function Start(Optional ByVal grace As Double = 0, Optional ByVal minrent As Double = 0, Optional ByVal port As Integer = 0, Optional ByVal promo As String = "10") As Form1
         FreshDatabases()
