@@ -54,8 +54,8 @@ Partial Public Class Form1
                 cmdnext1.Dispose()
                 myconnext1.Close()
 
-                outflag(z) = "out"
-                inflag(z) = ""
+                outflag(computernumber) = "out"
+                inflag(computernumber) = ""
                 btnIn.BackColor = System.Drawing.SystemColors.Control
                 lblnotifyall.BackColor = System.Drawing.SystemColors.Control
                 Me.Hide()
@@ -97,8 +97,8 @@ Partial Public Class Form1
                 cmdnext1.Dispose()
                 myconnext1.Close()
 
-                outflag(z) = "out"
-                inflag(z) = ""
+                outflag(computernumber) = "out"
+                inflag(computernumber) = ""
                 btnIn.BackColor = System.Drawing.SystemColors.Control
                 lblnotifyall.BackColor = System.Drawing.SystemColors.Control
                 Me.Hide()
@@ -155,10 +155,10 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub mnuFreeSession_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFreeSession.Click
-        getz()
+        getcomputernumber()
 
-        If connectionflag(z) = 0 And networkcontrol = "on" Then
-            MsgBox("Computer " & z & " is not connected.", MsgBoxStyle.Information, "ZenraVex")
+        If connectionflag(computernumber) = 0 And networkcontrol = "on" Then
+            MsgBox("Computer " & computernumber & " is not connected.", MsgBoxStyle.Information, "ZenraVex")
         Else
             If employname <> "Owner" Then
                 If adminfreesession = 0 Then

@@ -9,11 +9,11 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Private Sub mnuchangerate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuchangerate.Click
-        getz()
+        getcomputernumber()
         ' With And, the change still goes ahead offline: only a station that is disconnected while
         ' networking is on gets refused.
-        If connectionflag(z) = 0 And networkcontrol = "on" Then
-            MsgBox("Computer " & z & " is not connected.", 64, "ZenraVex")
+        If connectionflag(computernumber) = 0 And networkcontrol = "on" Then
+            MsgBox("Computer " & computernumber & " is not connected.", 64, "ZenraVex")
             Exit Sub
         End If
         If Rbn20.Checked = True Then
@@ -104,11 +104,11 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub mnucloseclientprogram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnucloseclientprogram.Click
-        getz()
+        getcomputernumber()
         ' With Or, a close request needs both networking on and a connected station, because it
         ' has nothing to do locally.
-        If connectionflag(z) = 0 Or networkcontrol = "off" Then
-            MsgBox("Computer " & z & " is not connected.", 64, "ZenraVex")
+        If connectionflag(computernumber) = 0 Or networkcontrol = "off" Then
+            MsgBox("Computer " & computernumber & " is not connected.", 64, "ZenraVex")
             Exit Sub
         End If
         Dim progname As String
@@ -133,9 +133,9 @@ Partial Public Class Form1
     ''' needs networking on and a connected station.
     ''' </summary>
     Private Sub mnudonotrunclient_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnudonotrunclient.Click
-        getz()
-        If connectionflag(z) = 0 Or networkcontrol = "off" Then
-            MsgBox("Computer " & z & " is not connected.", 64, Me.Text)
+        getcomputernumber()
+        If connectionflag(computernumber) = 0 Or networkcontrol = "off" Then
+            MsgBox("Computer " & computernumber & " is not connected.", 64, Me.Text)
             Exit Sub
         End If
         sendtoclient("serverdonotrun")

@@ -142,10 +142,10 @@ Partial Public Class Form1
                 ' Starting a session without a client connection leaves an EmpLogin entry with
                 ' identical in and out times. The entry number is advanced before it is written.
                 If notconnectedinflag = 1 Then
-                    getz()
+                    getcomputernumber()
                     notconnectedinflag = 0
                     intEmpLogEntryNumber = intEmpLogEntryNumber + 1
-                    Dim logtext As String = employname & " - timer " & z & " log in not connected to client : TNUM = " & lbltransaction.Text
+                    Dim logtext As String = employname & " - timer " & computernumber & " log in not connected to client : TNUM = " & lbltransaction.Text
                     Dim cmdinsert002 As New OleDbCommand("INSERT INTO EmpLogin (EmpName,DateIn,TimeIn,Dateout,Timeout,EntryNumber) VALUES (?,'" & Now & "','" & Now.ToShortTimeString & "','" & Now & "','" & Now.ToShortTimeString & "','" & intEmpLogEntryNumber & "')", conntimertime02)
                     cmdinsert002.Parameters.AddWithValue("?", logtext)
                     cmdinsert002.ExecuteNonQuery()
@@ -356,10 +356,10 @@ Partial Public Class Form1
 
 
                 If notconnectedresumeflag = 1 Then
-                    getz()
+                    getcomputernumber()
                     notconnectedresumeflag = 0
                     intEmpLogEntryNumber = intEmpLogEntryNumber + 1
-                    Dim logtext As String = employname & " - timer " & z & " resume not connected to client : TNUM = " & lbltransaction.Text
+                    Dim logtext As String = employname & " - timer " & computernumber & " resume not connected to client : TNUM = " & lbltransaction.Text
                     ' The log entry reuses the update's connection, which stays open until after
                     ' this insert.
                     Dim cmdinsert002 As New OleDbCommand("INSERT INTO EmpLogin (EmpName,DateIn,TimeIn,Dateout,Timeout,EntryNumber) VALUES (?,'" & Now & "','" & Now.ToShortTimeString & "','" & Now & "','" & Now.ToShortTimeString & "','" & intEmpLogEntryNumber & "')", conntimertime05)
@@ -435,10 +435,10 @@ Partial Public Class Form1
                     tnumserver = inttnummax
                 End If
                 If notconnectedinflag = 1 Then
-                    getz()
+                    getcomputernumber()
                     notconnectedinflag = 0
                     intEmpLogEntryNumber = intEmpLogEntryNumber + 1
-                    Dim logtext As String = employname & " - timer " & z & " log in not connected to client : TNUM = " & lbltransaction.Text
+                    Dim logtext As String = employname & " - timer " & computernumber & " log in not connected to client : TNUM = " & lbltransaction.Text
                     Dim cmdinsert002 As New OleDbCommand("INSERT INTO EmpLogin (EmpName,DateIn,TimeIn,Dateout,Timeout,EntryNumber) VALUES (?,'" & Now & "','" & Now.ToShortTimeString & "','" & Now & "','" & Now.ToShortTimeString & "','" & intEmpLogEntryNumber & "')", conntimertime02)
                     cmdinsert002.Parameters.AddWithValue("?", logtext)
                     cmdinsert002.ExecuteNonQuery()
@@ -639,10 +639,10 @@ Partial Public Class Form1
                 cmdupdate05.ExecuteNonQuery()
 
                 If notconnectedresumeflag = 1 Then
-                    getz()
+                    getcomputernumber()
                     notconnectedresumeflag = 0
                     intEmpLogEntryNumber = intEmpLogEntryNumber + 1
-                    Dim logtext As String = employname & " - timer " & z & " resume not connected to client : TNUM = " & lbltransaction.Text
+                    Dim logtext As String = employname & " - timer " & computernumber & " resume not connected to client : TNUM = " & lbltransaction.Text
                     Dim cmdinsert002 As New OleDbCommand("INSERT INTO EmpLogin (EmpName,DateIn,TimeIn,Dateout,Timeout,EntryNumber) VALUES (?,'" & Now & "','" & Now.ToShortTimeString & "','" & Now & "','" & Now.ToShortTimeString & "','" & intEmpLogEntryNumber & "')", conntimertime05)
                     cmdinsert002.Parameters.AddWithValue("?", logtext)
                     cmdinsert002.ExecuteNonQuery()
@@ -666,15 +666,16 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Sets z to this computer's number, read from the end of lblcompname as Btnin_Click reads it.
+    ''' Sets computernumber to this computer's number, read from the end of lblcompname as
+    ''' Btnin_Click reads it.
     ''' </summary>
-    Private Sub getz()
+    Private Sub getcomputernumber()
         If IsNumeric(lblcompname.Text.Substring(lblcompname.Text.Length - 3, 3)) Then
-            z = Int(lblcompname.Text.Substring(lblcompname.Text.Length - 3, 3))
+            computernumber = Int(lblcompname.Text.Substring(lblcompname.Text.Length - 3, 3))
         ElseIf IsNumeric(lblcompname.Text.Substring(lblcompname.Text.Length - 2, 2)) Then
-            z = Int(lblcompname.Text.Substring(lblcompname.Text.Length - 2, 2))
+            computernumber = Int(lblcompname.Text.Substring(lblcompname.Text.Length - 2, 2))
         Else
-            z = Int(lblcompname.Text.Substring(lblcompname.Text.Length - 1, 1))
+            computernumber = Int(lblcompname.Text.Substring(lblcompname.Text.Length - 1, 1))
         End If
     End Sub
 
@@ -804,7 +805,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Timeroktooutnopromo_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timeroktooutnopromo.Tick
         Timeroktooutnopromo.Stop()
-        getz()
+        getcomputernumber()
         tout = Now
         touts = timetoseconds(tout)
         datesales = Now.ToShortDateString()
@@ -830,7 +831,7 @@ Partial Public Class Form1
         LMyConnectionDelTimer.Open()
         intEmpLogEntryNumber = intEmpLogEntryNumber + 1
         Dim LCmdInsert As New OleDbCommand("INSERT INTO EmpLogin (EmpName,DateIn,TimeIn,Dateout,Timeout,EntryNumber) VALUES (?,?,?,?,?,?)", LMyConnectionDelTimer)
-        AddSqlTextParameters(LCmdInsert, employname & " - timer " & z & " log out : TNUM = " & lbltransaction.Text, CStr(Now()), Now.ToShortTimeString(), CStr(Now()), Now.ToShortTimeString(), intEmpLogEntryNumber)
+        AddSqlTextParameters(LCmdInsert, employname & " - timer " & computernumber & " log out : TNUM = " & lbltransaction.Text, CStr(Now()), Now.ToShortTimeString(), CStr(Now()), Now.ToShortTimeString(), intEmpLogEntryNumber)
         LCmdInsert.ExecuteNonQuery()
         LCmdInsert.Dispose()
         Dim LCmdDelTimer As New OleDbCommand("DELETE FROM Timer where (TextTNUM = ?)", LMyConnectionDelTimer)
@@ -839,9 +840,9 @@ Partial Public Class Form1
         LCmdDelTimer.Dispose()
         LMyConnectionDelTimer.Close()
 
-        outflag(z) = "out"
-        inflag(z) = ""
-        If networkcontrol = "on" AndAlso connectionflag(z) = 1 Then
+        outflag(computernumber) = "out"
+        inflag(computernumber) = ""
+        If networkcontrol = "on" AndAlso connectionflag(computernumber) = 1 Then
             Try
                 Dim Writer As New BinaryWriter(Stream)
                 Writer.Write("tnumserver0")

@@ -64,7 +64,7 @@ Partial Public Class Form1
                     Try
                         Client.ReceiveTimeout = 15000
 
-                        getz()
+                        getcomputernumber()
 
                         receiveData = reader.ReadString() ' read what's sent by the client... dito magsusulat ng form/response na ipapakita ng client
                         If reinitializingflag = 1 Then
@@ -110,9 +110,9 @@ Partial Public Class Form1
                                 writer.Write("requesttotaltime")
                                 GoTo nextmessage
                             Else
-                                getz()
-                                If z <> 101 Then
-                                    connectionflag(z) = 1
+                                getcomputernumber()
+                                If computernumber <> 101 Then
+                                    connectionflag(computernumber) = 1
                                 End If
                                 GoTo nextmessage
                             End If
@@ -365,14 +365,14 @@ Partial Public Class Form1
                             gotonconnecttotaltimeflag = 1
 
 
-                            getz()
+                            getcomputernumber()
 
 
-                            If restorecount(z) = 1 And tnumserver = 0 Then 'nagrestore na itong computer na to pero di pa na loadtimer, 1 lang
+                            If restorecount(computernumber) = 1 And tnumserver = 0 Then 'nagrestore na itong computer na to pero di pa na loadtimer, 1 lang
                                 'yung record last saved database if may invalid records... server dapat pala ang dapat magrequest ne, 
                                 'kasi if di ulit nagshutdown yung server we need to request from the server so that the database will not be
                                 'inaccurate,
-                                restorecount(z) = 0
+                                restorecount(computernumber) = 0
                                 tnumserverfromclient = 0
                             End If
 
@@ -395,9 +395,9 @@ Partial Public Class Form1
                                             LMyConnectionBak.Open()
 
                                             intEmpLogEntryNumber = intEmpLogEntryNumber + 1
-                                            getz()
+                                            getcomputernumber()
 
-                                            Dim strEmplog As String = employname & " - computer " & z & " ClientRestored : TNUM = " & lbltransaction.Text
+                                            Dim strEmplog As String = employname & " - computer " & computernumber & " ClientRestored : TNUM = " & lbltransaction.Text
                                             Dim LCmdInsertBak As New OleDbCommand("INSERT INTO EmpLogin (EmpName,DateIn,TimeIn,Dateout,Timeout,EntryNumber) VALUES (?,?,?,?,?,?)", LMyConnectionBak)
                                             AddSqlTextParameters(LCmdInsertBak, strEmplog, CStr(Now()), Now.ToShortTimeString(), CStr(Now()), Now.ToShortTimeString(), intEmpLogEntryNumber)
                                             LCmdInsertBak.ExecuteNonQuery()
@@ -551,8 +551,8 @@ Partial Public Class Form1
                                     If tnumserverfromclient = 999999999 Then 'to transfer records from restoring
                                         intEmpLogEntryNumber = intEmpLogEntryNumber + 1
 
-                                        getz()
-                                        Dim strEmplog As String = employname & " - computer " & z & " ClientRestored : TNUM = " & lbltransaction.Text
+                                        getcomputernumber()
+                                        Dim strEmplog As String = employname & " - computer " & computernumber & " ClientRestored : TNUM = " & lbltransaction.Text
                                         Dim LCmdInsertBak As New OleDbCommand("INSERT INTO EmpLogin (EmpName,DateIn,TimeIn,Dateout,Timeout,EntryNumber) VALUES (?,?,?,?,?,?)", LMyConnectionUpTimer)
                                         AddSqlTextParameters(LCmdInsertBak, strEmplog, CStr(Now()), Now.ToShortTimeString(), CStr(Now()), Now.ToShortTimeString(), intEmpLogEntryNumber)
                                         LCmdInsertBak.ExecuteNonQuery()
@@ -586,9 +586,9 @@ Partial Public Class Form1
                                     LCmdUpTimer.Dispose()
                                 End If
 markconnected:
-                                getz()
-                                If z <> 101 Then
-                                    connectionflag(z) = 1
+                                getcomputernumber()
+                                If computernumber <> 101 Then
+                                    connectionflag(computernumber) = 1
                                 End If
                             ElseIf onconnecttotaltime = 0 Then
 
@@ -682,11 +682,11 @@ markconnected:
 
                                         intEmpLogEntryNumber = intEmpLogEntryNumber + 1
 
-                                        getz()
+                                        getcomputernumber()
 
-                                        Dim strEmplog As String = employname & " - timer " & z & " graceperiod : TNUM = " & lbltransaction.Text
+                                        Dim strEmplog As String = employname & " - timer " & computernumber & " graceperiod : TNUM = " & lbltransaction.Text
                                         If tcountsall > 5 * 60 Then
-                                            strEmplog = employname & " - timer " & z & " log out on client : TNUM = " & lbltransaction.Text
+                                            strEmplog = employname & " - timer " & computernumber & " log out on client : TNUM = " & lbltransaction.Text
                                         End If
                                         Dim LCmdInsert As New OleDbCommand("INSERT INTO EmpLogin (EmpName,DateIn,TimeIn,Dateout,Timeout,EntryNumber) VALUES (?,?,?,?,?,?)", LMyConnectionDelTimer)
                                         AddSqlTextParameters(LCmdInsert, strEmplog, CStr(Now()), Now.ToShortTimeString(), CStr(Now()), Now.ToShortTimeString(), intEmpLogEntryNumber)
@@ -701,8 +701,8 @@ markconnected:
 
 
                                         LMyConnectionDelTimer.Close()
-                                        outflag(z) = "out"
-                                        inflag(z) = ""
+                                        outflag(computernumber) = "out"
+                                        inflag(computernumber) = ""
                                         Me.Invoke(New MethodInvoker(Sub()
                                                                         btnIn.BackColor = SystemColors.Control 'announce vs logged out timer
                                                                         lblnotifyall.BackColor = SystemColors.Control
@@ -751,9 +751,9 @@ markconnected:
                                     reinitialize() 'on main form activities
                                 End If
 markconnected2:
-                                getz()
-                                If z <> 101 Then
-                                    connectionflag(z) = 1
+                                getcomputernumber()
+                                If computernumber <> 101 Then
+                                    connectionflag(computernumber) = 1
                                 End If
                             End If
                         End If
@@ -761,8 +761,8 @@ markconnected2:
                         GoTo nextmessage
 
                     Catch exceps As Exception
-                        If z <> 101 Then
-                            connectionflag(z) = 0
+                        If computernumber <> 101 Then
+                            connectionflag(computernumber) = 0
                         End If
                         Client.Close()
                         Stream.Close()

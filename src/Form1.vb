@@ -289,7 +289,7 @@ Partial Public Class Form1
     Private tcountsallaccum As Integer
 
     Private pauseds As Double
-    Private z As Integer
+    Private computernumber As Integer
     ''' <summary>
     ''' This stream comes from Client, and closing the TcpClient also closes it. Once either one is
     ''' closed, neither should be used again.
