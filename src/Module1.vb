@@ -48,15 +48,15 @@ Module Module1
     Public timelogin As DateTime, strtimelogin As String, strtimeloginpass As String, timeloginpass As DateTime, initialtimesys As DateTime, inttnummax As Long, dateofsalereport As String
 
     ''' <summary>
-    ''' Bounds are inclusive, so these arrays hold indexes 0 to 100. inflag and outflag go up to
-    ''' 101.
+    ''' Bounds are inclusive, so these arrays hold indexes 0 to 100. inflag, outflag and
+    ''' connectionflag go up to 101.
     ''' </summary>
     Public restorecount(100) As Integer
     Public clientip(100) As String
     Public inflag(101) As String
     Public outflag(101) As String
     Public clientPort(100) As Integer 'For Client Listening
-    Public connectionflag(100) As Integer
+    Public connectionflag(101) As Integer
 
     Private rijndael As RijndaelManaged = New RijndaelManaged
     Private mydirectorybase As String

@@ -20,7 +20,7 @@ Public Class MenuTests
         main = New MainForm
         employname = "Owner"
         nc = 2
-        connectionflag = New Integer(100) {}
+        connectionflag = New Integer(101) {}
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -81,7 +81,7 @@ Public Class NetworkTests
         inttnummax = 0L
         employname = "Owner"
         nc = 3
-        connectionflag = New Integer(100) {}
+        connectionflag = New Integer(101) {}
         inflag = New String(101) {}
         outflag = New String(101) {}
         oktotransfersourceflag = 0

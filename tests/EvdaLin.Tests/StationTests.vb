@@ -14,11 +14,13 @@ Public Class StationTests
     ''' <summary>
     ''' Seeds the rates and network settings, starts MainForm (its login dialog answered as Owner)
     ''' and enables it as the end of loading does. Port 0 means network control off; otherwise
-    ''' station 1 listens on that port.
+    ''' station 1 listens on that port. A saved session of 100 s, paused a minute ago, may wait on
+    ''' one computer.
     ''' </summary>
-    Private Function Start(Optional ByVal grace As Double = 0, Optional ByVal minrent As Double = 0, Optional ByVal port As Integer = 0, Optional ByVal promo As String = "10") As Form1
+    Private Function Start(Optional ByVal grace As Double = 0, Optional ByVal minrent As Double = 0, Optional ByVal port As Integer = 0, Optional ByVal promo As String = "10", Optional ByVal saved As String = "") As Form1
         FreshDatabases()
         Rows("interopt", "update SettingsRate set LowRate = 3600, HighRate = 7200, MinimumRental = ?, GracePeriod = ?, PromoName = ?, SalesAccounting = 24", minrent, grace, promo)
+        If saved <> "" Then Rows("interopt", "insert into Timer (ComputerName, Tnum, TextTNUM, TransferTag, EmpName, TransactionType, RadioState, BtnInState, DateIn, DatePaused, TimeCounts20, TimeCounts25) values (?, '7', '7', 'none', 'Owner', 'PCRental', 'rbn20', 'Resume', ?, ?, 100, 0)", saved, CStr(Now.AddSeconds(-200)), CStr(Now.AddSeconds(-60)))
         If port = 0 Then
             Rows("interopt", "insert into SettingsIp values ('Network Control','off','0'), ('NCPort','na','10015')")
         Else
@@ -421,6 +423,26 @@ Public Class StationTests
             Assert.Equal("1", CStr(Rows("interops", "select NetPCrental from Sales").Rows(0)(0)))
             Assert.Equal(0, Rows("interopt", "select * from EmpLogin where EmpName like '%not connected%'").Rows.Count)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub OutOn101BillsItsSessionWithNetworkControlOnAndTheProgramGoesOn()
+        Start(port:=11404, saved:="Computer 101")
+        C(main, "Button101").PerformClick()
+        Dim f As Form1 = Station(101)
+        Using d As New Dialogs()
+            ' 101 has no client: each context-menu item says so.
+            For Each item As MenuItem In f.ContextMenu.MenuItems
+                item.PerformClick()
+            Next
+            Assert.Equal(Enumerable.Repeat("Computer 101 is not connected.", 4), d.Seen)
+            Press(f, "btnOut")
+            Assert.True(WaitFor(Function() Not f.Visible And C(f, "btnIn").Text = "In", 3000))
+        End Using
+        Assert.Equal({"Computer 101", "100"}, Texts(Rows("interops", "select * from Sales").Rows(0), "ComputerName", "NetPCrental"))
+        Assert.Equal(0, Rows("interopt", "select * from Timer").Rows.Count)
+        C(main, "Button1").PerformClick()
+        Assert.True(Station(1).Visible)
     End Sub
 
     <Fact>
