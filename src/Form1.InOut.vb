@@ -474,10 +474,10 @@ Partial Public Class Form1
                 If networkcontrol = "on" And connectionflag(s) = 1 And clientreconnect <> 21 And clientreconnect <> 51 Then
                     Try
                         Dim Writer As New BinaryWriter(Stream)
-                        ' With a single rate set the single-rate message is sent, as on the other
-                        ' rate. A failed write is ignored.
+                        ' Both branches send the high-rate message, whatever the single-rate
+                        ' setting is. A failed write is ignored.
                         If ratesingle <> 0 Then
-                            Writer.Write("inratesingle" & tnumserver)
+                            Writer.Write("inratehigh" & tnumserver)
                         Else
                             Writer.Write("inratehigh" & tnumserver)
                         End If

@@ -17,9 +17,9 @@ Public Class StationTests
     ''' station 1 listens on that port. A saved session of 100 s, paused a minute ago, may wait on
     ''' one computer.
     ''' </summary>
-    Private Function Start(Optional ByVal grace As Double = 0, Optional ByVal minrent As Double = 0, Optional ByVal port As Integer = 0, Optional ByVal promo As String = "10", Optional ByVal saved As String = "") As Form1
+    Private Function Start(Optional ByVal grace As Double = 0, Optional ByVal minrent As Double = 0, Optional ByVal port As Integer = 0, Optional ByVal promo As String = "10", Optional ByVal singlerate As Double = 0, Optional ByVal saved As String = "") As Form1
         FreshDatabases()
-        Rows("interopt", "update SettingsRate set LowRate = 3600, HighRate = 7200, MinimumRental = ?, GracePeriod = ?, PromoName = ?, SalesAccounting = 24", minrent, grace, promo)
+        Rows("interopt", "update SettingsRate set LowRate = 3600, HighRate = 7200, SingleRate = ?, MinimumRental = ?, GracePeriod = ?, PromoName = ?, SalesAccounting = 24", singlerate, minrent, grace, promo)
         If saved <> "" Then Rows("interopt", "insert into Timer (ComputerName, Tnum, TextTNUM, TransferTag, EmpName, TransactionType, RadioState, BtnInState, DateIn, DatePaused, TimeCounts20, TimeCounts25) values (?, '7', '7', 'none', 'Owner', 'PCRental', 'rbn20', 'Resume', ?, ?, 100, 0)", saved, CStr(Now.AddSeconds(-200)), CStr(Now.AddSeconds(-60)))
         If port = 0 Then
             Rows("interopt", "insert into SettingsIp values ('Network Control','off','0'), ('NCPort','na','10015')")
@@ -340,8 +340,9 @@ Public Class StationTests
     End Sub
 
     ''' <summary>
-    ''' The client program on station 1 as the station expects it: a dual-rate client with the
-    ''' server's rates that logs every message and answers the resume check when told to.
+    ''' The client program on station 1 as the station expects it: a dual-rate (or single-rate)
+    ''' client with the server's rates that logs every message and answers the resume check when
+    ''' told to.
     ''' </summary>
     Private Class TinyClient
         Implements IDisposable
@@ -349,7 +350,7 @@ Public Class StationTests
         Private ReadOnly tcp As New TcpClient
         Private writer As BinaryWriter
 
-        Public Sub New(ByVal port As Integer, ByVal answersResume As Boolean)
+        Public Sub New(ByVal port As Integer, ByVal answersResume As Boolean, Optional ByVal status As String = "dual")
             WaitFor(Function()
                         Try
                             tcp.Connect("127.0.0.1", port)
@@ -375,7 +376,7 @@ Public Class StationTests
                                                End Sub)
             listen.IsBackground = True
             listen.Start()
-            Send("clientstatusrunningdual", "clientlow3600", "clienthigh7200", "clientminrent0", "clientgrace0", "checkrate")
+            Send("clientstatusrunning" & status, "clientlow3600", "clienthigh7200", "clientsingle30", "clientminrent0", "clientgrace0", "checkrate")
         End Sub
 
         Public Sub Send(ByVal ParamArray messages() As String)
@@ -422,6 +423,18 @@ Public Class StationTests
             Assert.True(client.Has("tnumserver0"))
             Assert.Equal("1", CStr(Rows("interops", "select NetPCrental from Sales").Rows(0)(0)))
             Assert.Equal(0, Rows("interopt", "select * from EmpLogin where EmpName like '%not connected%'").Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub HighInWithASingleRateSetTellsTheClientTheHighRate()
+        Dim f As Form1 = Start(port:=11403, singlerate:=30)
+        Using client As New TinyClient(11403, True, "single")
+            Assert.True(WaitFor(AddressOf Connected, 5000))
+            ' The station keeps only low and high counts: told single, the client would hand
+            ' this session's seconds back as low ones.
+            StartSession(f, "Rbn25")
+            Assert.True(WaitFor(Function() client.Has("inratehigh1"), 2000))
         End Using
     End Sub
 
