@@ -255,10 +255,6 @@ Partial Public Class Form1
             con.Close()
             brownouttime = 0
         End If
-        If ComboBox1.Text <> "" And ComboBox1.Text <> "unregistered" Then
-            comboboxtemp = ComboBox1.Text
-            loadcustomer()
-        End If
         showamounts()
     End Sub
 
@@ -414,6 +410,10 @@ Partial Public Class Form1
         dblAmountall = dblAmount20 + dblAmount25
         lblamountall.Text = "P " & dblAmountallafterpromo.ToString("n")
         showamounts()
+        If ComboBox1.Text <> "" And ComboBox1.Text <> "unregistered" Then
+            comboboxtemp = ComboBox1.Text
+            loadcustomer()
+        End If
         Timerpausedcountall.Start()
     End Sub
     Public Sub sendsettings()

@@ -219,7 +219,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Marks the session as the customer's in ComboBox1 and loads the customer's past sessions,
     ''' totals and promo hours; Timerpromo bills from them. btnsubmit_Click runs it once the
-    ''' password is right, Form1_Load for a restored customer's session.
+    ''' password is right, transferreload for a restored or transferred customer's session.
     ''' </summary>
     Private Sub loadcustomer()
         btnsubmit.Tag = "tagged"

@@ -184,28 +184,38 @@ Public Class DialogTests
         Assert.Equal(0, setpassflag)
     End Sub
 
-    <Fact>
-    Public Sub TransferMovesAPausedSessionToAnotherStation()
-        Dim m As MainForm = StartMain()
-        Dim one As Form1 = Station(1)
+    ''' <summary>Starts a session on the station and pauses it, as a transfer asks.</summary>
+    Private Shared Function Paused(ByVal st As Form1) As Form1
         Using New Dialogs()
-            one.Rbn20.Checked = True
-            one.Btnin_Click(one.btnIn, EventArgs.Empty)
-            Assert.True(WaitFor(Function() one.btnIn.Enabled))
-            one.Btnin_Click(one.btnIn, EventArgs.Empty)
-            Assert.True(WaitFor(Function() one.btnOut.Enabled))
+            st.Rbn20.Checked = True
+            st.Btnin_Click(st.btnIn, EventArgs.Empty)
+            Assert.True(WaitFor(Function() st.btnIn.Enabled))
+            st.Btnin_Click(st.btnIn, EventArgs.Empty)
+            Assert.True(WaitFor(Function() st.btnOut.Enabled))
         End Using
-        Dim tnum As String = one.lbltransaction.Text
-        Dim shown As Double = Val(Mid(one.lblamountbig.Text, 3))
+        Return st
+    End Function
+
+    ''' <summary>Tools › Transfer Timer from one station to another.</summary>
+    Private Sub Transfer(ByVal source As Integer, ByVal destination As Integer)
         Using d As New Dialogs(New Action(Of Form)(Sub(f As Form)
                                    Dim t As FormTransferComputer = f
-                                   t.cbxsource.SelectedItem = 1
-                                   t.cbxdestination.SelectedItem = 2
+                                   t.cbxsource.SelectedItem = source
+                                   t.cbxdestination.SelectedItem = destination
                                    t.btnok.PerformClick()
                                End Sub))
-            m.mnuTransfer.PerformClick()
+            main.mnuTransfer.PerformClick()
             Assert.Equal({"form:FormTransferComputer"}, d.Seen)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub TransferMovesAPausedSessionToAnotherStation()
+        StartMain()
+        Dim one As Form1 = Paused(Station(1))
+        Dim tnum As String = one.lbltransaction.Text
+        Dim shown As Double = Val(Mid(one.lblamountbig.Text, 3))
+        Transfer(1, 2)
         Assert.Equal("Computer 2", Rows("interopt", "select ComputerName from Timer where TextTNUM = ?", tnum).Rows(0)(0))
         Assert.Equal(1, Rows("interopt", "select * from Transfer where SourceComputer = 'Computer 1' and DestinationComputer = 'Computer 2'").Rows.Count)
         Assert.Equal(tnum, Station(2).lbltransaction.Text)
@@ -215,6 +225,27 @@ Public Class DialogTests
         Station(2).btnOut.PerformClick()
         Assert.True(WaitFor(Function() Rows("interops", "select * from Sales").Rows.Count = 1))
         Assert.Equal(shown, Rows("interops", "select NetPCrental from Sales").Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub TransferredCustomersSessionIsStillTheCustomersAtOut()
+        StartMain()
+        Rows("interocu", "insert into Passname (CustomerName, CustomerPassword) values ('alice', 'pw')")
+        ' The main window is enabled at the end of its load; its station button shows the window.
+        main.Enabled = True
+        main.Button1.PerformClick()
+        minrentalrate = 10
+        Dim one As Form1 = Paused(Station(1))
+        one.ComboBox1.Text = "alice"
+        one.txtpassword.Text = "pw"
+        one.btnSubmit.PerformClick()
+        Transfer(1, 2)
+        Transfer(2, 101)
+        Transfer(101, 2)
+        Assert.Equal("P 10.00", Station(2).lblamountbig.Text)
+        Station(2).btnOut.PerformClick()
+        Assert.True(WaitFor(Function() Rows("interops", "select * from Sales").Rows.Count = 1))
+        Assert.Equal(1, Rows("interocu", "select * from Customer where CustomerName = 'alice'").Rows.Count)
     End Sub
 
     <Fact>
